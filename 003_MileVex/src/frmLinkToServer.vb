@@ -1,0 +1,72 @@
+Imports System.Data.SqlClient
+
+Imports Microsoft.Practices.EnterpriseLibrary.Common
+Imports Microsoft.Practices.EnterpriseLibrary.Configuration
+Imports Microsoft.Practices.EnterpriseLibrary.Data
+Imports Microsoft.Practices.EnterpriseLibrary.Data.Configuration
+
+Public Class frmLinkToServer
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    ''' <summary>
+    ''' Points six named connection strings in the dataConfiguration section at the trimmed server
+    ''' name. DialogResult becomes OK only after the write completes.
+    ''' </summary>
+    Private Sub btnLnkServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLnkServer.Click
+
+        Dim strFileDir As String = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir")
+        Dim strFileName As String = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
+        Try
+
+            Me.lblErrMsg.Text = ""
+
+            If Me.txtServer.Text.Trim = "" Then
+                Me.lblErrMsg.Text = "Please enter the name of a server to link to."
+                ' None keeps the modal dialog open so the user can correct the entry.
+                Me.DialogResult = Windows.Forms.DialogResult.None
+                ' Leaves the Try block before any configuration is read or written.
+                Exit Try
+            End If
+            Dim UserVar As UserVariables
+            UserVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+            Dim sampDataConfg As DatabaseSettings
+            sampDataConfg = New DatabaseSettings
+            ' Every connection string named below must exist in this section. Any exception here
+            ' leaves DialogResult unchanged, so the dialog stays open with no message.
+            sampDataConfg = ConfigurationManager.GetConfiguration("dataConfiguration")
+
+            sampDataConfg.ConnectionStrings("WIADB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            sampDataConfg.ConnectionStrings("WIATempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            sampDataConfg.ConnectionStrings("LXDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            sampDataConfg.ConnectionStrings("LXTempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            sampDataConfg.ConnectionStrings("WIALXSystem SQL Connection String").Parameters("server").Value = txtServer.Text.Trim
+            sampDataConfg.ConnectionStrings("ZalleTiaData Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            ' The whole section is written back in one call, so the six changes are saved together
+            ' or not at all.
+            ConfigurationManager.WriteConfiguration("dataConfiguration", sampDataConfg)
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+
+        Try
+            ' Closes the dialog without touching the configuration.
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+End Class

@@ -1,0 +1,6 @@
+Imports System.Data.SqlClient
+
+Partial Public Class frmWIADEVWorkSheet
+    Inherits System.Windows.Forms.Form
+
+End Class
