@@ -5,6 +5,8 @@ Public Class clsEvent
         Critical = 1
         Information = 2
         Warning = 3
+        High = 4
+        Medium = 5
     End Enum
 
     Enum EventID
@@ -29,5 +31,21 @@ Public Class clsEvent
         ASSEMBLY_LOAD_FAILURE = 19
         ASSEMBLY_CREATEINSTANCE_FAILURE = 20
         SECURITY_ERROR = 21
+        General = 22
+        BusinessRule = 23
+        Logic = 24
+        DataAccess = 25
+        Menu = 26
+        Incast = 27
+        Security = 28
+        TestMessages = 29
+        SysAdminErrors = 30
+        DBErrors = 31
+        SysAdminApp = 32
+        SysAdminAppInit = 33
+        SysAdminAppInst = 34
+        SerializationErrors = 35
+        DB = 36
+        Data = 37
     End Enum
 End Class

@@ -11,9 +11,9 @@ Public Class frmAddUser
     ''' These settings are read when the form is constructed. A missing CommandTimeout converts to
     ''' 0, which ADO.NET treats as no time limit. A non-numeric value makes construction throw.
     ''' </summary>
-    Private strFileDir As String = Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir")
-    Private strFileName As String = Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
-    Private intCommandTimeout As Integer = CInt(Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
+    Private strFileDir As String = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir")
+    Private strFileName As String = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
+    Private intCommandTimeout As Integer = CInt(System.Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
 
 #Region " Windows Form Designer generated code "
 

@@ -1,8 +1,8 @@
 Imports System.IO
 Imports System.Text
 Imports System.Data.SqlClient
-Imports WIAMain.UserVariables
-Imports WIAMain.clsSerialize
+Imports MileVex.UserVariables
+Imports MileVex.clsSerialize
 Imports Microsoft.Practices.EnterpriseLibrary.Data
 Imports Microsoft.Practices.EnterpriseLibrary.Common
 Imports Microsoft.Practices.EnterpriseLibrary.Configuration
