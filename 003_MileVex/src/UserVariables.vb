@@ -10,7 +10,7 @@
     Private strRoleName As String
     Private strImportFileType As String
     Private strDBName As String
-    Private strMIName As String
+    Private strMIName As String = ""
 #End Region
 
 #Region "Properties"

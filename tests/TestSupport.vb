@@ -1,0 +1,96 @@
+Imports System.Reflection
+Imports MileVex
+Imports ZalleTia
+
+''' <summary>
+''' Answers the modal dialogs (message boxes, frmLogon, frmMessageDlg ...) that the program's code
+''' opens while a test runs. A WinForms timer ticks inside the dialog's own modal loop; each open
+''' modal form is handed once to the test's answer, and its text is kept in Seen. A form the
+''' answer leaves open is closed with the given default result.
+''' </summary>
+Public Class Dialogs
+    Implements IDisposable
+
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly answer As Func(Of Form, Boolean)
+    Private ReadOnly handled As New List(Of Form)
+    Private WithEvents tmr As New System.Windows.Forms.Timer
+
+    Public Sub New(Optional ByVal answer As Func(Of Form, Boolean) = Nothing)
+        Me.answer = answer
+        tmr.Interval = 150
+        tmr.Start()
+    End Sub
+
+    ''' <summary>The caption and message of a box, or the caption and labels of a form.</summary>
+    Public Shared Function TextOf(ByVal f As Form) As String
+        Dim field As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If field IsNot Nothing Then Return f.Text & ": " & CStr(field.GetValue(f))
+        Dim s As String = f.Text
+        For Each c As Control In f.Controls
+            If TypeOf c Is Label Then s &= ": " & c.Text
+        Next
+        Return s
+    End Function
+
+    Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                handled.Add(f)
+                Seen.Add(TextOf(f))
+                If answer Is Nothing OrElse Not answer(f) Then
+                    f.DialogResult = DialogResult.OK
+                End If
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmr.Stop()
+        tmr.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' Logs on through frmMain as a user would: frmMain_Load shows frmLogon, which is filled in and
+''' its Login button clicked; then the tree, the menus and the status bar are built.
+''' </summary>
+Public Module Session
+
+    ''' <summary>Messages that frmLogon showed for a refused logon, oldest first.</summary>
+    Public ReadOnly LogonMessages As New List(Of String)
+
+    Public Function LogOn(ByVal user As String, ByVal password As String) As frmMain
+        Dim main As New frmMain
+        Using New Dialogs(Function(f) AnswerLogon(f, user, password))
+            Try
+                main.Show()
+                Application.DoEvents()
+            Catch ex As Exception When main.IsDisposed
+                ' A refused logon closes the main window while it is being shown.
+            End Try
+        End Using
+        Return main
+    End Function
+
+    Private Function AnswerLogon(ByVal f As Form, ByVal user As String, ByVal password As String) As Boolean
+        Dim logon As frmLogon = TryCast(f, frmLogon)
+        If logon Is Nothing Then Return False
+        logon.txtUserID.Text = user
+        logon.txtPassword.Text = password
+        logon.btnLogin.PerformClick()
+        ' A refused logon stays open with its message; the test then dismisses it.
+        If logon.DialogResult = DialogResult.None Then
+            LogonMessages.Add(logon.lblErrMsg.Text)
+            logon.DialogResult = DialogResult.Cancel
+        End If
+        Return True
+    End Function
+
+    ''' <summary>The settings file that the program's code reads after logon.</summary>
+    Public Function Settings() As UserVariables
+        Return clsSerialize.deSerializeUserVariables(Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir") & Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName"))
+    End Function
+
+End Module
