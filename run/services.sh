@@ -1,10 +1,10 @@
 #!/usr/bin/env bash
 # Starts what the program and the tests need: MariaDB with the project's databases (loaded once),
 # the registry key, and the SQL Server stand-in on 127.0.0.1:14330. Safe to run again.
-# Usage: run/services.sh PROGRAM_DIR
+# Usage: run/services.sh PROGRAM_DIR [--reload]   (--reload loads the databases afresh)
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
-bash "$root/database/start-mariadb.sh"
+bash "$root/database/start-mariadb.sh" $2
 bash "$root/run/seed-registry.sh" "$1" >/dev/null
 if ! (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null; then
   nohup mono "$root/stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe" >/tmp/SqlServerStandIn.log 2>&1 &

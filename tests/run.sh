@@ -4,7 +4,7 @@ set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 dotnet build "$root/WIALX.slnx" -nologo -v q
 out=$root/tests/bin/Debug/net48
-bash "$root/run/services.sh" "$out"
+bash "$root/run/services.sh" "$out" --reload
 if [ -z "$DISPLAY" ]; then
   Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:97
