@@ -18,7 +18,7 @@ Public Class UserTests
         Return main.ActiveMdiChild
     End Function
 
-    Private Shared Sub RunSql(ByVal sql As String, ByVal userName As String, Optional ByVal password As String = "")
+    Friend Shared Sub RunSql(ByVal sql As String, ByVal userName As String, Optional ByVal password As String = "")
         Dim db As Database = DatabaseFactory.CreateDatabase("Metadata Instance")
         Dim cmd As DBCommandWrapper = db.GetSqlStringCommandWrapper(sql)
         cmd.AddInParameter("@u", DbType.String, userName)
@@ -28,7 +28,7 @@ Public Class UserTests
     End Sub
 
     ''' <summary>A throwaway WIA user (role User, WIAData active): its login id.</summary>
-    Private Shared Function AddUser(ByVal password As String) As String
+    Friend Shared Function AddUser(ByVal password As String) As String
         Dim name As String = "t" & Guid.NewGuid.ToString("N").Substring(0, 12)
         RunSql("INSERT INTO Users (UserName, Password, Name, EmailAddress, ApplicationID, RoleID) " &
                "SELECT @u, @p, 'Temp User', '', a.ApplicationID, r.RoleID FROM Applications a, Roles r WHERE a.ApplicationAbbrv = 'WIA' AND r.RoleName = 'User'; " &
@@ -37,7 +37,7 @@ Public Class UserTests
         Return name
     End Function
 
-    Private Shared Sub DeleteUser(ByVal name As String)
+    Friend Shared Sub DeleteUser(ByVal name As String)
         RunSql("DELETE FROM WIALXSystem.UserDBs WHERE UserID IN (SELECT UserID FROM Users WHERE UserName = @u); " &
                "DELETE FROM Users WHERE UserName = @u", name)
     End Sub

@@ -1,3 +1,6 @@
+Imports Microsoft.Practices.EnterpriseLibrary.Data
+Imports System.Configuration
+
 Partial Public Class frmNegVal
     Inherits System.Windows.Forms.Form
 
@@ -246,6 +249,122 @@ Partial Public Class frmNegVal
     ''' other untouched.
     ''' </summary>
     Private dsO As DataSet
+#End Region
+
+#Region "Table O"
+    Private Sub frmNegVal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        strFileDir = ConfigurationSettings.AppSettings("UserSettingsFileDir")
+        strFileName = ConfigurationSettings.AppSettings("UserSettingsFileName")
+        intCommandTimeout = CInt(ConfigurationSettings.AppSettings("CommandTimeout"))
+        loadTableO()
+        showTableO()
+    End Sub
+
+    ''' <summary>
+    ''' The user's local areas with their Table O values (spGetTableO) into dsO, one row per area,
+    ''' and their names and ETA numbers into cbETA, in the same order.
+    ''' </summary>
+    Private Sub loadTableO()
+        Dim uv As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+        Dim db As Database = DatabaseFactory.CreateDatabase("WIADB Instance")
+        Dim comm As DBCommandWrapper = db.GetStoredProcCommandWrapper("spGetTableO")
+        comm.AddInParameter("@pnUserID", DbType.Int32, uv.UserID)
+        comm.CommandTimeout = intCommandTimeout
+        Try
+            dsO = db.ExecuteDataSet(comm)
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: spGetTableO")
+            Exit Sub
+        End Try
+        intTotalRows = dsO.Tables(0).Rows.Count
+        cbETA.Items.Clear()
+        For Each row As DataRow In dsO.Tables(0).Rows
+            cbETA.Items.Add(row("LocalAreaName").ToString() & " - " & row("ETAAssignedNumber").ToString())
+        Next
+    End Sub
+
+    ''' <summary>Shows area intCurrRow of dsO in txtO1..txtO57, cbETA and txtRowNum.</summary>
+    Private Sub showTableO()
+        If intTotalRows = 0 Then Exit Sub
+        Dim row As DataRow = dsO.Tables(0).Rows(intCurrRow)
+        For i As Integer = 1 To 57
+            Panel8.Controls("txtO" & i).Text = row("O" & i).ToString()
+        Next
+        cbETA.SelectedIndex = intCurrRow
+        txtRowNum.Text = (intCurrRow + 1) & " of " & intTotalRows
+    End Sub
+
+    ''' <summary>Moves to area nRow, kept between the first and the last.</summary>
+    Private Sub moveToRow(ByVal nRow As Integer)
+        intCurrRow = Math.Max(0, Math.Min(nRow, intTotalRows - 1))
+        showTableO()
+    End Sub
+
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
+        moveToRow(0)
+    End Sub
+
+    Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+        moveToRow(intCurrRow - 1)
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        moveToRow(intCurrRow + 1)
+    End Sub
+
+    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
+        moveToRow(intTotalRows - 1)
+    End Sub
+
+    ''' <summary>
+    ''' Save O is shown while the Table O tab is, in front of the tab control, which the form's
+    ''' anchoring moves over the buttons when the main window sizes the form.
+    ''' </summary>
+    Private Sub tcTableAtoO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tcTableAtoO.SelectedIndexChanged
+        btnSaveTableO.Visible = tcTableAtoO.SelectedTab Is tpTableO
+        btnSaveTableO.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Stores the values typed for the current area (spUpdateTableO): the enabled boxes, the
+    ''' disabled ones being calculated. All are numbers but txtO56 and txtO57, the names of the
+    ''' other state indicators.
+    ''' </summary>
+    Private Sub btnSaveTableO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTableO.Click
+        If intTotalRows = 0 Then Exit Sub
+        Dim uv As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+        Dim db As Database = DatabaseFactory.CreateDatabase("WIADB Instance")
+        Dim comm As DBCommandWrapper = db.GetStoredProcCommandWrapper("spUpdateTableO")
+        comm.AddInParameter("@pnUserID", DbType.Int32, uv.UserID)
+        comm.AddInParameter("@pnLocalAreaID", DbType.Int32, dsO.Tables(0).Rows(intCurrRow)("LocalAreaID"))
+        For i As Integer = 1 To 57
+            Dim txt As Control = Panel8.Controls("txtO" & i)
+            If txt.Enabled Then
+                If i < 56 AndAlso txt.Text.Trim() <> "" AndAlso Not IsNumeric(txt.Text) Then
+                    MsgBox("Table O values must be numbers. '" & txt.Text & "' is not a number.", MsgBoxStyle.Exclamation, "Table O")
+                    txt.Focus()
+                    Exit Sub
+                End If
+                comm.AddInParameter("@pcO" & i, DbType.String, txt.Text.Trim())
+            End If
+        Next
+        comm.AddOutParameter("@pnRetValue", DbType.Int32, 4)
+        comm.CommandTimeout = intCommandTimeout
+        Try
+            db.ExecuteNonQuery(comm)
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: spUpdateTableO")
+            Exit Sub
+        End Try
+        If CInt(comm.GetParameterValue("@pnRetValue")) = 1 Then
+            ' Read back, so that the area shows what was stored.
+            loadTableO()
+            showTableO()
+            MsgBox("Table O values saved successfully.")
+        Else
+            MsgBox("Unable to save the Table O values.")
+        End If
+    End Sub
 #End Region
 
 End Class
