@@ -44,10 +44,8 @@ Public Class MenuItemProcs
                 'Read in form variables
                 Dim strDB As String = CStr(frmLogin.strDBName)
 
-                'Store the values in a new object
-                objVar = New UserVariables
-                ' A new UserVariables object is stored with only DBName assigned. It is not
-                ' read back from the settings file first.
+                'Store the value in the user's settings
+                objVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
                 objVar.DBName = strDB
 
                 'Save user entries in the file

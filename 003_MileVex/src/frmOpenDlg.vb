@@ -157,6 +157,7 @@ Public Class frmOpenDlg
                 ' The message is shown on success too, since the procedure returns its text in
                 ' @cErrorMsg either way.
                 MsgBox(strErrorMsg)
+                strDBName = objClsMsg.Message
                 ' Setting DialogResult closes the modal dialog and tells the caller a database was
                 ' opened.
                 Me.DialogResult = Windows.Forms.DialogResult.OK

@@ -329,6 +329,8 @@ Friend Class TdsSession
                         ProcParams.Remove(dbName & "." & proc)
                     End SyncLock
                     Continue For
+                Catch ex As MySqlException When ex.Number = 1305 AndAlso attempt = 1 AndAlso CopyTemplateRoutines(dbName)
+                    Continue For             ' the procedure (or a function it calls) came from the template
                 End Try
             End Using
             If reads.Count > 0 AndAlso Not Cancelled Then
@@ -344,6 +346,53 @@ Friend Class TdsSession
             Return affected
         Next
         Return -1
+    End Function
+
+    ' A database made from a template has the comment 'template=<database>' (WIALXSystem.spADDnSaveAsDB):
+    ' it gets the template's procedures and functions that it lacks, as SHOW CREATE gives them, created
+    ' with it as the default database. False: no template, or nothing was missing.
+    Private Function CopyTemplateRoutines(dbName As String) As Boolean
+        Dim template As String, routines As New List(Of String)
+        Using cmd As New MySqlCommand("SELECT SUBSTRING(SCHEMA_COMMENT, 10) FROM information_schema.SCHEMATA " &
+                                      "WHERE SCHEMA_NAME = @db AND SCHEMA_COMMENT LIKE 'template=%'", Db)
+            cmd.Parameters.AddWithValue("@db", dbName)
+            template = TryCast(cmd.ExecuteScalar(), String)
+        End Using
+        If String.IsNullOrEmpty(template) Then Return False
+        Using cmd As New MySqlCommand("SELECT CONCAT('SHOW CREATE ', ROUTINE_TYPE, ' `', REPLACE(ROUTINE_SCHEMA, '`', '``'), '`.`', " &
+                                      "REPLACE(ROUTINE_NAME, '`', '``'), '`') FROM information_schema.ROUTINES t WHERE ROUTINE_SCHEMA = @t " &
+                                      "AND NOT EXISTS (SELECT 1 FROM information_schema.ROUTINES r WHERE r.ROUTINE_SCHEMA = @db " &
+                                      "AND r.ROUTINE_NAME = t.ROUTINE_NAME AND r.ROUTINE_TYPE = t.ROUTINE_TYPE)", Db)
+            cmd.Parameters.AddWithValue("@t", template)
+            cmd.Parameters.AddWithValue("@db", dbName)
+            Using rd = cmd.ExecuteReader()
+                While rd.Read()
+                    routines.Add(rd.GetString(0))
+                End While
+            End Using
+        End Using
+        Dim old = Db.Database
+        Db.ChangeDatabase(dbName)
+        Try
+            For Each show In routines
+                Dim text As String = Nothing
+                Using cmd As New MySqlCommand(show, Db), rd = cmd.ExecuteReader()
+                    If rd.Read() AndAlso Not rd.IsDBNull(2) Then text = rd.GetString(2)
+                End Using
+                If text Is Nothing Then Continue For
+                Try
+                    Using cmd As New MySqlCommand(text, Db)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Catch ex As MySqlException When ex.Number = 1304
+                    ' another session created it meanwhile
+                End Try
+            Next
+        Finally
+            Db.ChangeDatabase(old)
+        End Try
+        Log("[" & Id & "] " & routines.Count & " routines copied from " & template & " into " & dbName)
+        Return routines.Count > 0
     End Function
 
     Private Function GetProcParams(dbName As String, proc As String) As List(Of String())
