@@ -1,6 +1,7 @@
 ' Stand-in for SQL Server: one client connection. PRELOGIN, LOGIN7 (the SQL login is passed through to
 ' MariaDB), SQL batches, RPC procedure calls and attention, each carried out on the session's own
-' MySqlConnector connection; results, output parameters and errors go back as TDS tokens.
+' MySqlConnector connection; results, output parameters and errors go back as TDS tokens. A call that
+' misses a procedure of a database made from a template (see CopyTemplateRoutines) gets the template's first.
 Imports System.Text.RegularExpressions
 
 Friend Class TdsSession
