@@ -60,6 +60,7 @@ DROP PROCEDURE IF EXISTS spGetFileRecordLayoutTypes;
 DROP PROCEDURE IF EXISTS spGetFileNames;
 DROP PROCEDURE IF EXISTS spBCPLoad;
 DROP PROCEDURE IF EXISTS spImportCheck;
+DROP PROCEDURE IF EXISTS spRVCheck;
 DROP FUNCTION IF EXISTS fnImportDate;
 DROP FUNCTION IF EXISTS fnImportNumber;
 
@@ -214,19 +215,66 @@ proc: BEGIN
     SET pnError = 0;
 END //
 
--- The error and warning checks: records in pcDB.ImportErrors one row for each of the user's
--- rows of layout pnLayoutID in pcDB.pcSource (a view of the temp table) where pcBadWhen holds,
--- naming the column, its value, pcErrorType ('Error' or 'Warning') and pcMessage.
+-- The error and warning checks: for each column of the comma list pcColumns, records in
+-- pcDB.ImportErrors one row for each of the user's rows of layout pnLayoutID in pcDB.pcSource
+-- (a view of the temp table) where pcBadWhen holds ({c} in it stands for the column), naming
+-- the column, its value, pcErrorType ('Error' or 'Warning') and pcMessage.
 CREATE PROCEDURE spImportCheck(IN pcDB VARCHAR(64), IN pcSource VARCHAR(64), IN pnUserID INT, IN pnLayoutID INT,
-                               IN pcIDColumn VARCHAR(64), IN pcColumn VARCHAR(64), IN pcBadWhen TEXT,
+                               IN pcIDColumn VARCHAR(64), IN pcColumns VARCHAR(1000), IN pcBadWhen TEXT,
                                IN pcErrorType VARCHAR(10), IN pcMessage VARCHAR(255))
 BEGIN
-    SET @sql = CONCAT('INSERT INTO `', pcDB, '`.ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ',
-                      'ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) SELECT UserID, FileRecordLayoutTypeID, ObsNumber, `',
-                      pcIDColumn, '`, ', QUOTE(pcColumn), ', `', pcColumn, '`, ', QUOTE(pcErrorType), ', ', QUOTE(pcMessage),
-                      ', NOW() FROM `', pcDB, '`.`', pcSource, '` WHERE UserID = ', pnUserID,
-                      ' AND FileRecordLayoutTypeID = ', pnLayoutID, ' AND (', pcBadWhen, ')');
+    DECLARE vCol VARCHAR(64);
+    DECLARE i INT DEFAULT 1;
+    WHILE i <= 1 + CHAR_LENGTH(pcColumns) - CHAR_LENGTH(REPLACE(pcColumns, ',', '')) DO
+        SET vCol = TRIM(SUBSTRING_INDEX(SUBSTRING_INDEX(pcColumns, ',', i), ',', -1));
+        SET @sql = CONCAT('INSERT INTO `', pcDB, '`.ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ',
+                          'ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) SELECT UserID, FileRecordLayoutTypeID, ObsNumber, `',
+                          pcIDColumn, '`, ', QUOTE(vCol), ', `', vCol, '`, ', QUOTE(pcErrorType), ', ', QUOTE(pcMessage),
+                          ', NOW() FROM `', pcDB, '`.`', pcSource, '` WHERE UserID = ', pnUserID,
+                          ' AND FileRecordLayoutTypeID = ', pnLayoutID, ' AND (', REPLACE(pcBadWhen, '{c}', CONCAT('`', vCol, '`')), ')');
+        PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+        SET i = i + 1;
+    END WHILE;
+END //
+
+-- The counts files' error check (spWIARVRunErrorCheck, spLXRVRunErrorCheck): replaces the
+-- user's import errors of the layout with those of the loaded rows (an item code is needed,
+-- once per file; the reported value must be a number); pbContinue is 0 when there are any.
+CREATE PROCEDURE spRVCheck(IN pcDB VARCHAR(64), IN pcSource VARCHAR(64), IN pnUserID INT, IN pnLayoutID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    SET @sql = CONCAT('DELETE FROM `', pcDB, '`.ImportErrors WHERE UserID = ', pnUserID, ' AND FileRecordLayoutTypeID = ', pnLayoutID);
     PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+    CALL spImportCheck(pcDB, pcSource, pnUserID, pnLayoutID, 'ItemCode', 'ItemCode', "TRIM({c}) = ''", 'Error', 'Item code missing');
+    CALL spImportCheck(pcDB, pcSource, pnUserID, pnLayoutID, 'ItemCode', 'ReportedValue',
+                       "TRIM({c}) = '' OR WIALXSystem.fnImportNumber({c}) IS NULL", 'Error', 'Reported value must be a number');
+    CALL spImportCheck(pcDB, pcSource, pnUserID, pnLayoutID, 'ItemCode', 'ItemCode',
+                       CONCAT('{c} IN (SELECT ItemCode FROM `', pcDB, '`.`', pcSource, '` WHERE UserID = ', pnUserID,
+                              ' AND FileRecordLayoutTypeID = ', pnLayoutID, ' GROUP BY ItemCode HAVING COUNT(*) > 1)'),
+                       'Error', 'Item code given more than once');
+    SET @sql = CONCAT('SELECT COUNT(*) = 0 INTO @ok FROM `', pcDB, '`.ImportErrors WHERE UserID = ', pnUserID,
+                      ' AND FileRecordLayoutTypeID = ', pnLayoutID, " AND ErrorType = 'Error'");
+    PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+    SET pbContinue = @ok;
 END //
 
 DELIMITER ;
+
+-- Metadata: the WIA "Table O Import" menu item (frmImport recognises it by this text) and
+-- LX's 9002E source table node and menu item, under each application's Import node/menu.
+USE ZalleTiaData;
+DELETE FROM MenuItems WHERE MenuID IN (601, 602);
+DELETE FROM TreeNodes WHERE NodeID = 601;
+INSERT INTO MenuItems (MenuID, ApplicationID, NodeID, ParentMenuID, MenuItem, ProcName, FormName, FormType, SortOrder)
+SELECT 601, a.ApplicationID, m.NodeID, m.MenuID, 'Table O Import', 'displayMenuItemForm', 'frmImport', 'FORM', 2
+FROM Applications a JOIN TreeNodes n ON n.ApplicationID = a.ApplicationID AND n.NodeName = 'Import'
+JOIN MenuItems m ON m.NodeID = n.NodeID AND m.MenuItem = '&Import' AND m.ParentMenuID IS NULL
+WHERE a.ApplicationAbbrv = 'WIA';
+INSERT INTO TreeNodes (NodeID, ApplicationID, ParentID, NodeName, FormName, FormType, SortOrder)
+SELECT 601, a.ApplicationID, n.NodeID, '9002E Source Table', 'frmLX9002SourceTable', 'FORM', 1
+FROM Applications a JOIN TreeNodes n ON n.ApplicationID = a.ApplicationID AND n.NodeName = 'Import'
+WHERE a.ApplicationAbbrv = 'LX';
+INSERT INTO MenuItems (MenuID, ApplicationID, NodeID, ParentMenuID, MenuItem, ProcName, FormName, FormType, SortOrder)
+SELECT 602, a.ApplicationID, m.NodeID, m.MenuID, '9002E &Source Table', 'displayMenuItemForm', 'frmLX9002SourceTable', 'FORM', 2
+FROM Applications a JOIN TreeNodes n ON n.ApplicationID = a.ApplicationID AND n.NodeName = 'Import'
+JOIN MenuItems m ON m.NodeID = n.NodeID AND m.MenuItem = '&Import' AND m.ParentMenuID IS NULL
+WHERE a.ApplicationAbbrv = 'LX';

@@ -194,3 +194,216 @@ CREATE TABLE IF NOT EXISTS LXMetric (
 CREATE OR REPLACE VIEW vwLXTmpParticipant AS SELECT * FROM LXTempData.LXTmpParticipant;
 CREATE OR REPLACE VIEW vwLXTmp9002E AS SELECT * FROM LXTempData.LXTmp9002E;
 CREATE OR REPLACE VIEW vwLXTmpRVCounts AS SELECT * FROM LXTempData.LXTmpRVCounts;
+
+DROP PROCEDURE IF EXISTS spRecreateLXTmpTableView;
+DROP PROCEDURE IF EXISTS spLXRunErrorCheck;
+DROP PROCEDURE IF EXISTS spLXRunWarningCheck;
+DROP PROCEDURE IF EXISTS spLX9002ERunErrorCheck;
+DROP PROCEDURE IF EXISTS spLXAddData;
+DROP PROCEDURE IF EXISTS spLX9002EAddData;
+DROP PROCEDURE IF EXISTS spLXExecPerformanceOutcomeGroupCalc;
+DROP PROCEDURE IF EXISTS spLXExecMetricCalc;
+DROP PROCEDURE IF EXISTS spLX9002EExecMetricCalc;
+DROP PROCEDURE IF EXISTS spLXRVRunErrorCheck;
+DROP PROCEDURE IF EXISTS spLXRVAddData;
+
+DELIMITER //
+
+-- frmImport.addDataToAppDB: points this database's vwLXTmp... views at its temp database.
+CREATE PROCEDURE spRecreateLXTmpTableView(IN AppAbbrv VARCHAR(10), IN UserID VARCHAR(20), IN ImportFileType VARCHAR(20))
+BEGIN
+    DECLARE vTemp VARCHAR(100);
+    DECLARE vName VARCHAR(64);
+    DECLARE i INT DEFAULT 1;
+    SELECT TempDBName INTO vTemp FROM WIALXSystem.DBNames WHERE DBName = DATABASE() LIMIT 1;
+    SET vTemp = IFNULL(vTemp, 'LXTempData');
+    WHILE i <= 3 DO
+        SET vName = ELT(i, 'LXTmpParticipant', 'LXTmp9002E', 'LXTmpRVCounts');
+        SET @sql = CONCAT('CREATE OR REPLACE VIEW `', DATABASE(), '`.vw', vName, ' AS SELECT * FROM `', vTemp, '`.', vName);
+        PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+        SET i = i + 1;
+    END WHILE;
+END //
+
+-- frmImport.validateFile (LX extract, layout 611): as spWIACheckRows' errors (identifier,
+-- dates, exit before participation, flags, wages, an individual twice).
+CREATE PROCEDURE spLXRunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    DECLARE db VARCHAR(64) DEFAULT DATABASE();
+    DELETE FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 611;
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'IndividualIdentifier',
+        "{c} NOT REGEXP '^[0-9]{9}$'", 'Error', 'Individual identifier (SSN) must be 9 digits');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'DateOfBirth,ParticipationDate',
+        'WIALXSystem.fnImportDate({c}) IS NULL', 'Error', 'Date missing or not a date (yyyy-mm-dd or mm/dd/yyyy)');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'ExitDate',
+        "TRIM({c}) <> '' AND WIALXSystem.fnImportDate({c}) IS NULL", 'Error', 'Exit date is not a date (yyyy-mm-dd or mm/dd/yyyy)');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'ExitDate',
+        'WIALXSystem.fnImportDate({c}) < WIALXSystem.fnImportDate(ParticipationDate)', 'Error', 'Exit date before the participation date');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier',
+        'EmployedAtParticipation,Veteran,DisabledVeteran,StaffAssistedService,ReferredToEmployment,DVOPService,LVERService',
+        "TRIM({c}) NOT IN ('', '0', '1')", 'Error', 'Must be 0 or 1');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'WagesQ1,WagesQ2,WagesQ3',
+        'IFNULL(WIALXSystem.fnImportNumber({c}), -1) < 0', 'Error', 'Wages must be an amount of 0 or more');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'IndividualIdentifier',
+        CONCAT('{c} IN (SELECT IndividualIdentifier FROM `', db, '`.vwLXTmpParticipant WHERE UserID = ', pnUserID,
+               ' AND FileRecordLayoutTypeID = 611 GROUP BY 1 HAVING COUNT(*) > 1)'), 'Error', 'The individual appears more than once');
+    SET pbContinue = NOT EXISTS (SELECT 1 FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 611 AND ErrorType = 'Error');
+END //
+
+-- Warnings: WIB or office missing, a disabled veteran not marked veteran, wages without an
+-- exit; pbContinue is 0 when more than half the rows have one.
+CREATE PROCEDURE spLXRunWarningCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    DECLARE db VARCHAR(64) DEFAULT DATABASE();
+    DELETE FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 611 AND ErrorType = 'Warning';
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'WIBName,OfficeName',
+        "TRIM({c}) = ''", 'Warning', 'Missing: the row counts under no WIB/office');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'DisabledVeteran',
+        "TRIM({c}) = '1' AND TRIM(Veteran) <> '1'", 'Warning', 'Disabled veteran not marked as veteran');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmpParticipant', pnUserID, 611, 'IndividualIdentifier', 'ExitDate',
+        "TRIM({c}) = '' AND WIALXSystem.fnImportNumber(WagesQ1) + WIALXSystem.fnImportNumber(WagesQ2) + WIALXSystem.fnImportNumber(WagesQ3) > 0",
+        'Warning', 'Wages after exit reported without an exit date');
+    SET pbContinue = (SELECT COUNT(DISTINCT ObsNumber) FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 611 AND ErrorType = 'Warning') * 2
+                  <= (SELECT COUNT(*) FROM vwLXTmpParticipant WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 611);
+END //
+
+-- frmImport.validateFile (LX file type "9002 E", layout 612): employer id, service date,
+-- staff-assisted flag, openings and filled as whole numbers, no more filled than open.
+CREATE PROCEDURE spLX9002ERunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    DECLARE db VARCHAR(64) DEFAULT DATABASE();
+    DELETE FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 612;
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmp9002E', pnUserID, 612, 'EmployerID', 'EmployerID',
+        "TRIM({c}) = ''", 'Error', 'Employer id missing');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmp9002E', pnUserID, 612, 'EmployerID', 'ServiceDate',
+        'WIALXSystem.fnImportDate({c}) IS NULL', 'Error', 'Date missing or not a date (yyyy-mm-dd or mm/dd/yyyy)');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmp9002E', pnUserID, 612, 'EmployerID', 'StaffAssistedService',
+        "TRIM({c}) NOT IN ('', '0', '1')", 'Error', 'Must be 0 or 1');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmp9002E', pnUserID, 612, 'EmployerID', 'JobOpenings,OpeningsFilled',
+        "TRIM({c}) NOT REGEXP '^[0-9]*$'", 'Error', 'Must be a whole number of 0 or more');
+    CALL WIALXSystem.spImportCheck(db, 'vwLXTmp9002E', pnUserID, 612, 'EmployerID', 'OpeningsFilled',
+        'WIALXSystem.fnImportNumber({c}) > WIALXSystem.fnImportNumber(JobOpenings)', 'Error', 'More openings filled than job openings');
+    SET pbContinue = NOT EXISTS (SELECT 1 FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = 612 AND ErrorType = 'Error');
+END //
+
+-- frmImport.addDataToAppDB: the checked LX extract becomes the user's LXParticipant rows
+-- (users with rows not yet added and no import errors).
+CREATE PROCEDURE spLXAddData()
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpLXAddUsers;
+    CREATE TEMPORARY TABLE tmpLXAddUsers AS
+        SELECT DISTINCT UserID FROM vwLXTmpParticipant t WHERE FileRecordLayoutTypeID = 611 AND IsAdded = 0
+          AND NOT EXISTS (SELECT 1 FROM ImportErrors e WHERE e.UserID = t.UserID AND e.FileRecordLayoutTypeID = 611 AND e.ErrorType = 'Error');
+    DELETE FROM LXParticipant WHERE UserID IN (SELECT UserID FROM tmpLXAddUsers);
+    INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, DateOfBirth, WIBName, OfficeName, CaseManager, UserField1,
+        UserField2, ParticipationDate, ExitDate, EmployedAtParticipation, Veteran, DisabledVeteran, StaffAssistedService,
+        ReferredToEmployment, DVOPService, LVERService, WagesQ1, WagesQ2, WagesQ3)
+    SELECT UserID, ObsNumber, TRIM(IndividualIdentifier), WIALXSystem.fnImportDate(DateOfBirth), WIBName, OfficeName, CaseManager,
+        UserField1, UserField2, WIALXSystem.fnImportDate(ParticipationDate), WIALXSystem.fnImportDate(ExitDate),
+        TRIM(EmployedAtParticipation) = '1', TRIM(Veteran) = '1', TRIM(DisabledVeteran) = '1', TRIM(StaffAssistedService) = '1',
+        TRIM(ReferredToEmployment) = '1', TRIM(DVOPService) = '1', TRIM(LVERService) = '1',
+        WIALXSystem.fnImportNumber(WagesQ1), WIALXSystem.fnImportNumber(WagesQ2), WIALXSystem.fnImportNumber(WagesQ3)
+    FROM vwLXTmpParticipant
+    WHERE FileRecordLayoutTypeID = 611 AND IsAdded = 0 AND UserID IN (SELECT UserID FROM tmpLXAddUsers) ORDER BY UserID, ObsNumber;
+    UPDATE vwLXTmpParticipant SET IsAdded = 1 WHERE FileRecordLayoutTypeID = 611 AND UserID IN (SELECT UserID FROM tmpLXAddUsers);
+    DROP TEMPORARY TABLE tmpLXAddUsers;
+END //
+
+CREATE PROCEDURE spLX9002EAddData()
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpLXAddUsers;
+    CREATE TEMPORARY TABLE tmpLXAddUsers AS
+        SELECT DISTINCT UserID FROM vwLXTmp9002E t WHERE IsAdded = 0
+          AND NOT EXISTS (SELECT 1 FROM ImportErrors e WHERE e.UserID = t.UserID AND e.FileRecordLayoutTypeID = 612 AND e.ErrorType = 'Error');
+    DELETE FROM LX9002EEmployer WHERE UserID IN (SELECT UserID FROM tmpLXAddUsers);
+    INSERT INTO LX9002EEmployer (UserID, ObsNumber, EmployerID, EmployerName, WIBName, OfficeName, CaseManager, UserField1,
+        UserField2, ServiceDate, StaffAssistedService, JobOpenings, OpeningsFilled)
+    SELECT UserID, ObsNumber, TRIM(EmployerID), EmployerName, WIBName, OfficeName, CaseManager, UserField1, UserField2,
+        WIALXSystem.fnImportDate(ServiceDate), TRIM(StaffAssistedService) = '1',
+        WIALXSystem.fnImportNumber(JobOpenings), WIALXSystem.fnImportNumber(OpeningsFilled)
+    FROM vwLXTmp9002E WHERE IsAdded = 0 AND UserID IN (SELECT UserID FROM tmpLXAddUsers) ORDER BY UserID, ObsNumber;
+    UPDATE vwLXTmp9002E SET IsAdded = 1 WHERE UserID IN (SELECT UserID FROM tmpLXAddUsers);
+    DROP TEMPORARY TABLE tmpLXAddUsers;
+END //
+
+-- frmImport.execPerformanceCalcs, frmLXRepOptions' Re-Calculate: every user's performance
+-- outcome groups (LXPerfGroupDef) from the participants and the saved reporting options.
+CREATE PROCEDURE spLXExecPerformanceOutcomeGroupCalc()
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpLXP;
+    CREATE TEMPORARY TABLE tmpLXP AS
+        SELECT p.*,
+               IFNULL(p.ExitDate BETWEEN IFNULL(o.CDEERStDt, '1000-01-01') AND IFNULL(o.CDEEREndDt, '9999-12-31'), 0) AS InEER,
+               IFNULL(p.ExitDate BETWEEN IFNULL(o.CDRetStDt, '1000-01-01') AND IFNULL(o.CDRetEndDt, '9999-12-31'), 0) AS InRet
+        FROM LXParticipant p LEFT JOIN LXReportingOptions o ON o.UserID = p.UserID
+        WHERE (IFNULL(o.WIBName, '') = '' OR p.WIBName = o.WIBName)
+          AND (IFNULL(o.OfficeName, '') = '' OR p.OfficeName = o.OfficeName)
+          AND (IFNULL(o.CaseManager, '') = '' OR p.CaseManager = o.CaseManager)
+          AND (IFNULL(o.UserField1, '') = '' OR p.UserField1 = o.UserField1)
+          AND (IFNULL(o.UserField2, '') = '' OR p.UserField2 = o.UserField2);
+    DELETE FROM LXPerfGroup;
+    INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID)
+        SELECT UserID, ParticipantID, CONCAT('LX-EER-', IF(WagesQ1 > 0, 1, 2)) FROM tmpLXP WHERE InEER AND EmployedAtParticipation = 0;
+    INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID)
+        SELECT UserID, ParticipantID, CONCAT('LX-ERR-', IF(WagesQ2 > 0 AND WagesQ3 > 0, 1, 2)) FROM tmpLXP WHERE InRet AND WagesQ1 > 0;
+    INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID)
+        SELECT UserID, ParticipantID, 'LX-AE-1' FROM tmpLXP WHERE InRet AND WagesQ1 > 0 AND WagesQ2 > 0 AND WagesQ3 > 0;
+    DROP TEMPORARY TABLE tmpLXP;
+END //
+
+-- frmImport.execMetricCalcs: every user's metrics, for all job seekers and for veterans.
+CREATE PROCEDURE spLXExecMetricCalc()
+BEGIN
+    DELETE FROM LXMetric WHERE CategoryAbbrv IN ('All', 'Vet');
+    INSERT INTO LXMetric (UserID, CategoryAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result)
+    SELECT g.UserID, c.Cat, d.MeasureAbbrv, d.MeasureName,
+           SUM(IF(d.InNumerator = 1, IF(d.MeasureAbbrv = 'AE', p.WagesQ2 + p.WagesQ3, 1), 0)), COUNT(*),
+           ROUND(IF(d.MeasureAbbrv = 'AE', 1, 100) * SUM(IF(d.InNumerator = 1, IF(d.MeasureAbbrv = 'AE', p.WagesQ2 + p.WagesQ3, 1), 0)) / COUNT(*), 2)
+    FROM LXPerfGroup g
+    JOIN LXPerfGroupDef d ON d.GroupID = g.GroupID
+    JOIN LXParticipant p ON p.ParticipantID = g.ParticipantID
+    JOIN (SELECT 'All' AS Cat UNION ALL SELECT 'Vet') c ON c.Cat = 'All' OR p.Veteran = 1
+    GROUP BY g.UserID, c.Cat, d.MeasureAbbrv, d.MeasureName;
+END //
+
+-- frmImport.execMetricCalcs (file type "9002 E"): employers served, the share given
+-- staff-assisted services and the share of job openings filled, over the service dates and
+-- filters of the saved options.
+CREATE PROCEDURE spLX9002EExecMetricCalc()
+BEGIN
+    DELETE FROM LXMetric WHERE CategoryAbbrv = 'Employer';
+    INSERT INTO LXMetric (UserID, CategoryAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result)
+    SELECT UserID, 'Employer', m.Abbrv, m.Name, IF(m.Abbrv = 'EMPSRV', Served, IF(m.Abbrv = 'EMPSTAFF', Staff, Filled)),
+           IF(m.Abbrv = 'FILL', Openings, Served),
+           IF(m.Abbrv = 'EMPSRV', Served, ROUND(100 * IF(m.Abbrv = 'EMPSTAFF', Staff, Filled) / NULLIF(IF(m.Abbrv = 'FILL', Openings, Served), 0), 2))
+    FROM (SELECT e.UserID, COUNT(DISTINCT e.EmployerID) AS Served, COUNT(DISTINCT IF(e.StaffAssistedService = 1, e.EmployerID, NULL)) AS Staff,
+                 SUM(e.JobOpenings) AS Openings, SUM(e.OpeningsFilled) AS Filled
+          FROM LX9002EEmployer e LEFT JOIN LXReportingOptions o ON o.UserID = e.UserID
+          WHERE e.ServiceDate BETWEEN IFNULL(o.ABEStDt, '1000-01-01') AND IFNULL(o.ABEEndDt, '9999-12-31')
+            AND (IFNULL(o.WIBName, '') = '' OR e.WIBName = o.WIBName)
+            AND (IFNULL(o.OfficeName, '') = '' OR e.OfficeName = o.OfficeName)
+            AND (IFNULL(o.CaseManager, '') = '' OR e.CaseManager = o.CaseManager)
+            AND (IFNULL(o.UserField1, '') = '' OR e.UserField1 = o.UserField1)
+            AND (IFNULL(o.UserField2, '') = '' OR e.UserField2 = o.UserField2)
+          GROUP BY e.UserID) s
+    JOIN (SELECT 'EMPSRV' AS Abbrv, 'Employers Served' AS Name UNION ALL
+          SELECT 'EMPSTAFF', 'Employers Receiving Staff-Assisted Services' UNION ALL
+          SELECT 'FILL', 'Job Openings Filled') m;
+END //
+
+-- frmImport.validateRV / addRVData: an LX counts file (layouts 613-620).
+CREATE PROCEDURE spLXRVRunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, IN pnFileRecordLayoutTypeID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL WIALXSystem.spRVCheck(DATABASE(), 'vwLXTmpRVCounts', pnUserID, pnFileRecordLayoutTypeID, pbContinue);
+END //
+
+CREATE PROCEDURE spLXRVAddData(IN pnUserID INT, IN pnFileRecordLayoutTypeID INT)
+BEGIN
+    DELETE FROM LXRVCounts WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+    INSERT INTO LXRVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue)
+    SELECT UserID, FileRecordLayoutTypeID, TRIM(ItemCode), WIALXSystem.fnImportNumber(ReportedValue)
+    FROM vwLXTmpRVCounts WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+    UPDATE vwLXTmpRVCounts SET IsAdded = 1 WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+END //
+
+DELIMITER ;

@@ -217,3 +217,271 @@ CREATE TABLE IF NOT EXISTS TableO (
 -- The temp tables as this database sees them (rebuilt by spRecreateWIATmpTableView).
 CREATE OR REPLACE VIEW vwWIATmpParticipant AS SELECT * FROM WIATempData.WIATmpParticipant;
 CREATE OR REPLACE VIEW vwWIATmpRVCounts AS SELECT * FROM WIATempData.WIATmpRVCounts;
+
+DROP PROCEDURE IF EXISTS spRecreateWIATmpTableView;
+DROP PROCEDURE IF EXISTS spWIACheckRows;
+DROP PROCEDURE IF EXISTS spWIARunErrorCheck;
+DROP PROCEDURE IF EXISTS spWIARunWarningCheck;
+DROP PROCEDURE IF EXISTS spTableOWIARunErrorCheck;
+DROP PROCEDURE IF EXISTS spTableOWIARunWarningCheck;
+DROP PROCEDURE IF EXISTS spWIAAddRows;
+DROP PROCEDURE IF EXISTS spWIAAddData;
+DROP PROCEDURE IF EXISTS spTableOWIAAddData;
+DROP PROCEDURE IF EXISTS spWIACalcGroups;
+DROP PROCEDURE IF EXISTS spWIAExecPerformanceOutcomeGroupCalc;
+DROP PROCEDURE IF EXISTS spTableOWIAExecPerformanceOutcomeGroupCalc;
+DROP PROCEDURE IF EXISTS spWIAExecMetricCalc;
+DROP PROCEDURE IF EXISTS spTableOWIAExecMetricCalc;
+DROP PROCEDURE IF EXISTS spWIARVRunErrorCheck;
+DROP PROCEDURE IF EXISTS spWIARVAddData;
+
+DELIMITER //
+
+-- frmImport.addDataToAppDB: points this database's vwWIATmp... views at its temp database
+-- (WIALXSystem.DBNames), so the checks and adds read what spBCPFile loaded.
+CREATE PROCEDURE spRecreateWIATmpTableView(IN AppAbbrv VARCHAR(10), IN UserID VARCHAR(20))
+BEGIN
+    DECLARE vTemp VARCHAR(100);
+    SELECT TempDBName INTO vTemp FROM WIALXSystem.DBNames WHERE DBName = DATABASE() LIMIT 1;
+    SET vTemp = IFNULL(vTemp, 'WIATempData');
+    SET @sql = CONCAT('CREATE OR REPLACE VIEW `', DATABASE(), '`.vwWIATmpParticipant AS SELECT * FROM `', vTemp, '`.WIATmpParticipant');
+    PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+    SET @sql = CONCAT('CREATE OR REPLACE VIEW `', DATABASE(), '`.vwWIATmpRVCounts AS SELECT * FROM `', vTemp, '`.WIATmpRVCounts');
+    PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+END //
+
+-- The checks of a loaded WIA extract (layout 601, or 604 for Table O). 'Error' replaces the
+-- user's import errors of the layout: identifier not 9 digits, unknown funding stream, dates
+-- missing or not dates, exit before participation, flags not 0/1, wages not amounts, the same
+-- individual twice in a stream; pbContinue is 0 when there is any (the import stops).
+-- 'Warning' replaces the warnings: WIB or office missing, youth age outside the stream's
+-- range, wages without an exit; pbContinue is 0 when more than half the rows have one.
+CREATE PROCEDURE spWIACheckRows(IN pnUserID INT, IN pnLayoutID INT, IN pcType VARCHAR(10), OUT pbContinue BOOLEAN)
+BEGIN
+    DECLARE db VARCHAR(64) DEFAULT DATABASE();
+    DELETE FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnLayoutID
+        AND (pcType = 'Error' OR ErrorType = 'Warning');
+    IF pcType = 'Error' THEN
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'IndividualIdentifier',
+            "{c} NOT REGEXP '^[0-9]{9}$'", 'Error', 'Individual identifier (SSN) must be 9 digits');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'FundingStreamAbbrv',
+            CONCAT('TRIM({c}) NOT IN (SELECT FundingStreamAbbrv FROM `', db, '`.FundingStream)'), 'Error', 'Funding stream must be Adult, DW, NEG, OY or YY');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'DateOfBirth,ParticipationDate',
+            'WIALXSystem.fnImportDate({c}) IS NULL', 'Error', 'Date missing or not a date (yyyy-mm-dd or mm/dd/yyyy)');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'ExitDate',
+            "TRIM({c}) <> '' AND WIALXSystem.fnImportDate({c}) IS NULL", 'Error', 'Exit date is not a date (yyyy-mm-dd or mm/dd/yyyy)');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'ExitDate',
+            'WIALXSystem.fnImportDate({c}) < WIALXSystem.fnImportDate(ParticipationDate)', 'Error', 'Exit date before the participation date');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier',
+            'EmployedAtParticipation,HasDiplomaAtParticipation,BasicSkillsDeficient,ReceivedTraining,CredentialAttained,EFLGain,EducationQ1,EducationQ3',
+            "TRIM({c}) NOT IN ('', '0', '1')", 'Error', 'Must be 0 or 1');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'WagesQ1,WagesQ2,WagesQ3',
+            'IFNULL(WIALXSystem.fnImportNumber({c}), -1) < 0', 'Error', 'Wages must be an amount of 0 or more');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'IndividualIdentifier',
+            CONCAT('({c}, FundingStreamAbbrv) IN (SELECT IndividualIdentifier, FundingStreamAbbrv FROM `', db, '`.vwWIATmpParticipant WHERE UserID = ',
+                   pnUserID, ' AND FileRecordLayoutTypeID = ', pnLayoutID, ' GROUP BY 1, 2 HAVING COUNT(*) > 1)'),
+            'Error', 'The individual appears more than once in the funding stream');
+        SET pbContinue = NOT EXISTS (SELECT 1 FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnLayoutID AND ErrorType = 'Error');
+    ELSE
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'WIBName,OfficeName',
+            "TRIM({c}) = ''", 'Warning', 'Missing: the row counts under no WIB/office');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'DateOfBirth',
+            "FundingStreamAbbrv IN ('OY', 'YY') AND TIMESTAMPDIFF(YEAR, WIALXSystem.fnImportDate({c}), WIALXSystem.fnImportDate(ParticipationDate)) NOT BETWEEN IF(FundingStreamAbbrv = 'OY', 19, 14) AND IF(FundingStreamAbbrv = 'OY', 21, 18)",
+            'Warning', 'Age at participation outside the youth funding stream''s range');
+        CALL WIALXSystem.spImportCheck(db, 'vwWIATmpParticipant', pnUserID, pnLayoutID, 'IndividualIdentifier', 'ExitDate',
+            "TRIM({c}) = '' AND WIALXSystem.fnImportNumber(WagesQ1) + WIALXSystem.fnImportNumber(WagesQ2) + WIALXSystem.fnImportNumber(WagesQ3) > 0",
+            'Warning', 'Wages after exit reported without an exit date');
+        SET pbContinue = (SELECT COUNT(DISTINCT ObsNumber) FROM ImportErrors WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnLayoutID AND ErrorType = 'Warning') * 2
+                      <= (SELECT COUNT(*) FROM vwWIATmpParticipant WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnLayoutID);
+    END IF;
+END //
+
+-- frmImport.validateFile (WIA extract).
+CREATE PROCEDURE spWIARunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL spWIACheckRows(pnUserID, 601, 'Error', pbContinue);
+END //
+
+CREATE PROCEDURE spWIARunWarningCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL spWIACheckRows(pnUserID, 601, 'Warning', pbContinue);
+END //
+
+-- frmImport.validateFile (Table O import).
+CREATE PROCEDURE spTableOWIARunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL spWIACheckRows(pnUserID, 604, 'Error', pbContinue);
+END //
+
+CREATE PROCEDURE spTableOWIARunWarningCheck(IN pnUserID INT, IN pnApplicationID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL spWIACheckRows(pnUserID, 604, 'Warning', pbContinue);
+END //
+
+-- Replaces, for each user with rows of the layout not yet added and no import errors, the
+-- user's rows of pcTarget (WIAParticipant or WIATableOParticipant) with the loaded rows.
+CREATE PROCEDURE spWIAAddRows(IN pnLayoutID INT, IN pcTarget VARCHAR(64))
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpWIAAddUsers;
+    CREATE TEMPORARY TABLE tmpWIAAddUsers AS
+        SELECT DISTINCT UserID FROM vwWIATmpParticipant t WHERE FileRecordLayoutTypeID = pnLayoutID AND IsAdded = 0
+          AND NOT EXISTS (SELECT 1 FROM ImportErrors e WHERE e.UserID = t.UserID AND e.FileRecordLayoutTypeID = pnLayoutID AND e.ErrorType = 'Error');
+    SET @sql = CONCAT('DELETE FROM `', pcTarget, '` WHERE UserID IN (SELECT UserID FROM tmpWIAAddUsers)');
+    PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+    SET @sql = CONCAT('INSERT INTO `', pcTarget, '` (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, DateOfBirth, WIBName, ',
+        'OfficeName, CaseManager, UserField1, UserField2, ParticipationDate, ExitDate, EmployedAtParticipation, HasDiplomaAtParticipation, ',
+        'BasicSkillsDeficient, ReceivedTraining, CredentialAttained, EFLGain, WagesQ1, WagesQ2, WagesQ3, EducationQ1, EducationQ3) ',
+        'SELECT t.UserID, t.ObsNumber, TRIM(t.IndividualIdentifier), f.FundingStreamAbbrv, WIALXSystem.fnImportDate(t.DateOfBirth), ',
+        't.WIBName, t.OfficeName, t.CaseManager, t.UserField1, t.UserField2, WIALXSystem.fnImportDate(t.ParticipationDate), ',
+        'WIALXSystem.fnImportDate(t.ExitDate), TRIM(t.EmployedAtParticipation) = ''1'', TRIM(t.HasDiplomaAtParticipation) = ''1'', ',
+        'TRIM(t.BasicSkillsDeficient) = ''1'', TRIM(t.ReceivedTraining) = ''1'', TRIM(t.CredentialAttained) = ''1'', TRIM(t.EFLGain) = ''1'', ',
+        'WIALXSystem.fnImportNumber(t.WagesQ1), WIALXSystem.fnImportNumber(t.WagesQ2), WIALXSystem.fnImportNumber(t.WagesQ3), ',
+        'TRIM(t.EducationQ1) = ''1'', TRIM(t.EducationQ3) = ''1'' FROM vwWIATmpParticipant t ',
+        'JOIN FundingStream f ON f.FundingStreamAbbrv = TRIM(t.FundingStreamAbbrv) ',
+        'WHERE t.FileRecordLayoutTypeID = ', pnLayoutID, ' AND t.IsAdded = 0 AND t.UserID IN (SELECT UserID FROM tmpWIAAddUsers) ORDER BY t.UserID, t.ObsNumber');
+    PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
+    UPDATE vwWIATmpParticipant SET IsAdded = 1
+    WHERE FileRecordLayoutTypeID = pnLayoutID AND UserID IN (SELECT UserID FROM tmpWIAAddUsers);
+    DROP TEMPORARY TABLE tmpWIAAddUsers;
+END //
+
+-- frmImport.addDataToAppDB: the checked WIA extract becomes the user's WIAParticipant rows.
+CREATE PROCEDURE spWIAAddData()
+BEGIN
+    CALL spWIAAddRows(601, 'WIAParticipant');
+END //
+
+CREATE PROCEDURE spTableOWIAAddData()
+BEGIN
+    CALL spWIAAddRows(604, 'WIATableOParticipant');
+END //
+
+-- Recomputes every user's performance outcome groups (WIAPerfGroupDef describes them) from
+-- the participants and the user's saved reporting options (cohort date ranges and filters).
+CREATE PROCEDURE spWIACalcGroups(IN pbTableO BOOLEAN)
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpWIAP, tmpWIAG;
+    CREATE TEMPORARY TABLE tmpWIAG (UserID INT, ParticipantID INT, GroupID VARCHAR(20));
+    CREATE TEMPORARY TABLE tmpWIAP AS
+        SELECT p.*,
+               IFNULL(p.ExitDate BETWEEN IFNULL(o.EmployStDt, '1000-01-01') AND IFNULL(o.EmployEndDt, '9999-12-31'), 0) AS InEmploy,
+               IFNULL(p.ExitDate BETWEEN IFNULL(o.EarningStDt, '1000-01-01') AND IFNULL(o.EarningEndDt, '9999-12-31'), 0) AS InEarning,
+               IFNULL(p.ExitDate BETWEEN IFNULL(o.YouthStDt, '1000-01-01') AND IFNULL(o.YouthEndDt, '9999-12-31'), 0) AS InYouthExit,
+               p.ParticipationDate BETWEEN IFNULL(o.YouthStDt, '1000-01-01') AND IFNULL(o.YouthEndDt, '9999-12-31') AS InYouthPart
+        FROM (SELECT * FROM WIAParticipant WHERE NOT pbTableO UNION ALL SELECT * FROM WIATableOParticipant WHERE pbTableO) p
+        LEFT JOIN WIAReportingOptions o ON o.UserID = p.UserID
+        WHERE (IFNULL(o.WIBName, '') = '' OR p.WIBName = o.WIBName)
+          AND (IFNULL(o.OfficeName, '') = '' OR p.OfficeName = o.OfficeName)
+          AND (IFNULL(o.CaseManager, '') = '' OR p.CaseManager = o.CaseManager)
+          AND (IFNULL(o.UserField1, '') = '' OR p.UserField1 = o.UserField1)
+          AND (IFNULL(o.UserField2, '') = '' OR p.UserField2 = o.UserField2);
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-EER-', IF(WagesQ1 > 0, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('Adult', 'DW', 'NEG', 'OY') AND InEmploy AND EmployedAtParticipation = 0;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-ERR-', IF(WagesQ2 > 0 AND WagesQ3 > 0, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('Adult', 'DW', 'NEG', 'OY') AND InEarning AND WagesQ1 > 0;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-AE-1') FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('Adult', 'DW', 'NEG') AND InEarning AND WagesQ1 > 0 AND WagesQ2 > 0 AND WagesQ3 > 0;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', IF(CredentialAttained = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('Adult', 'DW', 'NEG', 'OY') AND InEmploy AND (ReceivedTraining = 1 OR FundingStreamAbbrv = 'OY');
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('YY-DR-', IF(CredentialAttained = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv = 'YY' AND InYouthExit AND HasDiplomaAtParticipation = 0;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('YY-RR-', IF(WagesQ3 > 0 OR EducationQ3 = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv = 'YY' AND InEarning;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('Youth-PA-', IF(WagesQ1 > 0 OR EducationQ1 = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('OY', 'YY') AND InEmploy AND EmployedAtParticipation = 0;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('Youth-AT-', IF(CredentialAttained = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('OY', 'YY') AND InEmploy;
+    INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('Youth-LN-', IF(EFLGain = 1, 1, 2)) FROM tmpWIAP
+        WHERE FundingStreamAbbrv IN ('OY', 'YY') AND BasicSkillsDeficient = 1 AND InYouthPart;
+    IF pbTableO THEN
+        DELETE FROM WIATableOPerfGroup;
+        INSERT INTO WIATableOPerfGroup (UserID, ParticipantID, GroupID) SELECT * FROM tmpWIAG;
+    ELSE
+        DELETE FROM WIAPerfGroup;
+        INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT * FROM tmpWIAG;
+    END IF;
+    DROP TEMPORARY TABLE tmpWIAP, tmpWIAG;
+END //
+
+-- frmImport.execPerformanceCalcs, frmSetParams' Re-Calculate.
+CREATE PROCEDURE spWIAExecPerformanceOutcomeGroupCalc()
+BEGIN
+    CALL spWIACalcGroups(FALSE);
+END //
+
+CREATE PROCEDURE spTableOWIAExecPerformanceOutcomeGroupCalc()
+BEGIN
+    CALL spWIACalcGroups(TRUE);
+END //
+
+-- frmImport.execMetricCalcs: every user's metrics from the performance outcome groups.
+CREATE PROCEDURE spWIAExecMetricCalc()
+BEGIN
+    DELETE FROM WIAMetric;
+    INSERT INTO WIAMetric (UserID, FundingStreamAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result)
+    SELECT g.UserID, d.FundingStreamAbbrv, d.MeasureAbbrv, d.MeasureName,
+           SUM(IF(d.InNumerator = 1, IF(d.MeasureAbbrv = 'AE', p.WagesQ2 + p.WagesQ3, 1), 0)), COUNT(*),
+           ROUND(IF(d.MeasureAbbrv = 'AE', 1, 100) * SUM(IF(d.InNumerator = 1, IF(d.MeasureAbbrv = 'AE', p.WagesQ2 + p.WagesQ3, 1), 0)) / COUNT(*), 2)
+    FROM WIAPerfGroup g
+    JOIN WIAPerfGroupDef d ON d.GroupID = g.GroupID
+    JOIN WIAParticipant p ON p.ParticipantID = g.ParticipantID
+    GROUP BY g.UserID, d.FundingStreamAbbrv, d.MeasureAbbrv, d.MeasureName;
+END //
+
+-- Table O: per user and local area (WIBName) of the Table O import, the participants served
+-- (O1-O4) and exiters (O5-O8) of each stream and the actual performance levels (even O's);
+-- the negotiated levels typed on frmNegVal stay.
+CREATE PROCEDURE spTableOWIAExecMetricCalc()
+BEGIN
+    DROP TEMPORARY TABLE IF EXISTS tmpTOM;
+    CREATE TEMPORARY TABLE tmpTOM AS
+        SELECT g.UserID, IFNULL(NULLIF(p.WIBName, ''), '(No WIB)') AS LocalAreaName, d.FundingStreamAbbrv AS FS, d.MeasureAbbrv AS M,
+               CAST(ROUND(IF(d.MeasureAbbrv = 'AE', 1, 100) * SUM(IF(d.InNumerator = 1, IF(d.MeasureAbbrv = 'AE', p.WagesQ2 + p.WagesQ3, 1), 0)) / COUNT(*), 2) AS CHAR) AS R
+        FROM WIATableOPerfGroup g
+        JOIN WIAPerfGroupDef d ON d.GroupID = g.GroupID
+        JOIN WIATableOParticipant p ON p.ParticipantID = g.ParticipantID
+        GROUP BY 1, 2, 3, 4;
+    INSERT INTO TableO (UserID, LocalAreaName, O1, O2, O3, O4, O5, O6, O7, O8, O14, O16, O18, O20, O22, O24, O26,
+                        O28, O30, O34, O36, O38, O40, O44, O46, O48)
+    SELECT a.UserID, a.LocalAreaName, a.O1, a.O2, a.O3, a.O4, a.O5, a.O6, a.O7, a.O8,
+           MAX(IF(m.FS = 'Adult' AND m.M = 'EER', m.R, NULL)), MAX(IF(m.FS = 'DW' AND m.M = 'EER', m.R, NULL)),
+           MAX(IF(m.FS = 'OY' AND m.M = 'EER', m.R, NULL)), MAX(IF(m.FS = 'Adult' AND m.M = 'ERR', m.R, NULL)),
+           MAX(IF(m.FS = 'DW' AND m.M = 'ERR', m.R, NULL)), MAX(IF(m.FS = 'OY' AND m.M = 'ERR', m.R, NULL)),
+           MAX(IF(m.FS = 'YY' AND m.M = 'RR', m.R, NULL)), MAX(IF(m.FS = 'Adult' AND m.M = 'AE', m.R, NULL)),
+           MAX(IF(m.FS = 'DW' AND m.M = 'AE', m.R, NULL)), MAX(IF(m.FS = 'Adult' AND m.M = 'CR', m.R, NULL)),
+           MAX(IF(m.FS = 'DW' AND m.M = 'CR', m.R, NULL)), MAX(IF(m.FS = 'OY' AND m.M = 'CR', m.R, NULL)),
+           MAX(IF(m.FS = 'YY' AND m.M = 'DR', m.R, NULL)), MAX(IF(m.M = 'PA', m.R, NULL)),
+           MAX(IF(m.M = 'AT', m.R, NULL)), MAX(IF(m.M = 'LN', m.R, NULL))
+    FROM (SELECT UserID, IFNULL(NULLIF(WIBName, ''), '(No WIB)') AS LocalAreaName,
+                 SUM(FundingStreamAbbrv = 'Adult') AS O1, SUM(FundingStreamAbbrv = 'DW') AS O2,
+                 SUM(FundingStreamAbbrv = 'OY') AS O3, SUM(FundingStreamAbbrv = 'YY') AS O4,
+                 SUM(FundingStreamAbbrv = 'Adult' AND ExitDate IS NOT NULL) AS O5, SUM(FundingStreamAbbrv = 'DW' AND ExitDate IS NOT NULL) AS O6,
+                 SUM(FundingStreamAbbrv = 'OY' AND ExitDate IS NOT NULL) AS O7, SUM(FundingStreamAbbrv = 'YY' AND ExitDate IS NOT NULL) AS O8
+          FROM WIATableOParticipant GROUP BY 1, 2) a
+    LEFT JOIN tmpTOM m ON m.UserID = a.UserID AND m.LocalAreaName = a.LocalAreaName
+    GROUP BY a.UserID, a.LocalAreaName
+    ON DUPLICATE KEY UPDATE O1 = VALUES(O1), O2 = VALUES(O2), O3 = VALUES(O3), O4 = VALUES(O4), O5 = VALUES(O5),
+        O6 = VALUES(O6), O7 = VALUES(O7), O8 = VALUES(O8), O14 = VALUES(O14), O16 = VALUES(O16), O18 = VALUES(O18),
+        O20 = VALUES(O20), O22 = VALUES(O22), O24 = VALUES(O24), O26 = VALUES(O26), O28 = VALUES(O28), O30 = VALUES(O30),
+        O34 = VALUES(O34), O36 = VALUES(O36), O38 = VALUES(O38), O40 = VALUES(O40), O44 = VALUES(O44), O46 = VALUES(O46),
+        O48 = VALUES(O48);
+    UPDATE TableO SET ETAAssignedNumber = LPAD(LocalAreaID, 5, '0') WHERE ETAAssignedNumber IS NULL;
+    DROP TEMPORARY TABLE tmpTOM;
+END //
+
+-- frmImport.validateRV / addRVData: a WIA counts file (layout 602 or 603).
+CREATE PROCEDURE spWIARVRunErrorCheck(IN pnUserID INT, IN pnApplicationID INT, IN pnFileRecordLayoutTypeID INT, OUT pbContinue BOOLEAN)
+BEGIN
+    CALL WIALXSystem.spRVCheck(DATABASE(), 'vwWIATmpRVCounts', pnUserID, pnFileRecordLayoutTypeID, pbContinue);
+END //
+
+CREATE PROCEDURE spWIARVAddData(IN pnUserID INT, IN pnFileRecordLayoutTypeID INT)
+BEGIN
+    DELETE FROM WIARVCounts WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+    INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue)
+    SELECT UserID, FileRecordLayoutTypeID, TRIM(ItemCode), WIALXSystem.fnImportNumber(ReportedValue)
+    FROM vwWIATmpRVCounts WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+    UPDATE vwWIATmpRVCounts SET IsAdded = 1 WHERE UserID = pnUserID AND FileRecordLayoutTypeID = pnFileRecordLayoutTypeID;
+END //
+
+DELIMITER ;
