@@ -72,9 +72,9 @@ DELIMITER //
 CREATE PROCEDURE spGetFileRecordLayoutTypes(IN cApplAbbrv VARCHAR(10), IN bln9002E BOOLEAN, IN isTableO BOOLEAN)
 BEGIN
     SELECT CodeID, CodeName FROM (
-        SELECT CodeID, CodeName, 0 AS Ord FROM FileRecordLayoutTypes
-        WHERE ApplicationAbbrv = cApplAbbrv AND IsCounts = 0
-          AND Is9002E = IFNULL(bln9002E, 0) AND IsTableO = IFNULL(isTableO, 0)
+        SELECT f.CodeID, f.CodeName, 0 AS Ord FROM FileRecordLayoutTypes f
+        WHERE f.ApplicationAbbrv = cApplAbbrv AND f.IsCounts = 0
+          AND f.Is9002E = IFNULL(bln9002E, 0) AND f.IsTableO = IFNULL(isTableO, 0)
         UNION ALL
         SELECT MIN(CodeID), 'Counts Files', 1 FROM FileRecordLayoutTypes
         WHERE ApplicationAbbrv = cApplAbbrv AND IsCounts = 1 AND IFNULL(isTableO, 0) = 0
@@ -134,7 +134,8 @@ proc: BEGIN
     SELECT TableName, FormatFileName INTO vTable, vFormatFile FROM WIALXSystem.FileRecordLayoutTypes
     WHERE CodeID = pnLayoutID AND ApplicationAbbrv = pcApplAbbrv;
     IF vTable IS NULL THEN
-        SET pcErrorMessage = CONCAT('Unknown file record layout type ', IFNULL(pnLayoutID, 'NULL'), ' for ', IFNULL(pcApplAbbrv, 'NULL'));
+        SET pcErrorMessage = CONCAT('Unknown file record layout type ', IFNULL(pnLayoutID, 'NULL'), ' for ', IFNULL(pcApplAbbrv, 'NULL'),
+                                    ': a counts file''s name must contain one of the standard file names');
         LEAVE proc;
     END IF;
 

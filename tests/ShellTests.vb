@@ -44,9 +44,10 @@ Public Class ShellTests
     <Fact>
     Public Sub TreeNodeOpensItsFormAndMenusThenRefreshMenuKeepsTheRoot()
         Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
-        Using New Dialogs()
+        Using d As New Dialogs()
             main.tvMain.SelectedNode = main.tvMain.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Import")
             Application.DoEvents()
+            Assert.Empty(d.Seen)
         End Using
         Assert.IsType(Of frmImport)(main.ActiveMdiChild)
         Assert.Equal("&File,&Database,&Help,&Import", MenuTexts(main))
