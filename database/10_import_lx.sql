@@ -137,21 +137,8 @@ CREATE TABLE IF NOT EXISTS LXRVCounts (
     PRIMARY KEY (UserID, FileRecordLayoutTypeID, ItemCode)
 );
 
--- The saved LX reporting options the calculations read (written by issue 7's
--- spUpdateLXReportingOptions). NULL dates/empty filters: no restriction.
-CREATE TABLE IF NOT EXISTS LXReportingOptions (
-    UserID        INT PRIMARY KEY,
-    LXGroupID     INT NULL,
-    ProgramYearID INT NULL,
-    QuarterID     INT NULL,
-    StateID       INT NULL,
-    ABEStDt DATE NULL, ABEEndDt DATE NULL,       -- participants (and 9002E employer services)
-    ABStDt DATE NULL, ABEndDt DATE NULL,         -- exiters
-    CDEERStDt DATE NULL, CDEEREndDt DATE NULL,   -- entered employment
-    CDRetStDt DATE NULL, CDRetEndDt DATE NULL,   -- retention, average earnings
-    CaseManager VARCHAR(100) NULL, WIBName VARCHAR(100) NULL, OfficeName VARCHAR(100) NULL,
-    UserField1 VARCHAR(100) NULL, UserField2 VARCHAR(100) NULL
-);
+-- The calculations read each user's saved reporting options from issue 7's ReportingOptions
+-- (filters) and ReportingOptionRanges (cohort date ranges), loaded by 14_options.sql.
 
 DROP TABLE IF EXISTS LXPerfGroupDef;
 CREATE TABLE LXPerfGroupDef (
@@ -327,15 +314,19 @@ BEGIN
 END //
 
 -- frmImport.execPerformanceCalcs, frmLXRepOptions' Re-Calculate: every user's performance
--- outcome groups (LXPerfGroupDef) from the participants and the saved reporting options.
+-- outcome groups (LXPerfGroupDef) from the participants and the saved reporting options (the
+-- filters; exit dates in ENTEREMPLOY for EER, in RETEARNINGS for ERR and AE).
 CREATE PROCEDURE spLXExecPerformanceOutcomeGroupCalc()
 BEGIN
     DROP TEMPORARY TABLE IF EXISTS tmpLXP;
     CREATE TEMPORARY TABLE tmpLXP AS
         SELECT p.*,
-               IFNULL(p.ExitDate BETWEEN IFNULL(o.CDEERStDt, '1000-01-01') AND IFNULL(o.CDEEREndDt, '9999-12-31'), 0) AS InEER,
-               IFNULL(p.ExitDate BETWEEN IFNULL(o.CDRetStDt, '1000-01-01') AND IFNULL(o.CDRetEndDt, '9999-12-31'), 0) AS InRet
-        FROM LXParticipant p LEFT JOIN LXReportingOptions o ON o.UserID = p.UserID
+               IFNULL(p.ExitDate BETWEEN IFNULL(re.ProgramStartDate, '1000-01-01') AND IFNULL(re.ProgramEndDate, '9999-12-31'), 0) AS InEER,
+               IFNULL(p.ExitDate BETWEEN IFNULL(rr.ProgramStartDate, '1000-01-01') AND IFNULL(rr.ProgramEndDate, '9999-12-31'), 0) AS InRet
+        FROM LXParticipant p
+        LEFT JOIN ReportingOptions o ON o.UserID = p.UserID
+        LEFT JOIN ReportingOptionRanges re ON re.UserID = p.UserID AND re.CohortAbbrv = 'ENTEREMPLOY'
+        LEFT JOIN ReportingOptionRanges rr ON rr.UserID = p.UserID AND rr.CohortAbbrv = 'RETEARNINGS'
         WHERE (IFNULL(o.WIBName, '') = '' OR p.WIBName = o.WIBName)
           AND (IFNULL(o.OfficeName, '') = '' OR p.OfficeName = o.OfficeName)
           AND (IFNULL(o.CaseManager, '') = '' OR p.CaseManager = o.CaseManager)
@@ -367,8 +358,8 @@ BEGIN
 END //
 
 -- frmImport.execMetricCalcs (file type "9002 E"): employers served, the share given
--- staff-assisted services and the share of job openings filled, over the service dates and
--- filters of the saved options.
+-- staff-assisted services and the share of job openings filled, over the service dates in
+-- the saved PARTIC range and the saved filters.
 CREATE PROCEDURE spLX9002EExecMetricCalc()
 BEGIN
     DELETE FROM LXMetric WHERE CategoryAbbrv = 'Employer';
@@ -378,8 +369,10 @@ BEGIN
            IF(m.Abbrv = 'EMPSRV', Served, ROUND(100 * IF(m.Abbrv = 'EMPSTAFF', Staff, Filled) / NULLIF(IF(m.Abbrv = 'FILL', Openings, Served), 0), 2))
     FROM (SELECT e.UserID, COUNT(DISTINCT e.EmployerID) AS Served, COUNT(DISTINCT IF(e.StaffAssistedService = 1, e.EmployerID, NULL)) AS Staff,
                  SUM(e.JobOpenings) AS Openings, SUM(e.OpeningsFilled) AS Filled
-          FROM LX9002EEmployer e LEFT JOIN LXReportingOptions o ON o.UserID = e.UserID
-          WHERE e.ServiceDate BETWEEN IFNULL(o.ABEStDt, '1000-01-01') AND IFNULL(o.ABEEndDt, '9999-12-31')
+          FROM LX9002EEmployer e
+          LEFT JOIN ReportingOptions o ON o.UserID = e.UserID
+          LEFT JOIN ReportingOptionRanges rp ON rp.UserID = e.UserID AND rp.CohortAbbrv = 'PARTIC'
+          WHERE e.ServiceDate BETWEEN IFNULL(rp.ProgramStartDate, '1000-01-01') AND IFNULL(rp.ProgramEndDate, '9999-12-31')
             AND (IFNULL(o.WIBName, '') = '' OR e.WIBName = o.WIBName)
             AND (IFNULL(o.OfficeName, '') = '' OR e.OfficeName = o.OfficeName)
             AND (IFNULL(o.CaseManager, '') = '' OR e.CaseManager = o.CaseManager)

@@ -115,21 +115,8 @@ CREATE TABLE IF NOT EXISTS WIARVCounts (
     PRIMARY KEY (UserID, FileRecordLayoutTypeID, ItemCode)
 );
 
--- The saved reporting options the calculations read (one row per user; written by issue 7's
--- spUpdateReportingOptions, which may add columns). NULL dates/empty filters: no restriction.
-CREATE TABLE IF NOT EXISTS WIAReportingOptions (
-    UserID        INT PRIMARY KEY,
-    RangeTypeID   INT NULL,
-    ProgramYearID INT NULL,
-    QuarterID     INT NULL,
-    StateID       INT NULL,
-    PartStDt DATE NULL, PartEndDt DATE NULL,         -- participants served
-    YouthStDt DATE NULL, YouthEndDt DATE NULL,       -- youth literacy/numeracy, diploma rate
-    EmployStDt DATE NULL, EmployEndDt DATE NULL,     -- entered employment, credential, placement
-    EarningStDt DATE NULL, EarningEndDt DATE NULL,   -- retention, average earnings
-    CaseManager VARCHAR(100) NULL, WIBName VARCHAR(100) NULL, OfficeName VARCHAR(100) NULL,
-    UserField1 VARCHAR(100) NULL, UserField2 VARCHAR(100) NULL
-);
+-- The calculations read each user's saved reporting options from issue 7's ReportingOptions
+-- (filters) and ReportingOptionRanges (cohort date ranges), loaded by 14_options.sql.
 
 -- The performance outcome groups: GroupID is '<stream>-<measure>-<n>'; group 1 of a measure
 -- is its numerator (success), group 2 the rest of its denominator. AE has only group 1.
@@ -357,19 +344,26 @@ BEGIN
 END //
 
 -- Recomputes every user's performance outcome groups (WIAPerfGroupDef describes them) from
--- the participants and the user's saved reporting options (cohort date ranges and filters).
+-- the participants and the user's saved reporting options: the filters, and the cohorts
+-- ENTEREMPLOY (EER, CR, PA, AT: exit date), RETEARNINGS (ERR, AE, RR: exit date), YOUTHEXIT
+-- (DR: exit date) and PARTIC (LN: participating during the range). No options: no limits.
 CREATE PROCEDURE spWIACalcGroups(IN pbTableO BOOLEAN)
 BEGIN
     DROP TEMPORARY TABLE IF EXISTS tmpWIAP, tmpWIAG;
     CREATE TEMPORARY TABLE tmpWIAG (UserID INT, ParticipantID INT, GroupID VARCHAR(20));
     CREATE TEMPORARY TABLE tmpWIAP AS
         SELECT p.*,
-               IFNULL(p.ExitDate BETWEEN IFNULL(o.EmployStDt, '1000-01-01') AND IFNULL(o.EmployEndDt, '9999-12-31'), 0) AS InEmploy,
-               IFNULL(p.ExitDate BETWEEN IFNULL(o.EarningStDt, '1000-01-01') AND IFNULL(o.EarningEndDt, '9999-12-31'), 0) AS InEarning,
-               IFNULL(p.ExitDate BETWEEN IFNULL(o.YouthStDt, '1000-01-01') AND IFNULL(o.YouthEndDt, '9999-12-31'), 0) AS InYouthExit,
-               p.ParticipationDate BETWEEN IFNULL(o.YouthStDt, '1000-01-01') AND IFNULL(o.YouthEndDt, '9999-12-31') AS InYouthPart
+               IFNULL(p.ExitDate BETWEEN IFNULL(re.ProgramStartDate, '1000-01-01') AND IFNULL(re.ProgramEndDate, '9999-12-31'), 0) AS InEmploy,
+               IFNULL(p.ExitDate BETWEEN IFNULL(rr.ProgramStartDate, '1000-01-01') AND IFNULL(rr.ProgramEndDate, '9999-12-31'), 0) AS InEarning,
+               IFNULL(p.ExitDate BETWEEN IFNULL(ry.ProgramStartDate, '1000-01-01') AND IFNULL(ry.ProgramEndDate, '9999-12-31'), 0) AS InYouthExit,
+               p.ParticipationDate <= IFNULL(rp.ProgramEndDate, '9999-12-31')
+                   AND IFNULL(p.ExitDate, '9999-12-31') >= IFNULL(rp.ProgramStartDate, '1000-01-01') AS InPartic
         FROM (SELECT * FROM WIAParticipant WHERE NOT pbTableO UNION ALL SELECT * FROM WIATableOParticipant WHERE pbTableO) p
-        LEFT JOIN WIAReportingOptions o ON o.UserID = p.UserID
+        LEFT JOIN ReportingOptions o ON o.UserID = p.UserID
+        LEFT JOIN ReportingOptionRanges re ON re.UserID = p.UserID AND re.CohortAbbrv = 'ENTEREMPLOY'
+        LEFT JOIN ReportingOptionRanges rr ON rr.UserID = p.UserID AND rr.CohortAbbrv = 'RETEARNINGS'
+        LEFT JOIN ReportingOptionRanges ry ON ry.UserID = p.UserID AND ry.CohortAbbrv = 'YOUTHEXIT'
+        LEFT JOIN ReportingOptionRanges rp ON rp.UserID = p.UserID AND rp.CohortAbbrv = 'PARTIC'
         WHERE (IFNULL(o.WIBName, '') = '' OR p.WIBName = o.WIBName)
           AND (IFNULL(o.OfficeName, '') = '' OR p.OfficeName = o.OfficeName)
           AND (IFNULL(o.CaseManager, '') = '' OR p.CaseManager = o.CaseManager)
@@ -392,7 +386,7 @@ BEGIN
     INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('Youth-AT-', IF(CredentialAttained = 1, 1, 2)) FROM tmpWIAP
         WHERE FundingStreamAbbrv IN ('OY', 'YY') AND InEmploy;
     INSERT INTO tmpWIAG SELECT UserID, ParticipantID, CONCAT('Youth-LN-', IF(EFLGain = 1, 1, 2)) FROM tmpWIAP
-        WHERE FundingStreamAbbrv IN ('OY', 'YY') AND BasicSkillsDeficient = 1 AND InYouthPart;
+        WHERE FundingStreamAbbrv IN ('OY', 'YY') AND BasicSkillsDeficient = 1 AND InPartic;
     IF pbTableO THEN
         DELETE FROM WIATableOPerfGroup;
         INSERT INTO WIATableOPerfGroup (UserID, ParticipantID, GroupID) SELECT * FROM tmpWIAG;

@@ -58,10 +58,15 @@ Public Class ImportTests
         Return CInt(DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, sql))
     End Function
 
+    ''' <summary>The calculations read the user's saved reporting options (issue 7); none saved means no cohort limits or filters.</summary>
+    Private Shared Sub ClearOptions(ByVal instance As String, ByVal userID As Integer)
+        Scalar(instance, "DELETE FROM ReportingOptions WHERE UserID = " & userID)
+        Scalar(instance, "DELETE FROM ReportingOptionRanges WHERE UserID = " & userID)
+    End Sub
+
     <Fact>
     Public Sub WiaExtractIsLoadedCheckedAddedAndCalculated()
-        ' The calculations read the saved reporting options; none saved means no cohort limits.
-        Scalar("WIADB Instance", "DELETE FROM WIAReportingOptions WHERE UserID = 1")
+        ClearOptions("WIADB Instance", 1)
         Dim frm As frmImport = OpenImport("wiauser", "wia2026")
         Assert.Equal("WIA Extract File", frm.rbImportExtract.Text)
         Dim seen As List(Of String) = Load(frm, False, Path.Combine(Samples, "wia_extract.csv"))
@@ -75,7 +80,7 @@ Public Class ImportTests
 
     <Fact>
     Public Sub WiaTableOImportFillsTableOPerLocalArea()
-        Scalar("WIADB Instance", "DELETE FROM WIAReportingOptions WHERE UserID = 1")
+        ClearOptions("WIADB Instance", 1)
         Dim frm As frmImport = OpenImport("wiauser", "wia2026", "Table O Import")
         Assert.False(frm.rbImportCounts.Visible)
         Load(frm, False, Path.Combine(Samples, "wia_tableo_extract.csv"))
@@ -87,7 +92,7 @@ Public Class ImportTests
 
     <Fact>
     Public Sub LxExtractIsLoadedCheckedAddedAndCalculated()
-        Scalar("LXDB Instance", "DELETE FROM LXReportingOptions WHERE UserID = 2")
+        ClearOptions("LXDB Instance", 2)
         Dim frm As frmImport = OpenImport("lxuser", "lx2026", fileType:="9002 A-D")
         Assert.Equal("LX Extract File", frm.rbImportExtract.Text)
         Load(frm, False, Path.Combine(Samples, "lx_extract.csv"))
@@ -99,7 +104,7 @@ Public Class ImportTests
 
     <Fact>
     Public Sub Lx9002EImportAndItsSourceTable()
-        Scalar("LXDB Instance", "DELETE FROM LXReportingOptions WHERE UserID = 2")
+        ClearOptions("LXDB Instance", 2)
         Dim frm As frmImport = OpenImport("lxuser", "lx2026", fileType:="9002 E")
         Assert.Equal("LX 9002E Extract File", frm.rbImportExtract.Text)
         Load(frm, False, Path.Combine(Samples, "LX_9002E_extract.csv"))
