@@ -182,10 +182,10 @@ proc: BEGIN
         SET nPos = nNext + 1, nLineNo = nLineNo + 1;
         IF TRIM(vLine) = '' THEN ITERATE rowloop; END IF;
         IF nObs = 0 AND TRIM(BOTH '"' FROM TRIM(SUBSTRING_INDEX(vLine, vDelim, 1))) = vFirstCol THEN ITERATE rowloop; END IF;
-        IF (CHAR_LENGTH(vLine) - CHAR_LENGTH(REPLACE(vLine, vDelim, ''))) / CHAR_LENGTH(vDelim) + 1 <> nFields THEN
+        IF (CHAR_LENGTH(vLine) - CHAR_LENGTH(REPLACE(vLine, vDelim, ''))) DIV CHAR_LENGTH(vDelim) + 1 <> nFields THEN
             SET @sql = CONCAT('DELETE FROM `', pcDB, '`.`', vTable, '` WHERE UserID = ', pnUserID, ' AND FileRecordLayoutTypeID = ', pnLayoutID);
             PREPARE st FROM @sql; EXECUTE st; DEALLOCATE PREPARE st;
-            SET pcErrorMessage = CONCAT('Line ', nLineNo, ' has ', (CHAR_LENGTH(vLine) - CHAR_LENGTH(REPLACE(vLine, vDelim, ''))) / CHAR_LENGTH(vDelim) + 1,
+            SET pcErrorMessage = CONCAT('Line ', nLineNo, ' has ', (CHAR_LENGTH(vLine) - CHAR_LENGTH(REPLACE(vLine, vDelim, ''))) DIV CHAR_LENGTH(vDelim) + 1,
                                         ' fields; the format file ', vFormatFile, ' describes ', nFields, '. Nothing was loaded.');
             LEAVE proc;
         END IF;
