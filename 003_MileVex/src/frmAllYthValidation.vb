@@ -232,10 +232,10 @@ Public Class frmAllYthValidation
         ' These are the designer Name values of the tab pages, not their captions, so renaming a
         ' page stops the refresh. Selecting the participant tab runs no query, so it keeps the
         ' group last chosen.
-        If tbAllYthVal.SelectedTab.Name = "YthLit" Then
+        If tbAllYthVal.SelectedTab.Name = "YthLit" AndAlso dgYthLit.CurrentRowIndex >= 0 Then
             Dim perfGroup As String = CStr(dgYthLit.Item(dgYthLit.CurrentRowIndex, 0))
             getGroupParticipantsData(perfGroup)
-        ElseIf tbAllYthVal.SelectedTab.Name = "tpPlcmnt" Then
+        ElseIf tbAllYthVal.SelectedTab.Name = "tpPlcmnt" AndAlso dgPlcmnt.CurrentRowIndex >= 0 Then
             Dim perfGroup As String = CStr(dgPlcmnt.Item(dgPlcmnt.CurrentRowIndex, 0))
             getGroupParticipantsData(perfGroup)
         End If

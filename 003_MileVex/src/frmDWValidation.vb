@@ -294,11 +294,11 @@ Public Class frmDWValidation
 
     Private Sub tbDWData_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDWData.SelectedIndexChanged
         ' These strings must match the designer Name properties; renaming a tab page silently
-        ' stops the refresh. Selecting the participant tab runs no query.
-        If tbDWData.SelectedTab.Name = "tpDwSubsetGroup" Then
+        ' stops the refresh. Selecting the participant tab, or a tab whose grid is empty, runs no query.
+        If tbDWData.SelectedTab.Name = "tpDwSubsetGroup" AndAlso dgDwSubsetData.CurrentRowIndex >= 0 Then
             Dim PerfGrID As String = CType(dgDwSubsetData.Item(dgDwSubsetData.CurrentRowIndex, 0), String)
             getGroupParticipantsData(PerfGrID, "Group B")
-        ElseIf tbDWData.SelectedTab.Name = "tbDwPerfGroup" Then
+        ElseIf tbDWData.SelectedTab.Name = "tbDwPerfGroup" AndAlso dgDWPerfGroup.CurrentRowIndex >= 0 Then
 
             Dim PerfGrID As String = CType(dgDWPerfGroup.Item(dgDWPerfGroup.CurrentRowIndex, 0), String)
             getGroupParticipantsData(PerfGrID, "Group A")

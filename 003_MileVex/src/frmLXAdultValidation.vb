@@ -125,13 +125,16 @@ Public Class frmLXAdultValidation
             'bind the results to the datagrid
             dgLXAdultVal.SetDataBinding(objDataSet, objDataSet.Tables(0).TableName)
             dgLXAdultVal.Show()
-            dgLXAdultVal.Select(0)
+            ' With no groups (nothing imported) the grid stays empty and no row is selected.
+            If objDataSet.Tables(0).Rows.Count > 0 Then
+                dgLXAdultVal.Select(0)
 
-            'get the group participant data.
-            Dim sPerfGroup As String
-            ' Column 0 of the current row is taken as the group ID and passed as @GroupID.
-            sPerfGroup = CStr(dgLXAdultVal.Item(dgLXAdultVal.CurrentRowIndex, 0))
-            getGroupParticipantsData(sPerfGroup)
+                'get the group participant data.
+                Dim sPerfGroup As String
+                ' Column 0 of the current row is taken as the group ID and passed as @GroupID.
+                sPerfGroup = CStr(dgLXAdultVal.Item(dgLXAdultVal.CurrentRowIndex, 0))
+                getGroupParticipantsData(sPerfGroup)
+            End If
 
             'close database connection
             If Not objDBCommandWrapper.Command.Connection Is Nothing Then

@@ -200,13 +200,13 @@ Public Class frmOlderYthValidation
     End Sub
 
     Private Sub tbYthData_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbYthData.SelectedIndexChanged
-        If Me.tbYthData.SelectedTab.Name = "tpOldrYthEmp" Then
+        If Me.tbYthData.SelectedTab.Name = "tpOldrYthEmp" AndAlso Me.dgOldrEER.CurrentRowIndex >= 0 Then
             ' The tab names compared here must match the Name values set in the designer; the
             ' participant tab matches neither branch, so opening it keeps the grid from the last
             ' selected group.
             Dim perfGroup As String = Me.dgOldrEER(Me.dgOldrEER.CurrentRowIndex, 0)
             getGroupParticipantsData(perfGroup)
-        ElseIf Me.tbYthData.SelectedTab.Name = "tpOldrYthCredRate" Then
+        ElseIf Me.tbYthData.SelectedTab.Name = "tpOldrYthCredRate" AndAlso Me.dgOldrCred.CurrentRowIndex >= 0 Then
             Dim perfGroup As String = Me.dgOldrCred(Me.dgOldrCred.CurrentRowIndex, 0)
             getGroupParticipantsData(perfGroup)
         End If
