@@ -342,9 +342,8 @@ Public Class clsXMLToDT
            Dim myFs As New System.IO.FileStream(strFilePath & strFileName, IO.FileMode.Create)
            ' A Nothing encoding makes the writer use UTF-8.
            Dim xtwWriter As New Xml.XmlTextWriter(myFs, Nothing)
-           ' WriteString writes text content, so "<", ">" and "&" in the string are stored as
-           ' entity references rather than as markup.
-           xtwWriter.WriteString(pvtXMLStr)
+           ' The string is XML (the worksheet's DataSet.GetXml), so it is written as markup.
+           xtwWriter.WriteRaw(pvtXMLStr)
            xtwWriter.Close()
        End Sub
 

@@ -1,15 +1,11 @@
 Imports System.Web.Services
 Imports Microsoft.Practices.EnterpriseLibrary.Data
-Imports Atlas.Library.clsSerialize
-Imports Atlas.Library.DirFileRoutines
-Imports Atlas.Library.clsExceptionHandler
-Imports Atlas.Library.clsEvent
-Imports Atlas.Library.clsSecurity
-Imports Atlas.Library.CAESDO
-Imports Atlas.Library.CAESData
-Imports Atlas.Library.UserVariables
-Imports Atlas.Library.BasicLib
-Imports Atlas.Library.clsLinkages
+Imports MileVex.clsSerialize
+Imports MileVex.clsExceptionHandler
+Imports MileVex.clsEvent
+Imports MileVex.Security
+Imports MileVex.UserVariables
+Imports MileVex.clsDEVWorksheet
 Imports Microsoft.VisualBasic.ControlChars
 
 Partial Public Class frmDEVWorkSheet
@@ -86,11 +82,93 @@ Partial Public Class frmDEVWorkSheet
         End Try
     End Function
 
+    ''' <summary>
+    ''' Shows the participant at grid row rowNum (1-based) with its elements and answers; a row
+    ''' outside the sample leaves the current participant shown.
+    ''' </summary>
+    Private Sub displayRow(ByVal rowNum As Integer)
+        If rowNum < 1 OrElse rowNum > intTotalRows Then Exit Sub
+        Dim objNewDS As DataSet = getSelectedRow(rowNum)
+        If objNewDS Is Nothing Then Exit Sub
+        intCurrRow = rowNum
+        txtRowNum.Text = rowNum & " of " & intTotalRows
+        showRecord(Me, objNewDS)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the sample size, the records validated and each element's passes and fails.
+    ''' </summary>
+    Private Sub populateValidationCounts()
+        Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+        showCounts(Me, getDEVDataSet("spLXGetDEVValidationCounts", "@pnUserID", objUV.UserID))
+    End Sub
+
 #End Region
 
 #Region " Event Implementations "
 
+    ''' <summary>
+    ''' Lists the user's DEV sample in the grid, shows the counts and the first participant.
+    ''' Refresh Sample runs it again.
+    ''' </summary>
+    Private Sub frmDEVWorkSheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            strFileDir = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir")
+            strFileName = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
+            intCommandTimeout = CInt(System.Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
+            Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+            Dim objDS As DataSet = getDEVDataSet("spLXGetDEVParticipants", "@pnUserID", objUV.UserID)
+
+            intTotalRows = objDS.Tables(0).Rows.Count
+            intCurrRow = 0
+            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            populateValidationCounts()
+            showRecord(Me, Nothing)
+            txtRowNum.Text = ""
+            displayRow(1)
+        Catch exp As Exception
+            HandleError(exp, EventImportance.Critical, EventID.GENERAL_ERROR, "Error loading the DEV sample.")
+        End Try
+    End Sub
+
 #Region " Control Events "
+
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
+        displayRow(1)
+    End Sub
+
+    Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+        displayRow(intCurrRow - 1)
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        displayRow(intCurrRow + 1)
+    End Sub
+
+    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
+        displayRow(intTotalRows)
+    End Sub
+
+    ''' <summary>A click on a grid row shows that participant.</summary>
+    Private Sub dgDEVParticipants_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgDEVParticipants.CurrentCellChanged
+        If dgDEVParticipants.CurrentRowIndex + 1 <> intCurrRow Then displayRow(dgDEVParticipants.CurrentRowIndex + 1)
+    End Sub
+
+    ''' <summary>
+    ''' Stores the shown participant's answers and comment, then shows the record and counts again
+    ''' as stored, and its validated state in the grid.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Try
+            If intCurrRow = 0 Then Exit Sub
+            saveRecord(Me, clsSerialize.deSerializeUserVariables(strFileDir & strFileName))
+            displayRow(intCurrRow)
+            CType(dgDEVParticipants.DataSource, DataSet).Tables(0).Rows(intCurrRow - 1)("IsValidated") = lblIsValidated.Text
+            populateValidationCounts()
+        Catch exp As Exception
+            HandleError(exp, EventImportance.Critical, EventID.GENERAL_ERROR, "Error saving the record.")
+        End Try
+    End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Try

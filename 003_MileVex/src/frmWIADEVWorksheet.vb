@@ -244,4 +244,194 @@ Partial Public Class frmWIADEVWorkSheet
     ''' </summary>
     Private sortColName As String
 
+    ''' <summary>
+    ''' The funding streams a worksheet menu item can name (compared upper-cased, without its
+    ''' mnemonic) and their abbreviations.
+    ''' </summary>
+    Private Shared ReadOnly FSNames() As String = {"Adult", "Dislocated Worker", "NEG", "Older Youth", "Younger Youth"}
+    Private Shared ReadOnly FSAbbrvs() As String = {"Adult", "DW", "NEG", "OY", "YY"}
+
+    ''' <summary>
+    ''' Lists the user's DEV sample of the funding stream in the grid, shows the counts and the
+    ''' first participant. The stream comes from the worksheet menu item that opened the form
+    ''' (saved as MIName; Adult when it names none), read once. Refresh Sample runs it again.
+    ''' </summary>
+    Private Sub frmWIADEVWorkSheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            strFileDir = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir")
+            strFileName = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
+            intCommandTimeout = CInt(System.Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
+            Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+            If strFSAbbrv Is Nothing Then
+                strFSAbbrv = "Adult"
+                lblHeading.Text = "Adult DEV Worksheet"
+                For i As Integer = 0 To FSNames.Length - 1
+                    If Convert.ToString(objUV.MIName).Replace("&", "").ToUpper.IndexOf(FSNames(i).ToUpper) >= 0 Then
+                        strFSAbbrv = FSAbbrvs(i)
+                        lblHeading.Text = FSNames(i) & " DEV Worksheet"
+                    End If
+                Next
+            End If
+
+            Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVParticipants", "@psFundingStreamAbbrv", strFSAbbrv, "@pnUserID", objUV.UserID)
+            intTotalRows = objDS.Tables(0).Rows.Count
+            intCurrRow = 0
+            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            populateValidationCounts()
+            clsDEVWorksheet.showRecord(Me, Nothing)
+            txtRowNum.Text = ""
+            displayRow(1)
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading the DEV sample.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the participant at grid row rowNum (1-based) with its elements, answers, comment and
+    ''' exceptions (spWIAGetDEVRows); a row outside the sample leaves the current one shown.
+    ''' </summary>
+    Private Sub displayRow(ByVal rowNum As Integer)
+        Try
+            If rowNum < 1 OrElse rowNum > intTotalRows Then Exit Sub
+            Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+            Dim intPartID As Integer = CInt(CType(dgDEVParticipants.DataSource, DataSet).Tables(0).Rows(rowNum - 1)("ParticipantID"))
+            Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVRows", "@psFundingStreamAbbrv", strFSAbbrv, _
+                                                                 "@pnParticipantID", intPartID, "@pnUserID", objUV.UserID)
+            If objDS Is Nothing Then Exit Sub
+            dgDEVParticipants.UnSelect(dgDEVParticipants.CurrentRowIndex)
+            dgDEVParticipants.Select(rowNum - 1)
+            intCurrRow = rowNum
+            txtRowNum.Text = rowNum & " of " & intTotalRows
+            clsDEVWorksheet.showRecord(Me, clsDEVWorksheet.getNewDS(objDS))
+            setExceptions()
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error getting selected row.")
+        End Try
+    End Sub
+
+    Private Sub populateValidationCounts()
+        Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+        clsDEVWorksheet.showCounts(Me, clsDEVWorksheet.getDEVDataSet("spWIAGetDEVValidationCounts", "@psFundingStreamAbbrv", strFSAbbrv, "@pnUserID", objUV.UserID))
+    End Sub
+
+    ''' <summary>
+    ''' A record with an exception (wrong SSN, unable to locate, invalid or missing record) is
+    ''' settled by it: its elements cannot be passed or failed until every exception is cleared.
+    ''' The comments stay open.
+    ''' </summary>
+    Private Sub setExceptions()
+        Dim blnOpen As Boolean = Not (chkBxSSN.Checked OrElse chkBxLocate.Checked OrElse ChkBxInvRec.Checked OrElse ChkBxMsngRec.Checked)
+        For Each tp As TabPage In tcElements.TabPages
+            If Not tp.Contains(txtRecordComments) Then tp.Enabled = blnOpen
+        Next
+    End Sub
+
+    Private Sub chkBxSSN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBxSSN.CheckedChanged
+        setExceptions()
+    End Sub
+
+    Private Sub chkBxLocate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBxLocate.Click
+        setExceptions()
+    End Sub
+
+    Private Sub ChkBxInvRec_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkBxInvRec.Click
+        setExceptions()
+    End Sub
+
+    Private Sub ChkBxMsngRec_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkBxMsngRec.Click
+        setExceptions()
+    End Sub
+
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
+        displayRow(1)
+    End Sub
+
+    Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+        displayRow(intCurrRow - 1)
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        displayRow(intCurrRow + 1)
+    End Sub
+
+    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
+        displayRow(intTotalRows)
+    End Sub
+
+    ''' <summary>A click on a grid row shows that participant.</summary>
+    Private Sub dgDEVParticipants_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgDEVParticipants.CurrentCellChanged
+        If dgDEVParticipants.CurrentRowIndex + 1 <> intCurrRow Then displayRow(dgDEVParticipants.CurrentRowIndex + 1)
+    End Sub
+
+    ''' <summary>
+    ''' Stores the shown participant's answers, comment and exceptions, then shows the record and
+    ''' counts again as stored, and its validated state in the grid.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Try
+            If intCurrRow = 0 Then Exit Sub
+            clsDEVWorksheet.saveRecord(Me, clsSerialize.deSerializeUserVariables(strFileDir & strFileName))
+            displayRow(intCurrRow)
+            CType(dgDEVParticipants.DataSource, DataSet).Tables(0).Rows(intCurrRow - 1)("IsValidated") = lblIsValidated.Text
+            populateValidationCounts()
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error saving the record.")
+        End Try
+    End Sub
+
+    Private Sub btnRefCounts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefCounts.Click
+        Try
+            populateValidationCounts()
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error refreshing the counts.")
+        End Try
+    End Sub
+
+    Private Sub btnRefreshSample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshSample.Click
+        frmWIADEVWorkSheet_Load(Nothing, Nothing)
+    End Sub
+
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        Try
+            If intCurrRow = 0 Then Exit Sub
+            Dim objPrintDEV As New frmPrintDEV
+            objPrintDEV.intPartID = CType(lblParticipantID.Text, Integer)
+            objPrintDEV.strFSAbbrv = strFSAbbrv
+            objPrintDEV.ShowDialog()
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error printing the record.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the funding stream's worksheet, one row per participant as clsXMLToDT reshapes
+    ''' it, to &lt;stream&gt;DEVWorksheet.xml in the settings' XML folder.
+    ''' </summary>
+    Private Sub btnWriteXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteXML.Click
+        Try
+            Dim objUV As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
+            Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVRows", "@psFundingStreamAbbrv", strFSAbbrv, _
+                                                                 "@pnParticipantID", 0, "@pnUserID", objUV.UserID)
+            Dim objXMLToDT As New clsXMLToDT
+            objXMLToDT.DevDT = objDS.Tables(0)
+            objXMLToDT.Summary = isSummary
+            objXMLToDT.setDataTable()
+            Dim dtXML As DataTable = CType(objXMLToDT.DT, DataTable)
+            dtXML.TableName = "Participant"
+            Dim dsXML As New DataSet("DEVWorksheet")
+            dsXML.Tables.Add(dtXML)
+
+            Dim objUserConfig As New clsUserConfig
+            strXMLFileName = strFSAbbrv & "DEVWorksheet.xml"
+            IO.Directory.CreateDirectory(objUserConfig.XMLFilePath)
+            objXMLToDT.XMLString = dsXML.GetXml
+            objXMLToDT.FilePath = objUserConfig.XMLFilePath
+            objXMLToDT.FileName = strXMLFileName
+            objXMLToDT.writeXMLFile()
+            MsgBox("The " & lblHeading.Text & " has been written to " & objUserConfig.XMLFilePath & strXMLFileName & ".", MsgBoxStyle.Information, "Write XML")
+        Catch exp As Exception
+            clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error writing the worksheet XML.")
+        End Try
+    End Sub
+
 End Class
