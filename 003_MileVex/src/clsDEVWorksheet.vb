@@ -72,10 +72,13 @@ Public Class clsDEVWorksheet
 
     ''' <summary>
     ''' Shows a record from getNewDS on the worksheet: the head fields, comment, exception boxes,
-    ''' validated state and the elements; slots past the last element are hidden. Nothing (an
-    ''' empty sample) clears the worksheet.
+    ''' validated state and the elements; slots past the last element are hidden. The record
+    ''' (pnlDetail) and the sample list (Panel1) lie on each other: a record hides the list, and
+    ''' Nothing clears the record and shows the list.
     ''' </summary>
     Public Shared Sub showRecord(ByVal frm As Form, ByVal objNewDS As DataSet)
+        findControl(frm, "pnlDetail").Visible = Not objNewDS Is Nothing
+        findControl(frm, "Panel1").Visible = objNewDS Is Nothing
         Dim objRow As DataRow
         If Not objNewDS Is Nothing AndAlso objNewDS.Tables(0).Rows.Count > 0 Then objRow = objNewDS.Tables(0).Rows(0)
         For i As Integer = 0 To HeaderFields.Length - 1
@@ -100,6 +103,7 @@ Public Class clsDEVWorksheet
             findControl(frm, "Label" & n).Visible = blnShow
             findControl(frm, "TextBox" & n).Visible = blnShow
             cbo.Visible = blnShow
+            findControl(frm, "Label" & n & "_seq").Visible = False
             If blnShow Then
                 Dim objElem As DataRow = dtElements.Rows(n - 1)
                 setText(frm, "Label" & n, CStr(objElem("ColumnName")))

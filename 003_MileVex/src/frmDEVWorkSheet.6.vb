@@ -108,8 +108,7 @@ Partial Public Class frmDEVWorkSheet
 #Region " Event Implementations "
 
     ''' <summary>
-    ''' Lists the user's DEV sample in the grid, shows the counts and the first participant.
-    ''' Refresh Sample runs it again.
+    ''' Lists the user's DEV sample in the grid and shows the counts. Refresh Sample runs it again.
     ''' </summary>
     Private Sub frmDEVWorkSheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -124,8 +123,6 @@ Partial Public Class frmDEVWorkSheet
             dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
             populateValidationCounts()
             showRecord(Me, Nothing)
-            txtRowNum.Text = ""
-            displayRow(1)
         Catch exp As Exception
             HandleError(exp, EventImportance.Critical, EventID.GENERAL_ERROR, "Error loading the DEV sample.")
         End Try
@@ -149,9 +146,20 @@ Partial Public Class frmDEVWorkSheet
         displayRow(intTotalRows)
     End Sub
 
-    ''' <summary>A click on a grid row shows that participant.</summary>
-    Private Sub dgDEVParticipants_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgDEVParticipants.CurrentCellChanged
-        If dgDEVParticipants.CurrentRowIndex + 1 <> intCurrRow Then displayRow(dgDEVParticipants.CurrentRowIndex + 1)
+    ''' <summary>A click on a participant's row in the sample list shows the participant's record.</summary>
+    Private Sub dgDEVParticipants_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgDEVParticipants.MouseUp
+        Dim hti As DataGrid.HitTestInfo = dgDEVParticipants.HitTest(e.X, e.Y)
+        If hti.Type = DataGrid.HitTestType.Cell OrElse hti.Type = DataGrid.HitTestType.RowHeader Then displayRow(hti.Row + 1)
+    End Sub
+
+    ''' <summary>Leaves the record for the sample list, with its counts brought up to date.</summary>
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Try
+            showRecord(Me, Nothing)
+            populateValidationCounts()
+        Catch exp As Exception
+            HandleError(exp, EventImportance.Critical, EventID.GENERAL_ERROR, "Error refreshing the counts.")
+        End Try
     End Sub
 
     ''' <summary>

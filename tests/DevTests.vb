@@ -1,0 +1,346 @@
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.Practices.EnterpriseLibrary.Data
+Imports MileVex
+Imports ZalleTia
+
+''' <summary>
+''' DEV: sample draws (LX and WIA), the LX and WIA worksheets, worksheet export, sub-sample export
+''' and import. Each test makes its own sampled participant (an ID no import gives out) and removes
+''' it afterwards.
+''' </summary>
+Public Class DevTests
+
+    Private Shared Function Exec(ByVal instance As String, ByVal sql As String) As Object
+        Return DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, sql)
+    End Function
+
+    ''' <summary>A sampled participant of the user's whole elements reported as "&lt;ColumnName&gt;-&lt;id&gt;".</summary>
+    Private Shared Function AddSampled(ByVal instance As String, ByVal userID As Integer, ByVal fs As String) As Integer
+        Dim id As Integer = 2000000000 + CInt(DateTime.Now.Ticks Mod 100000000)
+        Exec(instance, "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) VALUES (" & id & ", " & userID & ", '" & fs & "');" &
+                       "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue) SELECT " & id & ", colID, CONCAT(ColumnName, '-', " & id & ") FROM DEVElement")
+        Return id
+    End Function
+
+    Private Shared Sub RemoveSampled(ByVal instance As String, ByVal id As Integer)
+        Exec(instance, "DELETE FROM DEVRow WHERE ParticipantID = " & id & "; DELETE FROM DEVSample WHERE ParticipantID = " & id)
+    End Sub
+
+    Private Shared Function Open(ByVal main As frmMain, ByVal node As String, Optional ByVal menuPath() As String = Nothing) As Form
+        Using New Dialogs()
+            main.tvMain.SelectedNode = AllNodes(main.tvMain.Nodes).First(Function(n) n.Text = node)
+            Application.DoEvents()
+            If menuPath IsNot Nothing Then FindMenu(main, menuPath).PerformClick()
+            Application.DoEvents()
+        End Using
+        Return main.ActiveMdiChild
+    End Function
+
+    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    Private Shared Function FindMenu(ByVal main As frmMain, ByVal path() As String) As MenuItem
+        Dim items As Menu.MenuItemCollection = main.mnuMain.MenuItems
+        Dim item As MenuItem = Nothing
+        For Each text As String In path
+            item = items.Cast(Of MenuItem).First(Function(m) m.Text = text)
+            items = item.MenuItems
+        Next
+        Return item
+    End Function
+
+    ''' <summary>Clicks the participant's row in a worksheet's sample list (brought into view first).</summary>
+    Private Shared Sub ClickRow(ByVal grid As DataGrid, ByVal id As Integer)
+        Dim rows As DataRowCollection = CType(grid.DataSource, DataSet).Tables(0).Rows
+        grid.CurrentRowIndex = rows.IndexOf(rows.Cast(Of DataRow).First(Function(r) CInt(r("ParticipantID")) = id))
+        Dim cell As Rectangle = grid.GetCellBounds(grid.CurrentRowIndex, 0)
+        GetType(DataGrid).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a check box, which turns it over and raises Click.</summary>
+    Private Shared Sub Click(ByVal box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub LXSampleIsDrawnAfterConfirmingAndARedrawAsksFirst()
+        Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
+        Dim id As Integer = CInt(Exec("LXDB Instance", "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate) VALUES (2, 1, '999000001', '2006-01-01'); SELECT LAST_INSERT_ID()"))
+        Try
+            Open(main, "DEV Worksheet")
+            Dim reply As DialogResult = DialogResult.OK
+            Using d As New Dialogs(Function(f)
+                                       f.DialogResult = reply
+                                       Return True
+                                   End Function)
+                FindMenu(main, {"DEV &Sample", "&Draw DEV Sample"}).PerformClick()
+                Assert.EndsWith(": DEV Sample has been drawn.", d.Seen.Last)
+                Dim drawn As Object = Exec("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = 2")
+                Assert.InRange(CInt(Exec("LXDB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = 2")), 1, 25)
+                Assert.Equal(0, CInt(Exec("LXDB Instance", "SELECT COUNT(*) FROM DEVSample s LEFT JOIN LXParticipant p ON p.ParticipantID = s.ParticipantID AND p.UserID = 2 WHERE s.UserID = 2 AND p.ParticipantID IS NULL")))
+
+                reply = DialogResult.Cancel
+                d.Seen.Clear()
+                FindMenu(main, {"DEV &Sample", "&Draw DEV Sample"}).PerformClick()
+                Assert.Equal({"Confirm: DEV Sampling. Previous sample will be overwritten. Are you sure?"}, d.Seen.ToArray)
+                Assert.Equal(drawn, Exec("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = 2"))
+            End Using
+        Finally
+            Exec("LXDB Instance", "DELETE FROM LXParticipant WHERE ParticipantID = " & id)
+            RemoveSampled("LXDB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WIASampleIsDrawnPerFundingStreamByThePSUOfTheMenu()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = CInt(Exec("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, OfficeName, ParticipationDate) VALUES (1, 1, '999000002', 'YY', 'DevTest Office', '2006-01-01'); SELECT LAST_INSERT_ID()"))
+        Try
+            Using d As New Dialogs()
+                Open(main, "DEV", {"DEV &Sample", "Office PSU"})
+                Assert.StartsWith("Confirm: WIA DEV Basic (OFFICE PSU) Sampling", d.Seen(0))
+                Dim total As Integer = CInt(Exec("WIADB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = 1"))
+                Assert.Contains("WIA DEV basic sample drawn by Office: ", d.Seen(1))
+                Assert.Contains("(" & total & " in all)", d.Seen(1))
+            End Using
+            Assert.Equal(0, CInt(Exec("WIADB Instance", "SELECT COUNT(*) FROM (SELECT FundingStreamAbbrv FROM DEVSample WHERE UserID = 1 GROUP BY FundingStreamAbbrv HAVING COUNT(*) > 25) x")))
+            Assert.Equal("Office", Exec("WIADB Instance", "SELECT DISTINCT PSUType FROM DEVSample WHERE UserID = 1"))
+            Assert.Equal("DevTest Office", Exec("WIADB Instance", "SELECT ReportedValue FROM DEVRow WHERE colID = 4 AND ParticipantID = " & id))
+        Finally
+            Exec("WIADB Instance", "DELETE FROM WIAParticipant WHERE ParticipantID = " & id)
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LXWorksheetSavesAnswersAndShowsThemOnRevisit()
+        Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
+        Dim id As Integer = AddSampled("LXDB Instance", 2, "")
+        Try
+            Using New Dialogs()
+                Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+                Dim validated As Integer = CInt(frm.lblRowsValidated.Text)
+                Assert.Equal({True, False}, {frm.Panel1.Visible, frm.pnlDetail.Visible})
+                ClickRow(frm.dgDEVParticipants, id)
+                Assert.Equal({False, True}, {frm.Panel1.Visible, frm.pnlDetail.Visible})
+                Assert.Equal("OBSNumber-" & id, frm.txtOBS.Text)
+                Assert.Equal({"DateOfBirth", "DateOfBirth-" & id}, {frm.Label1.Text, frm.TextBox1.Text})
+                Assert.Equal("WagesQ3", frm.Label13.Text)
+                Assert.False(frm.Label14.Visible)
+
+                frm.ComboBox1.SelectedIndex = 1
+                frm.ComboBox2.SelectedIndex = 2
+                frm.txtRecordComments.Text = "seen the case file"
+                frm.btnSave.PerformClick()
+                Assert.Equal("", frm.lblValidated.Text)
+
+                frm.btnExit.PerformClick()
+                ClickRow(frm.dgDEVParticipants, id)
+                Assert.Equal({"Pass", "Fail", "", "seen the case file"}, {frm.ComboBox1.Text, frm.ComboBox2.Text, frm.ComboBox3.Text, frm.txtRecordComments.Text})
+
+                For Each n As Integer In Enumerable.Range(3, 11)
+                    CType(frm.Controls.Find("ComboBox" & n, True)(0), ComboBox).SelectedIndex = 1
+                Next
+                frm.btnSave.PerformClick()
+                Assert.Equal("Record Validated", frm.lblValidated.Text)
+                frm.btnExit.PerformClick()
+                Assert.Equal(validated + 1, CInt(frm.lblRowsValidated.Text))
+                Assert.Equal("0", Exec("LXDB Instance", "SELECT DEVIndicator FROM DEVRow WHERE colID = 12 AND ParticipantID = " & id).ToString)
+            End Using
+        Finally
+            RemoveSampled("LXDB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetNavigationStopsAtTheEnds()
+        Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
+        Dim id As Integer = AddSampled("LXDB Instance", 2, "")
+        Try
+            Using New Dialogs()
+                Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+                Dim total As String = frm.lblTotRecords.Text
+                ClickRow(frm.dgDEVParticipants, id)
+                frm.btnFirst.PerformClick()
+                frm.btnPrev.PerformClick()
+                Assert.Equal("1 of " & total, frm.txtRowNum.Text)
+                frm.btnLast.PerformClick()
+                frm.btnNext.PerformClick()
+                Assert.Equal(total & " of " & total, frm.txtRowNum.Text)
+                frm.btnPrev.PerformClick()
+                Assert.Equal(CInt(total) - 1 & " of " & total, frm.txtRowNum.Text)
+            End Using
+        Finally
+            RemoveSampled("LXDB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintShowsTheParticipantsWorksheet()
+        Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
+        Dim id As Integer = AddSampled("LXDB Instance", 2, "")
+        Dim shown As DataTable = Nothing
+        Try
+            Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+            Using New Dialogs(Function(f)
+                                  Dim print As frmPrintDEV = TryCast(f, frmPrintDEV)
+                                  If print IsNot Nothing Then shown = CType(print.crvDEV.Controls.OfType(Of DataGridView).First.DataSource, DataTable)
+                                  Return False
+                              End Function)
+                ClickRow(frm.dgDEVParticipants, id)
+                frm.btnPrint.PerformClick()
+            End Using
+            Assert.Equal("DEV Worksheet - Participant " & id, shown.TableName)
+            Assert.Equal({"DateOfBirth", "DateOfBirth-" & id, ""}, shown.Select("[Data Element] = 'DateOfBirth'")(0).ItemArray)
+        Finally
+            RemoveSampled("LXDB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WIAWorksheetExceptionLocksTheElementsAndIsStoredWithTheRecord()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = AddSampled("WIADB Instance", 1, "NEG")
+        Try
+            Using New Dialogs()
+                Dim frm As frmWIADEVWorkSheet = CType(Open(main, "DEV", {"DEV &Worksheets", "&NEG Worksheet"}), frmWIADEVWorkSheet)
+                Assert.Equal("NEG DEV Worksheet", frm.lblHeading.Text)
+                ClickRow(frm.dgDEVParticipants, id)
+                Assert.Equal("IndividualIdentifier-" & id, frm.txtSSN.Text)
+                Assert.True(frm.TabPage1.Enabled)
+
+                Click(frm.chkBxLocate)
+                Assert.False(frm.TabPage1.Enabled)
+                Assert.True(frm.TabPage8.Enabled)
+                frm.btnSave.PerformClick()
+                Assert.Equal("Record Validated", frm.lblValidated.Text)
+
+                frm.btnExit.PerformClick()
+                ClickRow(frm.dgDEVParticipants, id)
+                Assert.Equal({True, False, False, False}, {frm.chkBxLocate.Checked, frm.chkBxSSN.Checked, frm.ChkBxInvRec.Checked, frm.ChkBxMsngRec.Checked})
+                Assert.False(frm.TabPage2.Enabled)
+                Click(frm.chkBxLocate)
+                Assert.False(frm.chkBxLocate.Checked)
+                Assert.True(frm.TabPage2.Enabled)
+            End Using
+        Finally
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WIAWriteXMLWritesTheWorksheetToTheXMLFolder()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = AddSampled("WIADB Instance", 1, "OY")
+        Dim file As String = New clsUserConfig().XMLFilePath & "OYDEVWorksheet.xml"
+        Try
+            IO.File.Delete(file)
+            Using d As New Dialogs()
+                Dim frm As frmWIADEVWorkSheet = CType(Open(main, "DEV", {"DEV &Worksheets", "&Older Youth Worksheet"}), frmWIADEVWorkSheet)
+                ClickRow(frm.dgDEVParticipants, id)
+                frm.btnWriteXML.PerformClick()
+                Assert.Contains(file, d.Seen.Last)
+            End Using
+            Dim xml As New Xml.XmlDocument
+            xml.Load(file)
+            Assert.Equal("WIBName-" & id, xml.SelectSingleNode("/DEVWorksheet/Participant[ParticipantID='" & id & "']/WIBName_Value").InnerText)
+        Finally
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportWorksheetWritesTheStreamsRowsWithTheirAnswers()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = AddSampled("WIADB Instance", 1, "DW")
+        Try
+            Exec("WIADB Instance", "UPDATE DEVRow SET DEVIndicator = IF(colID = 11, 1, 0) WHERE colID IN (11, 12) AND ParticipantID = " & id)
+            Dim dir As String = New clsUserConfig().DestinationDir & "DEVWorksheetExport/"
+            Dim before As Integer = If(Directory.Exists(dir), Directory.GetFiles(dir, "DW*.txt").Length, 0)
+            Using New Dialogs()
+                Dim frm As frmExportWorksheet = CType(Open(main, "Export Worksheet"), frmExportWorksheet)
+                frm.rbDW.Checked = True
+                frm.btnExport.PerformClick()
+                Assert.Equal("Data exported", frm.lblMessage.Text)
+            End Using
+            Dim lines() As String = IO.File.ReadAllLines(Directory.GetFiles(dir, "DW*.txt").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last)
+            Dim header As List(Of String) = lines(0).Split(","c).ToList
+            Dim row() As String = lines.First(Function(l) l.StartsWith(id & ",")).Split(","c)
+            Assert.Equal({"P", "F", ""}, {row(header.IndexOf("DateOfBirth_DEVIndicator")), row(header.IndexOf("ParticipationDate_DEVIndicator")), row(header.IndexOf("ExitDate_DEVIndicator"))})
+            Assert.Equal("WagesQ1-" & id, row(header.IndexOf("WagesQ1_Value")))
+        Finally
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportSubSampleWritesTheChosenSubSampleOrSaysThereIsNone()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = AddSampled("WIADB Instance", 1, "NEG")
+        Dim file As String = Path.GetTempFileName
+        Try
+            Using d As New Dialogs()
+                Dim frm As frmExportSubSample = CType(Open(main, "Export Sub-Sample"), frmExportSubSample)
+                frm.cbFundingStream.SelectedItem = frm.cbFundingStream.Items.Cast(Of clsMessage).First(Function(m) m.Message = "National Emergency Grant")
+                frm.cbWIB.SelectedItem = frm.cbWIB.Items.Cast(Of clsMessage).First(Function(m) m.Message = "WIBName-" & id)
+                frm.txtFileName.Text = file
+                frm.btnExport.PerformClick()
+                Assert.EndsWith(": Export Completed.", d.Seen.Last)
+                Dim xml As New Xml.XmlDocument
+                xml.Load(file)
+                Assert.Equal(1, xml.SelectNodes("/SubSample/Participant").Count)
+                Assert.Equal("DateOfBirth-" & id, xml.SelectSingleNode("//Element[@ColumnName='DateOfBirth']/@ReportedValue").Value)
+                Assert.Null(xml.SelectSingleNode("//Element[@ColumnName='WagesQ1']"))
+
+                frm.cbOffice.Items.Add(New clsMessage(99, "No Such Office"))
+                frm.cbOffice.SelectedIndex = frm.cbOffice.Items.Count - 1
+                frm.btnExport.PerformClick()
+                Assert.EndsWith(": No records to export as no Sub-Sample was drawn.", d.Seen.Last)
+            End Using
+        Finally
+            IO.File.Delete(file)
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportSubSampleStoresAValidFileAndRefusesAMalformedOne()
+        Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
+        Dim id As Integer = 2000000000 + CInt(DateTime.Now.Ticks Mod 100000000)
+        Dim file As String = Path.GetTempFileName
+        Try
+            IO.File.WriteAllText(file, "<SubSample UserID=""1""><Participant ParticipantID=""" & id & """ FundingStreamAbbrv=""Adult"" PSUType=""WIB"" PSUName=""North"" IsValidated=""0"" WrongSSN=""1"" UnableToLocate=""0"" InvalidRecord=""0"" MissingRecord=""0"" Comment=""from &amp; back"">" &
+                                   "<Element colID=""3"" ColumnName=""WIBName"" ReportedValue=""North"" DEVIndicator=""-1""/><Element colID=""11"" ColumnName=""DateOfBirth"" ReportedValue=""1970-01-02"" DEVIndicator=""1""/></Participant></SubSample>")
+            Using d As New Dialogs()
+                Dim frm As frmImportSubSample = CType(Open(main, "Import Sub-Sample"), frmImportSubSample)
+                frm.txtFileName.Text = file
+                frm.btnImport.Enabled = True
+                frm.btnImport.PerformClick()
+                Assert.Equal("Sub-Sample XML.: Import Completed.", d.Seen.Last)
+                Assert.Equal("from & back|1", Exec("WIADB Instance", "SELECT CONCAT(Comment, '|', WrongSSN) FROM DEVSample WHERE ParticipantID = " & id))
+                Assert.Equal("1970-01-02|1", Exec("WIADB Instance", "SELECT CONCAT(ReportedValue, '|', DEVIndicator) FROM DEVRow WHERE colID = 11 AND ParticipantID = " & id))
+
+                IO.File.WriteAllText(file, "<SubSample UserID=""1""><Participant ParticipantID=""" & id + 1 & """>")
+                frm.btnImport.PerformClick()
+                Assert.Equal("Sub-Sample XML.: Import failed: the file is not a well-formed sub-sample XML file.", d.Seen.Last)
+            End Using
+        Finally
+            IO.File.Delete(file)
+            RemoveSampled("WIADB Instance", id)
+            main.Dispose()
+        End Try
+    End Sub
+
+End Class
