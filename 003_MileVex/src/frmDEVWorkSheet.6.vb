@@ -87,12 +87,16 @@ Partial Public Class frmDEVWorkSheet
     ''' outside the sample leaves the current participant shown.
     ''' </summary>
     Private Sub displayRow(ByVal rowNum As Integer)
-        If rowNum < 1 OrElse rowNum > intTotalRows Then Exit Sub
-        Dim objNewDS As DataSet = getSelectedRow(rowNum)
-        If objNewDS Is Nothing Then Exit Sub
-        intCurrRow = rowNum
-        txtRowNum.Text = rowNum & " of " & intTotalRows
-        showRecord(Me, objNewDS)
+        Try
+            If rowNum < 1 OrElse rowNum > intTotalRows Then Exit Sub
+            Dim objNewDS As DataSet = getSelectedRow(rowNum)
+            If objNewDS Is Nothing Then Exit Sub
+            intCurrRow = rowNum
+            txtRowNum.Text = rowNum & " of " & intTotalRows
+            showRecord(Me, objNewDS)
+        Catch exp As Exception
+            HandleError(exp, EventImportance.Critical, EventID.GENERAL_ERROR, "Error showing the record.")
+        End Try
     End Sub
 
     ''' <summary>

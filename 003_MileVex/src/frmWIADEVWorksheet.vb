@@ -252,8 +252,9 @@ Partial Public Class frmWIADEVWorkSheet
     Private Shared ReadOnly FSAbbrvs() As String = {"Adult", "DW", "NEG", "OY", "YY"}
 
     ''' <summary>
-    ''' Lists the user's DEV sample of the funding stream in the grid and shows the counts. The stream comes from the worksheet menu item that opened the form
-    ''' (saved as MIName; Adult when it names none), read once. Refresh Sample runs it again.
+    ''' Lists the user's DEV sample of the funding stream in the grid and shows the counts. The
+    ''' stream comes from the worksheet menu item that opened the form (saved as MIName; Adult when
+    ''' it names none), read once. Refresh Sample runs it again.
     ''' </summary>
     Private Sub frmWIADEVWorkSheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
