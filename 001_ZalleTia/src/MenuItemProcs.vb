@@ -1115,8 +1115,13 @@ ReportReturn:
                             vbCrLf & vbCrLf & ", aborting", MsgBoxStyle.Information, "Could Not Find File")
         Else
             Try
-                ' The file opens in whatever application Windows associates with .pdf.
-                Process.Start(strAppPath & "\Help Documents\" & strFileToOpen)
+                ' The file opens in whatever application Windows associates with .pdf. Mono no
+                ' longer hands a document to the desktop's opener itself, so there xdg-open is asked.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    Process.Start("xdg-open", """" & (strAppPath & "\Help Documents\" & strFileToOpen).Replace("\"c, "/"c) & """")
+                Else
+                    Process.Start(strAppPath & "\Help Documents\" & strFileToOpen)
+                End If
             Catch exc As Exception
                 clsExceptionHandler.HandleError(exc, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, "Error launching help documentation application (word, excel, pdf, etc.)")
                 GoTo HelpProcReturn

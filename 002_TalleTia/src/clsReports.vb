@@ -203,7 +203,7 @@ Public Class clsReports
             objDBCmd.CommandTimeout = intCommandTimeout
             Try
                 objDS = objDB.ExecuteDataSet(objDBCmd)
-                objUserType = 1
+                objUserType = CType(objDS.Tables(0).Rows(0)("UserType"), Integer)
                 objDBCmd.Dispose()
             Catch objException As Exception
                 clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.High, clsEvent.EventID.DB, _
@@ -218,6 +218,7 @@ Public Class clsReports
             clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.High, clsEvent.EventID.Data, _
                                             "Error in retrieving UserType")
         End Try
+        Return objUserType
     End Function
 
     ''' <summary>
