@@ -37,6 +37,59 @@ Public Class ReportTests
         clsSerialize.serializeUserVariables(uv, System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir") & System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName"))
     End Sub
 
+    ''' <summary>Rows of a user of the tests' own, so other work in the shared databases doesn't show.</summary>
+    Private Const TestUser As Integer = 91212
+
+    Private Shared ReadOnly WIAData() As String = {
+        "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, ParticipationDate, ExitDate, ReceivedTraining, WagesQ1) VALUES " &
+        "(91212, 1, '912120001', 'Adult', '2005-07-01', '2006-01-31', 1, 5000), (91212, 2, '912120002', 'Adult', '2005-08-01', NULL, 1, 0), (91212, 3, '912120003', 'OY', '2005-07-01', '2006-02-28', 0, 0)",
+        "INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', ObsNumber) FROM WIAParticipant WHERE UserID = 91212",
+        "INSERT INTO WIAMetric (UserID, FundingStreamAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result) VALUES " &
+        "(91212, 'Adult', 'EER', 'Entered Employment Rate', 3, 4, 75), (91212, 'DW', 'ERR', 'Employment Retention Rate', 3, 5, 60), (91212, 'NEG', 'AE', 'Average Earnings', 30000, 3, 10000)",
+        "INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue) VALUES (91212, 602, 'Adult-EER-Num', 2), (91212, 602, 'Adult-EER-Den', 4), " &
+        "(91212, 602, 'NEG-AE-Num', 24000), (91212, 602, 'NEG-AE-Den', 3), (91212, 602, 'Adult-Spending', 1000)",
+        "INSERT INTO TableO (UserID, ETAAssignedNumber, LocalAreaName, O1) VALUES (91212, '91212', 'Rpt12 Area', '7')"}
+
+    Private Shared Sub InsertData(ByVal instance As String, ByVal tables() As String, ByVal inserts() As String)
+        For Each t As String In tables
+            Sql(instance, "DELETE FROM " & t & " WHERE UserID = 91212")
+        Next
+        Sql(instance, "INSERT INTO ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) " &
+            "VALUES (91212, 601, 4, '912120004', 'WagesQ1', 'abc', 'Error', 'Rpt12 wages must be a number', NOW())")
+        For Each statement As String In inserts
+            Sql(instance, statement)
+        Next
+    End Sub
+
+    ''' <summary>Each report from its menu item, with the data set its procedure gives for the user's rows.</summary>
+    <Theory>
+    <InlineData("wiauser", "RV Summary Adult", "rptWIA_RVSummary_Adult", "MeasureAbbrv=EER|ReportedValue=50.00|ValidatedValue=75.00|PercentError=-33.33")>
+    <InlineData("wiauser", "RV Summary Dislocated Worker", "rptWIA_RVSummary_DW", "MeasureAbbrv=ERR|ValidatedNumerator=3.00|ValidatedDenominator=5")>
+    <InlineData("wiauser", "RV Summary NEG", "rptWIA_RVSummary_NEG", "MeasureAbbrv=AE|ReportedValue=8000.00|ValidatedValue=10000.00")>
+    <InlineData("wiauser", "ETA 9091 Table L", "rptETA9091TableLCol5", "Program=Adult|CompletedTraining=2|EnteredEmployment=1|EntryRelatedToTrainingRate=50.0")>
+    <InlineData("wiauser", "ETA 9091 Table M", "rptETA9091TableM", "Program=Total Youth|TotalParticipantsServed=1|TotalExiters=1")>
+    <InlineData("wiauser", "ETA 9091 Table N", "rptETA9091TableN", "ProgramActivity=Adult|TotalFederalSpending=1000.00|ParticipantsServed=2|CostPerParticipant=500.00")>
+    <InlineData("wiauser", "ETA 9091 Table O", "rptETA9091TableO", "LocalAreaName=Rpt12 Area|O1=7")>
+    <InlineData("wiauser", "Import Errors", "rptImportErrors", "FileType=WIA Extract File|ColumnValue=abc|ErrorMessage=Rpt12 wages must be a number")>
+    <InlineData("lxuser", "Import Errors", "rptImportErrors", "ObsNumber=4|ErrorMessage=Rpt12 wages must be a number")>
+    Public Sub ReportOpensWithItsData(ByVal user As String, ByVal item As String, ByVal reportClass As String, ByVal expected As String)
+        Dim main As frmMain = Session.LogOn(user, If(user = "wiauser", "wia2026", "lx2026"))
+        Dim uv As UserVariables = Session.Settings()
+        uv.UserID = TestUser
+        Save(uv)
+        If user = "wiauser" Then
+            InsertData("WIADB Instance", {"WIAPerfGroup", "WIAParticipant", "WIAMetric", "WIARVCounts", "TableO", "ImportErrors"}, WIAData)
+        Else
+            InsertData("LXDB Instance", {"ImportErrors"}, {})
+        End If
+
+        Dim report As ReportClass = OpenReport(main, item)
+        Assert.Equal(reportClass, report.GetType.Name)
+        Dim rows As DataRowCollection = report.Tables(0).Rows
+        Assert.Contains(rows.Cast(Of DataRow), Function(r) expected.Split("|"c).All(Function(c) r(c.Split("="c)(0)).ToString() = c.Split("="c)(1)))
+        main.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ParameterTypesAndFundingStreamComeFromTheMetadataAndMenuItem()
         Session.LogOn("wiauser", "wia2026").Dispose()
