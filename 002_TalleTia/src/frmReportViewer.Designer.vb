@@ -34,6 +34,7 @@ Partial Class frmReportViewer
         Me.ClientSize = New System.Drawing.Size(832, 623)
         Me.Controls.Add(Me.crvReport)
         Me.Name = "frmReportViewer"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Report"
         Me.ResumeLayout(False)
 
