@@ -38,24 +38,36 @@ Public Class ReportTests
     End Sub
 
     ''' <summary>Rows of a user of the tests' own, so other work in the shared databases doesn't show.</summary>
-    Private Const TestUser As Integer = 91212
+    Private Shared Function TestUser() As Integer
+        Sql("Metadata Instance", "INSERT IGNORE INTO Users (UserName, Password, ApplicationID, RoleID, IsWageUser) VALUES ('rpt12wage', '-', 1, 2, 1)")
+        Return CInt(Sql("Metadata Instance", "SELECT UserID FROM Users WHERE UserName = 'rpt12wage'"))
+    End Function
 
     Private Shared ReadOnly WIAData() As String = {
         "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, ParticipationDate, ExitDate, ReceivedTraining, WagesQ1) VALUES " &
-        "(91212, 1, '912120001', 'Adult', '2005-07-01', '2006-01-31', 1, 5000), (91212, 2, '912120002', 'Adult', '2005-08-01', NULL, 1, 0), (91212, 3, '912120003', 'OY', '2005-07-01', '2006-02-28', 0, 0)",
-        "INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', ObsNumber) FROM WIAParticipant WHERE UserID = 91212",
+        "(@u, 1, '912120001', 'Adult', '2005-07-01', '2006-01-31', 1, 5000), (@u, 2, '912120002', 'Adult', '2005-08-01', NULL, 1, 0), (@u, 3, '912120003', 'OY', '2005-07-01', '2006-02-28', 0, 0)",
+        "INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', ObsNumber) FROM WIAParticipant WHERE UserID = @u",
         "INSERT INTO WIAMetric (UserID, FundingStreamAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result) VALUES " &
-        "(91212, 'Adult', 'EER', 'Entered Employment Rate', 3, 4, 75), (91212, 'DW', 'ERR', 'Employment Retention Rate', 3, 5, 60), (91212, 'NEG', 'AE', 'Average Earnings', 30000, 3, 10000)",
-        "INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue) VALUES (91212, 602, 'Adult-EER-Num', 2), (91212, 602, 'Adult-EER-Den', 4), " &
-        "(91212, 602, 'NEG-AE-Num', 24000), (91212, 602, 'NEG-AE-Den', 3), (91212, 602, 'Adult-Spending', 1000)",
-        "INSERT INTO TableO (UserID, ETAAssignedNumber, LocalAreaName, O1) VALUES (91212, '91212', 'Rpt12 Area', '7')"}
+        "(@u, 'Adult', 'EER', 'Entered Employment Rate', 3, 4, 75), (@u, 'DW', 'ERR', 'Employment Retention Rate', 3, 5, 60), (@u, 'NEG', 'AE', 'Average Earnings', 30000, 3, 10000)",
+        "INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue) VALUES (@u, 602, 'Adult-EER-Num', 2), (@u, 602, 'Adult-EER-Den', 4), " &
+        "(@u, 602, 'NEG-AE-Num', 24000), (@u, 602, 'NEG-AE-Den', 3), (@u, 602, 'Adult-Spending', 1000)",
+        "INSERT INTO TableO (UserID, ETAAssignedNumber, LocalAreaName, O1) VALUES (@u, '@u', 'Rpt12 Area', '7')",
+        "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) SELECT ParticipantID, UserID, FundingStreamAbbrv FROM WIAParticipant WHERE UserID = @u AND ObsNumber = 1",
+        "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue, DEVIndicator) SELECT s.ParticipantID, e.colID, '2005-07-01', 0 FROM DEVSample s, DEVElement e WHERE s.UserID = @u AND e.ColumnName = 'ParticipationDate'"}
+
+    Private Shared ReadOnly LXData() As String = {
+        "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate, ExitDate, Veteran, DVOPService, LVERService) VALUES " &
+        "(@u, 1, '912120001', '2005-07-01', '2006-01-31', 1, 1, 0), (@u, 2, '912120002', '2005-08-01', '2006-01-31', 1, 0, 1), (@u, 3, '912120003', '2005-09-01', NULL, 0, 0, 1)",
+        "INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT('LX-EER-', ObsNumber) FROM LXParticipant WHERE UserID = @u AND ObsNumber < 3"}
 
     Private Shared Sub InsertData(ByVal instance As String, ByVal tables() As String, ByVal inserts() As String)
+        Dim u As String = CStr(TestUser())
+        inserts = inserts.Select(Function(i) i.Replace("@u", u)).ToArray()
         For Each t As String In tables
-            Sql(instance, "DELETE FROM " & t & " WHERE UserID = 91212")
+            Sql(instance, "DELETE FROM " & t & " WHERE UserID = " & u)
         Next
         Sql(instance, "INSERT INTO ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) " &
-            "VALUES (91212, 601, 4, '912120004', 'WagesQ1', 'abc', 'Error', 'Rpt12 wages must be a number', NOW())")
+            "VALUES (" & u & ", 601, 4, '912120004', 'WagesQ1', 'abc', 'Error', 'Rpt12 wages must be a number', NOW())")
         For Each statement As String In inserts
             Sql(instance, statement)
         Next
@@ -66,11 +78,18 @@ Public Class ReportTests
     <InlineData("wiauser", "RV Summary Adult", "rptWIA_RVSummary_Adult", "MeasureAbbrv=EER|ReportedValue=50.00|ValidatedValue=75.00|PercentError=-33.33")>
     <InlineData("wiauser", "RV Summary Dislocated Worker", "rptWIA_RVSummary_DW", "MeasureAbbrv=ERR|ValidatedNumerator=3.00|ValidatedDenominator=5")>
     <InlineData("wiauser", "RV Summary NEG", "rptWIA_RVSummary_NEG", "MeasureAbbrv=AE|ReportedValue=8000.00|ValidatedValue=10000.00")>
+    <InlineData("wiauser", "DEV Summary Adult", "rptWIA_DEVSummaryAnalytical", "ColumnName=ParticipationDate|ReportedValue=2005-07-01|DEVIndicator=0")>
     <InlineData("wiauser", "ETA 9091 Table L", "rptETA9091TableLCol5", "Program=Adult|CompletedTraining=2|EnteredEmployment=1|EntryRelatedToTrainingRate=50.0")>
     <InlineData("wiauser", "ETA 9091 Table M", "rptETA9091TableM", "Program=Total Youth|TotalParticipantsServed=1|TotalExiters=1")>
     <InlineData("wiauser", "ETA 9091 Table N", "rptETA9091TableN", "ProgramActivity=Adult|TotalFederalSpending=1000.00|ParticipantsServed=2|CostPerParticipant=500.00")>
     <InlineData("wiauser", "ETA 9091 Table O", "rptETA9091TableO", "LocalAreaName=Rpt12 Area|O1=7")>
     <InlineData("wiauser", "Import Errors", "rptImportErrors", "FileType=WIA Extract File|ColumnValue=abc|ErrorMessage=Rpt12 wages must be a number")>
+    <InlineData("lxuser", "ETA 9002 A Summary", "rptLX9002ASummary", "RowLabel=Total Participants|Total=3")>
+    <InlineData("lxuser", "ETA 9002 B Summary", "rptLX9002BSummary", "RowLabel=Veteran Participants|Total=2")>
+    <InlineData("lxuser", "ETA 9002 C Summary", "rptLX9002CSummary", "RowLabel=Entered Employment Rate|Total=50.00")>
+    <InlineData("lxuser", "VETS 200 A DVOP", "rptVet200ADvop", "RowLabel=Participants Served|Total=1")>
+    <InlineData("lxuser", "VETS 200 B LVER", "rptVet200BLver", "RowLabel=Participants Served|Total=2")>
+    <InlineData("lxuser", "VETS 200 C DVOP and LVER", "rptVet200CDvopLver", "RowLabel=Participants Served|Total=3")>
     <InlineData("lxuser", "Import Errors", "rptImportErrors", "ObsNumber=4|ErrorMessage=Rpt12 wages must be a number")>
     Public Sub ReportOpensWithItsData(ByVal user As String, ByVal item As String, ByVal reportClass As String, ByVal expected As String)
         Dim main As frmMain = Session.LogOn(user, If(user = "wiauser", "wia2026", "lx2026"))
@@ -78,9 +97,10 @@ Public Class ReportTests
         uv.UserID = TestUser
         Save(uv)
         If user = "wiauser" Then
-            InsertData("WIADB Instance", {"WIAPerfGroup", "WIAParticipant", "WIAMetric", "WIARVCounts", "TableO", "ImportErrors"}, WIAData)
+            Sql("WIADB Instance", "DELETE r FROM DEVRow r JOIN DEVSample s ON s.ParticipantID = r.ParticipantID WHERE s.UserID = " & TestUser())
+            InsertData("WIADB Instance", {"DEVSample", "WIAPerfGroup", "WIAParticipant", "WIAMetric", "WIARVCounts", "TableO", "ImportErrors"}, WIAData)
         Else
-            InsertData("LXDB Instance", {"ImportErrors"}, {})
+            InsertData("LXDB Instance", {"LXPerfGroup", "LXParticipant", "ImportErrors"}, LXData)
         End If
 
         Dim report As ReportClass = OpenReport(main, item)
@@ -110,11 +130,10 @@ Public Class ReportTests
 
     <Fact>
     Public Sub UserTypeIsTheOneStoredForTheUser()
-        Sql("Metadata Instance", "INSERT IGNORE INTO Users (UserName, Password, ApplicationID, RoleID, IsWageUser) VALUES ('rpt12wage', '-', 1, 2, 1)")
         Session.LogOn("wiauser", "wia2026").Dispose()
         Assert.Equal(0, New clsReports("rptWIA_RVSummary_DW").getUserType())
         Dim uv As UserVariables = Session.Settings()
-        uv.UserID = CInt(Sql("Metadata Instance", "SELECT UserID FROM Users WHERE UserName = 'rpt12wage'"))
+        uv.UserID = TestUser()
         Save(uv)
         Assert.Equal(1, New clsReports("rptWIA_RVSummary_DW").getUserType())
     End Sub
