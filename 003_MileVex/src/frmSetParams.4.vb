@@ -444,6 +444,67 @@ Partial Public Class frmSetParams
     End Sub
     'CHANGE_ENDS PY Required and validate
 
+    ''' <summary>
+    ''' Clears the selections, the custom date ranges and the filters, as frmLXRepOptions.btnClear_Click
+    ''' does. A list filled from an empty table has no items and is left as it is.
+    ''' </summary>
+    Private Sub btnClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll.Click
+        Try
+            For Each cb As ComboBox In New ComboBox() {cbProgramYear, cbRptQtr, cbState, cbCaseManager, cbWIBName, cbOfficeName, cbUserField1, cbUserField2}
+                If cb.Items.Count > 0 Then cb.SelectedIndex = 0
+            Next
+            populateDynamicProgramRanges(Nothing)
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.DATA_ERROR, "Error clearing all fields.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs the performance outcome group calculation and then the metric calculation over the
+    ''' imported data with the saved options, as frmLXRepOptions.btnRecalc_Click does.
+    ''' </summary>
+    Private Sub btnRecalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalc.Click
+        Try
+            Me.lblErrMsg.Text = ""
+            If MsgBox("Are you sure you want to Re-Calculate the POG's and Metrics? Re-Calculation will overwrite the earlier calculations.", MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
+                Cursor.Current = Cursors.WaitCursor
+                If execCalc("spWIAExecPerformanceOutcomeGroupCalc") AndAlso execCalc("spWIAExecMetricCalc") Then
+                    Me.lblErrMsg.Text = "Re-Calculation Successful."
+                End If
+                Cursor.Current = Cursors.Arrow
+            End If
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error re-calculating the POG's and metrics.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs one calculation procedure on the WIA database; False after reporting its error.
+    ''' </summary>
+    Private Function execCalc(ByVal strSproc As String) As Boolean
+        Try
+            Dim db As Database = DatabaseFactory.CreateDatabase("WIADB Instance")
+            Dim cmd As DBCommandWrapper = db.GetStoredProcCommandWrapper(strSproc)
+            cmd.CommandTimeout = intCommandTimeout
+            db.ExecuteNonQuery(cmd)
+            cmd.Dispose()
+            Return True
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSproc)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' One handler serves the five filter lists, as in frmLXRepOptions: a change the user makes
+    ''' reminds to re-calculate; filling or clearing the lists shows nothing.
+    ''' </summary>
+    Private Sub cbFilter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbCaseManager.SelectedIndexChanged, cbOfficeName.SelectedIndexChanged, cbUserField1.SelectedIndexChanged, cbUserField2.SelectedIndexChanged, cbWIBName.SelectedIndexChanged
+        If CType(sender, ComboBox).Focused Then
+            MsgBox("Please click the 'Re-Calculate' button to re-calculate the POG's and metrics after all the filters have been selected. Unless the POG's and metrics are recalculated, the data shown is based on previous filters although the new filter selection is shown on the screen.")
+        End If
+    End Sub
+
     Private Sub dtpEmployStartDateDyn_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpEmployStartDateDyn.ValueChanged
         ' The pickers only feed the text boxes. The text box value is what gets validated and
         ' saved, and it is stored in the current culture's short date format. The other picker
