@@ -2,8 +2,8 @@
 -- In each user database (WIAData, LXData): the option lists (report types, program years,
 -- report quarters, cohorts, states, LX file type groups), the default cohort date ranges
 -- (view DefaultCohortRanges), each user's saved options (ReportingOptions) and custom cohort
--- ranges (ReportingOptionRanges), the views the calculations read (CurrentReportingOptions,
--- CurrentCohortRanges) and the procedures of both forms and of clsFilter (spGetFilters).
+-- ranges (ReportingOptionRanges), which the calculations read by UserID, and the procedures
+-- of both forms and of clsFilter (spGetFilters).
 -- In ZalleTiaData: MenuItems.LXGroupID and spUpdateMenuItems (LX menus follow the group).
 -- Lists are dropped and refilled on reload; saved options are kept.
 
@@ -106,15 +106,6 @@ CREATE TABLE IF NOT EXISTS ReportingOptionRanges (
     PRIMARY KEY (ApplicationID, UserID, CohortAbbrv)
 );
 
--- What the calculations use: the options saved last in this database (no row: none saved).
-CREATE OR REPLACE VIEW CurrentReportingOptions AS
-SELECT o.*, s.StateCode FROM ReportingOptions o JOIN States s ON s.StateID = o.StateID
-ORDER BY o.SavedAt DESC LIMIT 1;
-
-CREATE OR REPLACE VIEW CurrentCohortRanges AS
-SELECT r.CohortAbbrv, r.ProgramStartDate, r.ProgramEndDate
-FROM ReportingOptionRanges r
-JOIN CurrentReportingOptions o ON o.ApplicationID = r.ApplicationID AND o.UserID = r.UserID;
 
 DROP PROCEDURE IF EXISTS spGetReportingOptions;
 DROP PROCEDURE IF EXISTS spGetWIAProgramYearRanges;
@@ -143,15 +134,15 @@ BEGIN
     SELECT r.CohortAbbrv, r.ProgramStartDate, r.ProgramEndDate FROM ReportingOptionRanges r
     WHERE r.ApplicationID = ApplicationID AND r.UserID = UserID;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS CaseManager
-    FROM (SELECT DISTINCT CaseManager AS v FROM WIAParticipants WHERE CaseManager <> '') t;
+    FROM (SELECT DISTINCT p.CaseManager AS v FROM WIAParticipant p WHERE p.UserID = UserID AND p.CaseManager <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS WIBName
-    FROM (SELECT DISTINCT WIBName AS v FROM WIAParticipants WHERE WIBName <> '') t;
+    FROM (SELECT DISTINCT p.WIBName AS v FROM WIAParticipant p WHERE p.UserID = UserID AND p.WIBName <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS OfficeName
-    FROM (SELECT DISTINCT OfficeName AS v FROM WIAParticipants WHERE OfficeName <> '') t;
+    FROM (SELECT DISTINCT p.OfficeName AS v FROM WIAParticipant p WHERE p.UserID = UserID AND p.OfficeName <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS UserField1
-    FROM (SELECT DISTINCT UserField1 AS v FROM WIAParticipants WHERE UserField1 <> '') t;
+    FROM (SELECT DISTINCT p.UserField1 AS v FROM WIAParticipant p WHERE p.UserID = UserID AND p.UserField1 <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS UserField2
-    FROM (SELECT DISTINCT UserField2 AS v FROM WIAParticipants WHERE UserField2 <> '') t;
+    FROM (SELECT DISTINCT p.UserField2 AS v FROM WIAParticipant p WHERE p.UserID = UserID AND p.UserField2 <> '') t;
     SELECT StateID, StateName, StateCode FROM States ORDER BY StateName;
 END //
 
@@ -259,15 +250,6 @@ CREATE TABLE IF NOT EXISTS ReportingOptions (
 );
 CREATE TABLE IF NOT EXISTS ReportingOptionRanges LIKE WIAData.ReportingOptionRanges;
 
-CREATE OR REPLACE VIEW CurrentReportingOptions AS
-SELECT o.*, s.StateCode, g.CodeName AS LXGroupName FROM ReportingOptions o
-JOIN States s ON s.StateID = o.StateID JOIN LXGroups g ON g.CodeID = o.LXGroupID
-ORDER BY o.SavedAt DESC LIMIT 1;
-
-CREATE OR REPLACE VIEW CurrentCohortRanges AS
-SELECT r.CohortAbbrv, r.ProgramStartDate, r.ProgramEndDate
-FROM ReportingOptionRanges r
-JOIN CurrentReportingOptions o ON o.ApplicationID = r.ApplicationID AND o.UserID = r.UserID;
 
 DROP PROCEDURE IF EXISTS spGetLXReportingOptions;
 DROP PROCEDURE IF EXISTS spGetLXProgramYearRanges;
@@ -298,15 +280,20 @@ BEGIN
     FROM ReportingOptions o JOIN States s ON s.StateID = o.StateID
     WHERE o.ApplicationID = ApplicationID AND o.UserID = UserID;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS CaseManager
-    FROM (SELECT DISTINCT CaseManager AS v FROM LXParticipants WHERE CaseManager <> '') t;
+    FROM (SELECT p.CaseManager AS v FROM LXParticipant p WHERE p.UserID = UserID AND p.CaseManager <> ''
+          UNION SELECT e.CaseManager FROM LX9002EEmployer e WHERE e.UserID = UserID AND e.CaseManager <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS WIBName
-    FROM (SELECT DISTINCT WIBName AS v FROM LXParticipants WHERE WIBName <> '') t;
+    FROM (SELECT p.WIBName AS v FROM LXParticipant p WHERE p.UserID = UserID AND p.WIBName <> ''
+          UNION SELECT e.WIBName FROM LX9002EEmployer e WHERE e.UserID = UserID AND e.WIBName <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS OfficeName
-    FROM (SELECT DISTINCT OfficeName AS v FROM LXParticipants WHERE OfficeName <> '') t;
+    FROM (SELECT p.OfficeName AS v FROM LXParticipant p WHERE p.UserID = UserID AND p.OfficeName <> ''
+          UNION SELECT e.OfficeName FROM LX9002EEmployer e WHERE e.UserID = UserID AND e.OfficeName <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS UserField1
-    FROM (SELECT DISTINCT UserField1 AS v FROM LXParticipants WHERE UserField1 <> '') t;
+    FROM (SELECT p.UserField1 AS v FROM LXParticipant p WHERE p.UserID = UserID AND p.UserField1 <> ''
+          UNION SELECT e.UserField1 FROM LX9002EEmployer e WHERE e.UserID = UserID AND e.UserField1 <> '') t;
     SELECT ROW_NUMBER() OVER (ORDER BY v) AS RecordID, v AS UserField2
-    FROM (SELECT DISTINCT UserField2 AS v FROM LXParticipants WHERE UserField2 <> '') t;
+    FROM (SELECT p.UserField2 AS v FROM LXParticipant p WHERE p.UserID = UserID AND p.UserField2 <> ''
+          UNION SELECT e.UserField2 FROM LX9002EEmployer e WHERE e.UserID = UserID AND e.UserField2 <> '') t;
     SELECT CodeID, CodeName FROM LXGroups ORDER BY CodeID;
     SELECT r.CohortAbbrv, r.ProgramStartDate, r.ProgramEndDate FROM ReportingOptionRanges r
     WHERE r.ApplicationID = ApplicationID AND r.UserID = UserID;
