@@ -4,7 +4,7 @@
 -- (view DefaultCohortRanges), each user's saved options (ReportingOptions) and custom cohort
 -- ranges (ReportingOptionRanges), which the calculations read by UserID, and the procedures
 -- of both forms and of clsFilter (spGetFilters).
--- In ZalleTiaData: MenuItems.LXGroupID and spUpdateMenuItems (LX menus follow the group).
+-- In ZalleTiaData: LXGroupObjects and spUpdateMenuItems (LX menus follow the group).
 -- Lists are dropped and refilled on reload; saved options are kept.
 
 -- WIAData ------------------------------------------------------------------------------------
