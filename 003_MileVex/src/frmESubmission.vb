@@ -29,6 +29,39 @@ Partial Public Class frmESubmission
         + tNow.ToShortDateString.Replace("/", "") + tNow.ToShortTimeString.Replace(":", "").Replace(" ", "") + ".xml"
     End Sub
 
+    ''' <summary>
+    ''' Extracts the chosen type's data (DEV, RV or Both), turns it into a recordset and saves that
+    ''' as the XML file named by the settings in the XMLFilePath folder. No upload target exists, so
+    ''' the saved file is the result; the temporary files are removed in any case.
+    ''' </summary>
+    Private Sub btnExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExtract.Click
+        If Me.cbExtractType.SelectedItem Is Nothing Then
+            lblMessage.Text = "Please select the extract type."
+            Exit Sub
+        End If
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            lblMessage.Text = ""
+            Dim ds As DataSet = getDSforXMLExtract()
+            If ds.Tables.Count = 0 OrElse ds.Tables(0).Rows.Count = 0 Then
+                lblMessage.Text = "No data available for the " + Me.cbExtractType.SelectedItem.ToString + " extract."
+                Exit Sub
+            End If
+            Dim rs As ADODB.Recordset = getRSFromDS(ds)
+            If rs Is Nothing Then Exit Sub
+            Dim strXMLPath As String = New clsUserConfig().XMLFilePath.Trim
+            If strXMLPath <> "" AndAlso Not Directory.Exists(strXMLPath) Then Directory.CreateDirectory(strXMLPath)
+            rs.Save(strXMLPath + xmlExtractFileName, PersistFormatEnum.adPersistXML)
+            rs.Close()
+            lblMessage.Text = "The XML extract file has been created: " + strXMLPath + xmlExtractFileName
+        Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, EventImportance.Critical, EventID.GENERAL_ERROR, "Error creating the XML extract file.")
+        Finally
+            tempFileDelete()
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
     Private Function getRSFromDS(ByVal ds As DataSet) As ADODB.Recordset
 
         Dim rs As New Recordset
