@@ -16,8 +16,10 @@ Public Class DevTests
     End Function
 
     ''' <summary>A sampled participant of the user's whole elements reported as "&lt;ColumnName&gt;-&lt;id&gt;".</summary>
+    Private Shared seq As Integer = CInt(DateTime.Now.Ticks Mod 100000000)
+
     Private Shared Function AddSampled(ByVal instance As String, ByVal userID As Integer, ByVal fs As String) As Integer
-        Dim id As Integer = 2000000000 + CInt(DateTime.Now.Ticks Mod 100000000)
+        Dim id As Integer = 2000000000 + Threading.Interlocked.Increment(seq)
         Exec(instance, "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) VALUES (" & id & ", " & userID & ", '" & fs & "');" &
                        "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue) SELECT " & id & ", colID, CONCAT(ColumnName, '-', " & id & ") FROM DEVElement")
         Return id
@@ -162,6 +164,8 @@ Public Class DevTests
     Public Sub WorksheetNavigationStopsAtTheEnds()
         Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
         Dim id As Integer = AddSampled("LXDB Instance", 2, "")
+        ' Two records at least, so that Prev from the last one moves.
+        Dim other As Integer = AddSampled("LXDB Instance", 2, "")
         Try
             Using New Dialogs()
                 Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
@@ -177,6 +181,7 @@ Public Class DevTests
                 Assert.Equal(CInt(total) - 1 & " of " & total, frm.txtRowNum.Text)
             End Using
         Finally
+            RemoveSampled("LXDB Instance", other)
             RemoveSampled("LXDB Instance", id)
             main.Dispose()
         End Try
