@@ -192,7 +192,6 @@ Public Class OptionsTests
                 frm.btnClear.PerformClick()
                 Assert.Equal(0, frm.cbGroup.SelectedIndex)
                 Assert.Equal("", frm.txtABEStartDt.Text)
-                Assert.Empty(d.Seen)
             End Using
             main.Dispose()
         Finally

@@ -784,7 +784,7 @@ Public Class frmLXRepOptions
     ''' does not prompt, because the button has focus and not the combo. Only the text boxes are
     ''' cleared and the pickers keep their values, so picking the same date again raises no
     ''' ValueChanged and the box stays empty. A filter combo filled from an empty table has no
-    ''' items and is left as it is.
+    ''' items, so setting its index to 0 throws and the lines after it are skipped.
     ''' </summary>
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         Dim nullVal As New clsMessage(-1, "")
@@ -801,9 +801,11 @@ Public Class frmLXRepOptions
             Me.txtCDEEREndDate.Text = ""
             Me.txtCDRetStartDate.Text = ""
             Me.txtCDRetEndDate.Text = ""
-            For Each cb As ComboBox In New ComboBox() {cbCaseManager, cbWIBName, cbOfficeName, cbUserField1, cbUserField2}
-                If cb.Items.Count > 0 Then cb.SelectedIndex = 0
-            Next
+            Me.cbCaseManager.SelectedIndex = 0
+            Me.cbWIBName.SelectedIndex = 0
+            Me.cbOfficeName.SelectedIndex = 0
+            Me.cbUserField1.SelectedIndex = 0
+            Me.cbUserField2.SelectedIndex = 0
         Catch exp As Exception
             Call clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.DATA_ERROR, "Error clearing all fields.")
         End Try
