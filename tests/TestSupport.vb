@@ -94,3 +94,35 @@ Public Module Session
     End Function
 
 End Module
+
+''' <summary>
+''' SQL that the tests run to set up and read back data, on one of the program's data instances,
+''' with its values as parameters @p0, @p1, ...
+''' </summary>
+Public Module Db
+
+    Private Function Command(ByVal db As Microsoft.Practices.EnterpriseLibrary.Data.Database, ByVal text As String, ByVal values() As Object) As Microsoft.Practices.EnterpriseLibrary.Data.DBCommandWrapper
+        Dim cmd As Microsoft.Practices.EnterpriseLibrary.Data.DBCommandWrapper = db.GetSqlStringCommandWrapper(text)
+        For i As Integer = 0 To values.Length - 1
+            cmd.AddInParameter("@p" & i, If(TypeOf values(i) Is Integer, DbType.Int32, If(TypeOf values(i) Is Date, DbType.DateTime, DbType.String)), values(i))
+        Next
+        Return cmd
+    End Function
+
+    ''' <summary>Runs the text and gives the first column of its first row, or Nothing.</summary>
+    Public Function Execute(ByVal instance As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Dim db As Microsoft.Practices.EnterpriseLibrary.Data.Database = Microsoft.Practices.EnterpriseLibrary.Data.DatabaseFactory.CreateDatabase(instance)
+        Using cmd As Microsoft.Practices.EnterpriseLibrary.Data.DBCommandWrapper = Command(db, text, values)
+            Return db.ExecuteScalar(cmd)
+        End Using
+    End Function
+
+    ''' <summary>Runs the text and gives its first result table.</summary>
+    Public Function Table(ByVal instance As String, ByVal text As String, ByVal ParamArray values() As Object) As DataTable
+        Dim db As Microsoft.Practices.EnterpriseLibrary.Data.Database = Microsoft.Practices.EnterpriseLibrary.Data.DatabaseFactory.CreateDatabase(instance)
+        Using cmd As Microsoft.Practices.EnterpriseLibrary.Data.DBCommandWrapper = Command(db, text, values)
+            Return db.ExecuteDataSet(cmd).Tables(0)
+        End Using
+    End Function
+
+End Module
