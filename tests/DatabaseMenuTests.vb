@@ -22,20 +22,20 @@ Public Class DatabaseMenuTests
 
     Public Sub New()
         Dispose()
-        userID = CInt(Sql("Metadata Instance", "INSERT INTO Users (UserName, Password, Name, ApplicationID, RoleID) " &
+        userID = CInt(Db.Execute("Metadata Instance", "INSERT INTO Users (UserName, Password, Name, ApplicationID, RoleID) " &
             "SELECT @p0, @p1, 'Database menu tests', ApplicationID, (SELECT RoleID FROM Roles WHERE RoleName = 'Administrator') " &
             "FROM Applications WHERE ApplicationAbbrv = 'WIA'; SELECT LAST_INSERT_ID()", User, Security.Encrypt(Password)))
-        Sql("SystemData Instance", "INSERT INTO UserDBs (UserID, DBNamesID, IsActive) SELECT @p0, DBNamesID, 1 FROM DBNames WHERE DBName = 'WIAData'", userID)
+        Db.Execute("SystemData Instance", "INSERT INTO UserDBs (UserID, DBNamesID, IsActive) SELECT @p0, DBNamesID, 1 FROM DBNames WHERE DBName = 'WIAData'", userID)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Const mine As String = "SELECT DBNamesID FROM UserDBs WHERE UserID = (SELECT UserID FROM ZalleTiaData.Users WHERE UserName = @p0) " &
             "AND DBNamesID NOT IN (SELECT DBNamesID FROM UserDBs WHERE UserID <> (SELECT UserID FROM ZalleTiaData.Users WHERE UserName = @p0))"
-        For Each r As DataRow In Sql("SystemData Instance", "SELECT DBName, TempDBName, DBNamesID FROM DBNames WHERE DBNamesID IN (" & mine & ")", User).Tables(0).Rows
-            Sql("SystemData Instance", "DROP DATABASE IF EXISTS `" & CStr(r(0)) & "`; DROP DATABASE IF EXISTS `" & CStr(r(1)) & "`; " &
+        For Each r As DataRow In Db.Table("SystemData Instance", "SELECT DBName, TempDBName, DBNamesID FROM DBNames WHERE DBNamesID IN (" & mine & ")", User).Rows
+            Db.Execute("SystemData Instance", "DROP DATABASE IF EXISTS `" & CStr(r(0)) & "`; DROP DATABASE IF EXISTS `" & CStr(r(1)) & "`; " &
                 "DELETE FROM UserDBs WHERE DBNamesID = @p0; DELETE FROM DBNames WHERE DBNamesID = @p0", CInt(r(2)))
         Next
-        Sql("SystemData Instance", "DELETE FROM UserDBs WHERE UserID = (SELECT UserID FROM ZalleTiaData.Users WHERE UserName = @p0); " &
+        Db.Execute("SystemData Instance", "DELETE FROM UserDBs WHERE UserID = (SELECT UserID FROM ZalleTiaData.Users WHERE UserName = @p0); " &
             "DELETE FROM ZalleTiaData.Users WHERE UserName = @p0; DROP PROCEDURE IF EXISTS WIAData.spDbmProbe; DROP TABLE IF EXISTS WIAData.DbmRef, WIAData.DbmUser", User)
         For Each dir As String In IO.Directory.GetDirectories(userData, "Dbm*")
             IO.Directory.Delete(dir, True)
@@ -43,20 +43,9 @@ Public Class DatabaseMenuTests
         IO.File.WriteAllText(cfgFile, cfgText)
     End Sub
 
-    ''' <summary>Runs SQL with parameters @p0, @p1 ... on an instance; a SELECT gives a DataSet.</summary>
-    Private Shared Function Sql(ByVal instance As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim db As Database = DatabaseFactory.CreateDatabase(instance)
-        Dim cmd As DBCommandWrapper = db.GetSqlStringCommandWrapper(text)
-        For i As Integer = 0 To values.Length - 1
-            cmd.AddInParameter("@p" & i, If(TypeOf values(i) Is Integer, DbType.Int32, DbType.String), values(i))
-        Next
-        If text.StartsWith("SELECT") Then Return db.ExecuteDataSet(cmd)
-        Return db.ExecuteScalar(cmd)
-    End Function
-
     ''' <summary>Makes a database for the user as New DB does (it becomes the active one).</summary>
     Private Sub MakeDB(ByVal name As String)
-        Sql("SystemData Instance", "CALL spADDnSaveAsDB('WIA', @p0, '', @p1, '', 'NEW', @s, @m, @d, @t)", name, userID)
+        Db.Execute("SystemData Instance", "CALL spADDnSaveAsDB('WIA', @p0, '', @p1, '', 'NEW', @s, @m, @d, @t)", name, userID)
     End Sub
 
     Private Function DataSetting(ByVal connectionString As String, ByVal parameter As String) As String
@@ -91,7 +80,7 @@ Public Class DatabaseMenuTests
 
     <Fact>
     Public Sub NewDBMakesAnEmptyDatabaseWithTheTemplatesProceduresAndOpensIt()
-        Sql("SystemData Instance", "CREATE PROCEDURE WIAData.spDbmProbe() SELECT DATABASE() AS Db; " &
+        Db.Execute("SystemData Instance", "CREATE PROCEDURE WIAData.spDbmProbe() SELECT DATABASE() AS Db; " &
             "CREATE TABLE WIAData.DbmRef (Code INT); INSERT INTO WIAData.DbmRef VALUES (1); CREATE TABLE WIAData.DbmUser (UserID INT); INSERT INTO WIAData.DbmUser VALUES (1)")
         Dim main As frmMain = Session.LogOn(User, Password)
         Dim seen As String = Click(main, "&New DB", Function(f) Answer(f, tag & "A"))
@@ -102,25 +91,25 @@ Public Class DatabaseMenuTests
         Assert.Equal("WIA_" & tag & "A_Temp", DataSetting("WIATempDB Sql Connection String", "Database"))
         Assert.True(IO.Directory.Exists(userData & tag & "A/Data"))
         ' The template's tables, with the rows only of those without a UserID (reference data).
-        Dim rows As DataRow = Sql("SystemData Instance", "SELECT (SELECT COUNT(*) FROM `WIA_" & tag & "A`.DbmRef), (SELECT COUNT(*) FROM `WIA_" & tag & "A`.DbmUser)").Tables(0).Rows(0)
+        Dim rows As DataRow = Db.Table("SystemData Instance", "SELECT (SELECT COUNT(*) FROM `WIA_" & tag & "A`.DbmRef), (SELECT COUNT(*) FROM `WIA_" & tag & "A`.DbmUser)").Rows(0)
         Assert.Equal({1, 0}, rows.ItemArray.Select(Function(n) CInt(n)))
         ' A procedure of WIAData runs in the new database, copied there by the stand-in.
-        Dim db As Database = DatabaseFactory.CreateDatabase("WIADB Instance")
-        Assert.Equal("WIA_" & tag & "A", db.ExecuteScalar(db.GetStoredProcCommandWrapper("spDbmProbe")))
+        Dim wia As Database = DatabaseFactory.CreateDatabase("WIADB Instance")
+        Assert.Equal("WIA_" & tag & "A", wia.ExecuteScalar(wia.GetStoredProcCommandWrapper("spDbmProbe")))
         main.Dispose()
     End Sub
 
     <Fact>
     Public Sub SaveDBCopiesTheActiveDatabaseWithItsRowsAndOpensTheCopy()
         MakeDB(tag & "A")
-        Sql("SystemData Instance", "CREATE TABLE `WIA_" & tag & "A`.DbmRows (ID INT); INSERT INTO `WIA_" & tag & "A`.DbmRows VALUES (7)")
+        Db.Execute("SystemData Instance", "CREATE TABLE `WIA_" & tag & "A`.DbmRows (ID INT); INSERT INTO `WIA_" & tag & "A`.DbmRows VALUES (7)")
         Dim main As frmMain = Session.LogOn(User, Password)
         Dim seen As String = Click(main, "&Save DB", Function(f) Answer(f, tag & "B"))
 
         Assert.Contains("The database " & tag & "A has been saved as " & tag & "B, which is now open.", seen)
         Assert.Equal("Database: " & tag & "B", main.stbrMain.Text)
-        Assert.Equal(7, CInt(Sql("SystemData Instance", "SELECT ID FROM `WIA_" & tag & "B`.DbmRows").Tables(0).Rows(0)(0)))
-        Assert.Equal("template=WIAData", Sql("SystemData Instance", "SELECT SCHEMA_COMMENT FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = @p0", "WIA_" & tag & "B").Tables(0).Rows(0)(0))
+        Assert.Equal(7, CInt(Db.Execute("SystemData Instance", "SELECT ID FROM `WIA_" & tag & "B`.DbmRows")))
+        Assert.Equal("template=WIAData", Db.Execute("SystemData Instance", "SELECT SCHEMA_COMMENT FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = @p0", "WIA_" & tag & "B"))
         main.Dispose()
     End Sub
 
@@ -135,7 +124,7 @@ Public Class DatabaseMenuTests
         Dim logFile As String = Text.RegularExpressions.Regex.Match(seen, "logfile at (.+) for further").Groups(1).Value
         Assert.Contains("A database named " & tag & "A already exists. Please choose another name.", IO.File.ReadAllText(logFile))
         Assert.Equal("Database: " & tag & "A", main.stbrMain.Text)
-        Assert.Equal(2, CInt(Sql("SystemData Instance", "SELECT COUNT(*) FROM UserDBs WHERE UserID = @p0", userID).Tables(0).Rows(0)(0)))
+        Assert.Equal(2, CInt(Db.Execute("SystemData Instance", "SELECT COUNT(*) FROM UserDBs WHERE UserID = @p0", userID)))
         main.Dispose()
     End Sub
 

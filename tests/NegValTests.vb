@@ -21,14 +21,14 @@ Public Class NegValTests
     Private Shared Sub WithAreas(ByVal test As Action(Of frmMain))
         Dim name As String = UserTests.AddUser("negval123")
         Try
-            UserTests.RunSql("INSERT INTO WIAData.TableO (UserID, LocalAreaName, ETAAssignedNumber, O1, O9, O14) " &
-                             "SELECT u.UserID, a.Name, a.ETA, a.O1, a.O9, a.O14 FROM Users u, (SELECT 'Area B' AS Name, '20002' AS ETA, '12' AS O1, '70' AS O9, '68.4' AS O14 " &
-                             "UNION ALL SELECT 'Area A', '10001', '5', '71', '72.0' UNION ALL SELECT 'Area C', '30003', '9', '69', '66.1') a WHERE u.UserName = @u", name)
+            Db.Execute("Metadata Instance", "INSERT INTO WIAData.TableO (UserID, LocalAreaName, ETAAssignedNumber, O1, O9, O14) " &
+                "SELECT u.UserID, a.Name, a.ETA, a.O1, a.O9, a.O14 FROM Users u, (SELECT 'Area B' AS Name, '20002' AS ETA, '12' AS O1, '70' AS O9, '68.4' AS O14 " &
+                "UNION ALL SELECT 'Area A', '10001', '5', '71', '72.0' UNION ALL SELECT 'Area C', '30003', '9', '69', '66.1') a WHERE u.UserName = @p0", name)
             Dim main As frmMain = Session.LogOn(name, "negval123")
             test(main)
             main.Dispose()
         Finally
-            UserTests.RunSql("DELETE FROM WIAData.TableO WHERE UserID IN (SELECT UserID FROM Users WHERE UserName = @u)", name)
+            Db.Execute("Metadata Instance", "DELETE FROM WIAData.TableO WHERE UserID IN (SELECT UserID FROM Users WHERE UserName = @p0)", name)
             UserTests.DeleteUser(name)
         End Try
     End Sub

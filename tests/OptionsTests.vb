@@ -1,6 +1,5 @@
 Imports MileVex
 Imports ZalleTia
-Imports Microsoft.Practices.EnterpriseLibrary.Data
 
 ''' <summary>
 ''' Reporting options: WIA frmSetParams and LX frmLXRepOptions, opened from the tree.
@@ -25,13 +24,9 @@ Public Class OptionsTests
         Return CType(cb.SelectedItem, clsMessage).Message
     End Function
 
-    Private Shared Function Sql(ByVal instance As String, ByVal text As String) As Object
-        Return DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, text)
-    End Function
-
     ''' <summary>Removes the user's saved options, which the other developers' calculations would read.</summary>
     Private Shared Sub Forget(ByVal instance As String, ByVal userID As Integer)
-        Sql(instance, "DELETE o, r FROM ReportingOptions o LEFT JOIN ReportingOptionRanges r ON r.UserID = o.UserID WHERE o.UserID = " & userID)
+        Db.Execute(instance, "DELETE o, r FROM ReportingOptions o LEFT JOIN ReportingOptionRanges r ON r.UserID = o.UserID WHERE o.UserID = @p0", userID)
     End Sub
 
     <Fact>
@@ -98,7 +93,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub WiaFilterRecalculateListFiltersAndClearAll()
-        Sql("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, CaseManager, ParticipationDate, ExitDate, WagesQ1) VALUES (1, 0, '999000001', 'DW', 'Options Test A', '2004-01-01', '2004-06-01', 100), (1, 0, '999000002', 'DW', 'Options Test B', '2004-01-01', '2004-06-01', 100)")
+        Db.Execute("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, CaseManager, ParticipationDate, ExitDate, WagesQ1) VALUES (1, 0, '999000001', 'DW', 'Options Test A', '2004-01-01', '2004-06-01', 100), (1, 0, '999000002', 'DW', 'Options Test B', '2004-01-01', '2004-06-01', 100)")
         Try
             Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
             Dim frm As frmSetParams = Open(Of frmSetParams)(main, "Set Parameters")
@@ -123,7 +118,7 @@ Public Class OptionsTests
                 Assert.Equal(2, d.Seen.Count)
             End Using
             ' The groups are calculated with the saved filter: only case manager A's exiter counts.
-            Assert.Equal("Options Test A", Sql("WIADB Instance", "SELECT GROUP_CONCAT(p.CaseManager) FROM WIAPerfGroup g JOIN WIAParticipant p ON p.ParticipantID = g.ParticipantID WHERE p.CaseManager LIKE 'Options Test%'"))
+            Assert.Equal("Options Test A", Db.Execute("WIADB Instance", "SELECT GROUP_CONCAT(p.CaseManager) FROM WIAPerfGroup g JOIN WIAParticipant p ON p.ParticipantID = g.ParticipantID WHERE p.CaseManager LIKE 'Options Test%'"))
 
             Dim fltr As New clsFilter
             fltr.path = System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir") & System.Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName")
@@ -146,9 +141,9 @@ Public Class OptionsTests
             End Using
             main.Dispose()
         Finally
-            Sql("WIADB Instance", "DELETE FROM WIAParticipant WHERE CaseManager LIKE 'Options Test%'")
+            Db.Execute("WIADB Instance", "DELETE FROM WIAParticipant WHERE CaseManager LIKE 'Options Test%'")
             Forget("WIADB Instance", 1)
-            Sql("WIADB Instance", "CALL spWIAExecPerformanceOutcomeGroupCalc()")
+            Db.Execute("WIADB Instance", "CALL spWIAExecPerformanceOutcomeGroupCalc()")
         End Try
     End Sub
 
@@ -209,7 +204,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub LxGroupSwitchAsksThenReachesImportFileTypeAndMenus()
-        Sql("Metadata Instance", "INSERT INTO MenuItems (ApplicationID, NodeID, MenuItem, FormName, FormType) VALUES (2, 202, 'Options Test 9002E', 'frmLX9002SourceTable', 'FORM')")
+        Db.Execute("Metadata Instance", "INSERT INTO MenuItems (ApplicationID, NodeID, MenuItem, FormName, FormType) VALUES (2, 202, 'Options Test 9002E', 'frmLX9002SourceTable', 'FORM')")
         Try
             Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
             Dim frm As frmLXRepOptions = Open(Of frmLXRepOptions)(main, "Report Options")
@@ -230,16 +225,16 @@ Public Class OptionsTests
                 reply = DialogResult.Yes
                 PickGroup(frm, "9002 E")
                 Assert.Equal("9002 E", Session.Settings().ImportFileType)
-                Assert.Equal(1, CInt(Sql("Metadata Instance", "SELECT Active FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")))
+                Assert.Equal(1, CInt(Db.Execute("Metadata Instance", "SELECT Active FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")))
                 frm.btnRecalc.PerformClick()
                 Assert.Equal("Re-Calculation Successful.", frm.lblErrMsg.Text)
                 PickGroup(frm, "9002 A-D / VETS 200")
-                Assert.Equal(0, CInt(Sql("Metadata Instance", "SELECT Active FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")))
+                Assert.Equal(0, CInt(Db.Execute("Metadata Instance", "SELECT Active FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")))
                 Assert.Equal(asked + 4, d.Seen.Count)
             End Using
             main.Dispose()
         Finally
-            Sql("Metadata Instance", "DELETE FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")
+            Db.Execute("Metadata Instance", "DELETE FROM MenuItems WHERE MenuItem = 'Options Test 9002E'")
         End Try
     End Sub
 

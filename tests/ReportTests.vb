@@ -1,6 +1,5 @@
 Imports System.Reflection
 Imports CrystalDecisions.CrystalReports.Engine
-Imports Microsoft.Practices.EnterpriseLibrary.Data
 Imports MileVex
 Imports TalleTia
 Imports ZalleTia
@@ -10,10 +9,6 @@ Imports ZalleTia
 ''' clsReports gets for it; the parameter rules of clsReports; the users' guides of the Help menu.
 ''' </summary>
 Public Class ReportTests
-
-    Private Shared Function Sql(ByVal instance As String, ByVal text As String) As Object
-        Return DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, text)
-    End Function
 
     ''' <summary>Selects the Reports node and clicks the report's menu item as a user would.</summary>
     Private Shared Function OpenReport(ByVal main As frmMain, ByVal item As String) As ReportClass
@@ -39,37 +34,36 @@ Public Class ReportTests
 
     ''' <summary>Rows of a user of the tests' own, so other work in the shared databases doesn't show.</summary>
     Private Shared Function TestUser() As Integer
-        Sql("Metadata Instance", "INSERT IGNORE INTO Users (UserName, Password, ApplicationID, RoleID, IsWageUser) VALUES ('rpt12wage', '-', 1, 2, 1)")
-        Return CInt(Sql("Metadata Instance", "SELECT UserID FROM Users WHERE UserName = 'rpt12wage'"))
+        Return CInt(Db.Execute("Metadata Instance", "INSERT IGNORE INTO Users (UserName, Password, ApplicationID, RoleID, IsWageUser) VALUES (@p0, '-', 1, 2, 1); " &
+            "SELECT UserID FROM Users WHERE UserName = @p0", "rpt12wage"))
     End Function
 
     Private Shared ReadOnly WIAData() As String = {
         "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, ParticipationDate, ExitDate, ReceivedTraining, WagesQ1) VALUES " &
-        "(@u, 1, '912120001', 'Adult', '2005-07-01', '2006-01-31', 1, 5000), (@u, 2, '912120002', 'Adult', '2005-08-01', NULL, 1, 0), (@u, 3, '912120003', 'OY', '2005-07-01', '2006-02-28', 0, 0)",
-        "INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', ObsNumber) FROM WIAParticipant WHERE UserID = @u",
+        "(@p0, 1, '912120001', 'Adult', '2005-07-01', '2006-01-31', 1, 5000), (@p0, 2, '912120002', 'Adult', '2005-08-01', NULL, 1, 0), (@p0, 3, '912120003', 'OY', '2005-07-01', '2006-02-28', 0, 0)",
+        "INSERT INTO WIAPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT(FundingStreamAbbrv, '-CR-', ObsNumber) FROM WIAParticipant WHERE UserID = @p0",
         "INSERT INTO WIAMetric (UserID, FundingStreamAbbrv, MeasureAbbrv, MeasureName, Numerator, Denominator, Result) VALUES " &
-        "(@u, 'Adult', 'EER', 'Entered Employment Rate', 3, 4, 75), (@u, 'DW', 'ERR', 'Employment Retention Rate', 3, 5, 60), (@u, 'NEG', 'AE', 'Average Earnings', 30000, 3, 10000)",
-        "INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue) VALUES (@u, 602, 'Adult-EER-Num', 2), (@u, 602, 'Adult-EER-Den', 4), " &
-        "(@u, 602, 'NEG-AE-Num', 24000), (@u, 602, 'NEG-AE-Den', 3), (@u, 602, 'Adult-Spending', 1000)",
-        "INSERT INTO TableO (UserID, ETAAssignedNumber, LocalAreaName, O1) VALUES (@u, '@u', 'Rpt12 Area', '7')",
-        "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) SELECT ParticipantID, UserID, FundingStreamAbbrv FROM WIAParticipant WHERE UserID = @u AND ObsNumber = 1",
-        "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue, DEVIndicator) SELECT s.ParticipantID, e.colID, '2005-07-01', 0 FROM DEVSample s, DEVElement e WHERE s.UserID = @u AND e.ColumnName = 'ParticipationDate'"}
+        "(@p0, 'Adult', 'EER', 'Entered Employment Rate', 3, 4, 75), (@p0, 'DW', 'ERR', 'Employment Retention Rate', 3, 5, 60), (@p0, 'NEG', 'AE', 'Average Earnings', 30000, 3, 10000)",
+        "INSERT INTO WIARVCounts (UserID, FileRecordLayoutTypeID, ItemCode, ReportedValue) VALUES (@p0, 602, 'Adult-EER-Num', 2), (@p0, 602, 'Adult-EER-Den', 4), " &
+        "(@p0, 602, 'NEG-AE-Num', 24000), (@p0, 602, 'NEG-AE-Den', 3), (@p0, 602, 'Adult-Spending', 1000)",
+        "INSERT INTO TableO (UserID, ETAAssignedNumber, LocalAreaName, O1) VALUES (@p0, @p0, 'Rpt12 Area', '7')",
+        "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) SELECT ParticipantID, UserID, FundingStreamAbbrv FROM WIAParticipant WHERE UserID = @p0 AND ObsNumber = 1",
+        "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue, DEVIndicator) SELECT s.ParticipantID, e.colID, '2005-07-01', 0 FROM DEVSample s, DEVElement e WHERE s.UserID = @p0 AND e.ColumnName = 'ParticipationDate'"}
 
     Private Shared ReadOnly LXData() As String = {
         "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate, ExitDate, Veteran, DVOPService, LVERService) VALUES " &
-        "(@u, 1, '912120001', '2005-07-01', '2006-01-31', 1, 1, 0), (@u, 2, '912120002', '2005-08-01', '2006-01-31', 1, 0, 1), (@u, 3, '912120003', '2005-09-01', NULL, 0, 0, 1)",
-        "INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT('LX-EER-', ObsNumber) FROM LXParticipant WHERE UserID = @u AND ObsNumber < 3"}
+        "(@p0, 1, '912120001', '2005-07-01', '2006-01-31', 1, 1, 0), (@p0, 2, '912120002', '2005-08-01', '2006-01-31', 1, 0, 1), (@p0, 3, '912120003', '2005-09-01', NULL, 0, 0, 1)",
+        "INSERT INTO LXPerfGroup (UserID, ParticipantID, GroupID) SELECT UserID, ParticipantID, CONCAT('LX-EER-', ObsNumber) FROM LXParticipant WHERE UserID = @p0 AND ObsNumber < 3"}
 
     Private Shared Sub InsertData(ByVal instance As String, ByVal tables() As String, ByVal inserts() As String)
-        Dim u As String = CStr(TestUser())
-        inserts = inserts.Select(Function(i) i.Replace("@u", u)).ToArray()
+        Dim u As Integer = TestUser()
         For Each t As String In tables
-            Sql(instance, "DELETE FROM " & t & " WHERE UserID = " & u)
+            Db.Execute(instance, "DELETE FROM " & t & " WHERE UserID = @p0", u)
         Next
-        Sql(instance, "INSERT INTO ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) " &
-            "VALUES (" & u & ", 601, 4, '912120004', 'WagesQ1', 'abc', 'Error', 'Rpt12 wages must be a number', NOW())")
+        Db.Execute(instance, "INSERT INTO ImportErrors (UserID, FileRecordLayoutTypeID, ObsNumber, RecordIdentifier, ColumnName, ColumnValue, ErrorType, ErrorMessage, ImportDate) " &
+            "VALUES (@p0, 601, 4, '912120004', 'WagesQ1', 'abc', 'Error', 'Rpt12 wages must be a number', NOW())", u)
         For Each statement As String In inserts
-            Sql(instance, statement)
+            Db.Execute(instance, statement, u)
         Next
     End Sub
 
@@ -97,7 +91,7 @@ Public Class ReportTests
         uv.UserID = TestUser
         Save(uv)
         If user = "wiauser" Then
-            Sql("WIADB Instance", "DELETE r FROM DEVRow r JOIN DEVSample s ON s.ParticipantID = r.ParticipantID WHERE s.UserID = " & TestUser())
+            Db.Execute("WIADB Instance", "DELETE r FROM DEVRow r JOIN DEVSample s ON s.ParticipantID = r.ParticipantID WHERE s.UserID = @p0", TestUser())
             InsertData("WIADB Instance", {"DEVSample", "WIAPerfGroup", "WIAParticipant", "WIAMetric", "WIARVCounts", "TableO", "ImportErrors"}, WIAData)
         Else
             InsertData("LXDB Instance", {"LXPerfGroup", "LXParticipant", "ImportErrors"}, LXData)

@@ -1,6 +1,5 @@
 Imports MileVex
 Imports ZalleTia
-Imports Microsoft.Practices.EnterpriseLibrary.Data
 
 ''' <summary>
 ''' Tools: Add User, Change Password, Change User Details, Comments and About, opened from the
@@ -18,28 +17,19 @@ Public Class UserTests
         Return main.ActiveMdiChild
     End Function
 
-    Friend Shared Sub RunSql(ByVal sql As String, ByVal userName As String, Optional ByVal password As String = "")
-        Dim db As Database = DatabaseFactory.CreateDatabase("Metadata Instance")
-        Dim cmd As DBCommandWrapper = db.GetSqlStringCommandWrapper(sql)
-        cmd.AddInParameter("@u", DbType.String, userName)
-        cmd.AddInParameter("@p", DbType.String, Security.Encrypt(password))
-        db.ExecuteNonQuery(cmd)
-        cmd.Command.Connection.Close()
-    End Sub
-
     ''' <summary>A throwaway WIA user (role User, WIAData active): its login id.</summary>
     Friend Shared Function AddUser(ByVal password As String) As String
         Dim name As String = "t" & Guid.NewGuid.ToString("N").Substring(0, 12)
-        RunSql("INSERT INTO Users (UserName, Password, Name, EmailAddress, ApplicationID, RoleID) " &
-               "SELECT @u, @p, 'Temp User', '', a.ApplicationID, r.RoleID FROM Applications a, Roles r WHERE a.ApplicationAbbrv = 'WIA' AND r.RoleName = 'User'; " &
-               "INSERT INTO WIALXSystem.UserDBs (UserID, DBNamesID, IsActive) " &
-               "SELECT u.UserID, d.DBNamesID, 1 FROM Users u, WIALXSystem.DBNames d WHERE u.UserName = @u AND d.DBName = 'WIAData'", name, password)
+        Db.Execute("Metadata Instance", "INSERT INTO Users (UserName, Password, Name, EmailAddress, ApplicationID, RoleID) " &
+            "SELECT @p0, @p1, 'Temp User', '', a.ApplicationID, r.RoleID FROM Applications a, Roles r WHERE a.ApplicationAbbrv = 'WIA' AND r.RoleName = 'User'; " &
+            "INSERT INTO WIALXSystem.UserDBs (UserID, DBNamesID, IsActive) " &
+            "SELECT u.UserID, d.DBNamesID, 1 FROM Users u, WIALXSystem.DBNames d WHERE u.UserName = @p0 AND d.DBName = 'WIAData'", name, Security.Encrypt(password))
         Return name
     End Function
 
     Friend Shared Sub DeleteUser(ByVal name As String)
-        RunSql("DELETE FROM WIALXSystem.UserDBs WHERE UserID IN (SELECT UserID FROM Users WHERE UserName = @u); " &
-               "DELETE FROM Users WHERE UserName = @u", name)
+        Db.Execute("Metadata Instance", "DELETE FROM WIALXSystem.UserDBs WHERE UserID IN (SELECT UserID FROM Users WHERE UserName = @p0); " &
+            "DELETE FROM Users WHERE UserName = @p0", name)
     End Sub
 
     Private Shared Sub FillAddUser(ByVal f As frmAddUser, ByVal loginID As String)
