@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports Microsoft.Practices.EnterpriseLibrary.Data
 Imports MileVex
 Imports ZalleTia
 
@@ -11,22 +10,18 @@ Imports ZalleTia
 ''' </summary>
 Public Class DevTests
 
-    Private Shared Function Exec(ByVal instance As String, ByVal sql As String) As Object
-        Return DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, sql)
-    End Function
-
     ''' <summary>A sampled participant of the user's whole elements reported as "&lt;ColumnName&gt;-&lt;id&gt;".</summary>
     Private Shared seq As Integer = CInt(DateTime.Now.Ticks Mod 100000000)
 
     Private Shared Function AddSampled(ByVal instance As String, ByVal userID As Integer, ByVal fs As String) As Integer
         Dim id As Integer = 2000000000 + Threading.Interlocked.Increment(seq)
-        Exec(instance, "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) VALUES (" & id & ", " & userID & ", '" & fs & "');" &
-                       "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue) SELECT " & id & ", colID, CONCAT(ColumnName, '-', " & id & ") FROM DEVElement")
+        Db.Execute(instance, "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) VALUES (@p0, @p1, @p2);" &
+                             "INSERT INTO DEVRow (ParticipantID, colID, ReportedValue) SELECT @p0, colID, CONCAT(ColumnName, '-', @p0) FROM DEVElement", id, userID, fs)
         Return id
     End Function
 
     Private Shared Sub RemoveSampled(ByVal instance As String, ByVal id As Integer)
-        Exec(instance, "DELETE FROM DEVRow WHERE ParticipantID = " & id & "; DELETE FROM DEVSample WHERE ParticipantID = " & id)
+        Db.Execute(instance, "DELETE FROM DEVRow WHERE ParticipantID = @p0; DELETE FROM DEVSample WHERE ParticipantID = @p0", id)
     End Sub
 
     Private Shared Function Open(ByVal main As frmMain, ByVal node As String, Optional ByVal menuPath() As String = Nothing) As Form
@@ -70,7 +65,7 @@ Public Class DevTests
     <Fact>
     Public Sub LXSampleIsDrawnAfterConfirmingAndARedrawAsksFirst()
         Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
-        Dim id As Integer = CInt(Exec("LXDB Instance", "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate) VALUES (2, 1, '999000001', '2006-01-01'); SELECT LAST_INSERT_ID()"))
+        Dim id As Integer = CInt(Db.Execute("LXDB Instance", "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate) VALUES (@p0, @p1, @p2, @p3); SELECT LAST_INSERT_ID()", 2, 1, "999000001", "2006-01-01"))
         Try
             Open(main, "DEV Worksheet")
             Dim reply As DialogResult = DialogResult.OK
@@ -80,18 +75,18 @@ Public Class DevTests
                                    End Function)
                 FindMenu(main, {"DEV &Sample", "&Draw DEV Sample"}).PerformClick()
                 Assert.EndsWith(": DEV Sample has been drawn.", d.Seen.Last)
-                Dim drawn As Object = Exec("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = 2")
-                Assert.InRange(CInt(Exec("LXDB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = 2")), 1, 25)
-                Assert.Equal(0, CInt(Exec("LXDB Instance", "SELECT COUNT(*) FROM DEVSample s LEFT JOIN LXParticipant p ON p.ParticipantID = s.ParticipantID AND p.UserID = 2 WHERE s.UserID = 2 AND p.ParticipantID IS NULL")))
+                Dim drawn As Object = Db.Execute("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = @p0", 2)
+                Assert.InRange(CInt(Db.Execute("LXDB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = @p0", 2)), 1, 25)
+                Assert.Equal(0, CInt(Db.Execute("LXDB Instance", "SELECT COUNT(*) FROM DEVSample s LEFT JOIN LXParticipant p ON p.ParticipantID = s.ParticipantID AND p.UserID = @p0 WHERE s.UserID = @p0 AND p.ParticipantID IS NULL", 2)))
 
                 reply = DialogResult.Cancel
                 d.Seen.Clear()
                 FindMenu(main, {"DEV &Sample", "&Draw DEV Sample"}).PerformClick()
                 Assert.Equal({"Confirm: DEV Sampling. Previous sample will be overwritten. Are you sure?"}, d.Seen.ToArray)
-                Assert.Equal(drawn, Exec("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = 2"))
+                Assert.Equal(drawn, Db.Execute("LXDB Instance", "SELECT GROUP_CONCAT(ParticipantID ORDER BY ParticipantID) FROM DEVSample WHERE UserID = @p0", 2))
             End Using
         Finally
-            Exec("LXDB Instance", "DELETE FROM LXParticipant WHERE ParticipantID = " & id)
+            Db.Execute("LXDB Instance", "DELETE FROM LXParticipant WHERE ParticipantID = @p0", id)
             RemoveSampled("LXDB Instance", id)
             main.Dispose()
         End Try
@@ -100,20 +95,20 @@ Public Class DevTests
     <Fact>
     Public Sub WIASampleIsDrawnPerFundingStreamByThePSUOfTheMenu()
         Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
-        Dim id As Integer = CInt(Exec("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, OfficeName, ParticipationDate) VALUES (1, 1, '999000002', 'YY', 'DevTest Office', '2006-01-01'); SELECT LAST_INSERT_ID()"))
+        Dim id As Integer = CInt(Db.Execute("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, OfficeName, ParticipationDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5); SELECT LAST_INSERT_ID()", 1, 1, "999000002", "YY", "DevTest Office", "2006-01-01"))
         Try
             Using d As New Dialogs()
                 Open(main, "DEV", {"DEV &Sample", "Office PSU"})
                 Assert.StartsWith("Confirm: WIA DEV Basic (OFFICE PSU) Sampling", d.Seen(0))
-                Dim total As Integer = CInt(Exec("WIADB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = 1"))
+                Dim total As Integer = CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = @p0", 1))
                 Assert.Contains("WIA DEV basic sample drawn by Office: ", d.Seen(1))
                 Assert.Contains("(" & total & " in all)", d.Seen(1))
             End Using
-            Assert.Equal(0, CInt(Exec("WIADB Instance", "SELECT COUNT(*) FROM (SELECT FundingStreamAbbrv FROM DEVSample WHERE UserID = 1 GROUP BY FundingStreamAbbrv HAVING COUNT(*) > 25) x")))
-            Assert.Equal("Office", Exec("WIADB Instance", "SELECT DISTINCT PSUType FROM DEVSample WHERE UserID = 1"))
-            Assert.Equal("DevTest Office", Exec("WIADB Instance", "SELECT ReportedValue FROM DEVRow WHERE colID = 4 AND ParticipantID = " & id))
+            Assert.Equal(0, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM (SELECT FundingStreamAbbrv FROM DEVSample WHERE UserID = @p0 GROUP BY FundingStreamAbbrv HAVING COUNT(*) > @p1) x", 1, 25)))
+            Assert.Equal("Office", Db.Execute("WIADB Instance", "SELECT DISTINCT PSUType FROM DEVSample WHERE UserID = @p0", 1))
+            Assert.Equal("DevTest Office", Db.Execute("WIADB Instance", "SELECT ReportedValue FROM DEVRow WHERE colID = @p0 AND ParticipantID = @p1", 4, id))
         Finally
-            Exec("WIADB Instance", "DELETE FROM WIAParticipant WHERE ParticipantID = " & id)
+            Db.Execute("WIADB Instance", "DELETE FROM WIAParticipant WHERE ParticipantID = @p0", id)
             RemoveSampled("WIADB Instance", id)
             main.Dispose()
         End Try
@@ -152,7 +147,7 @@ Public Class DevTests
                 Assert.Equal("Record Validated", frm.lblValidated.Text)
                 frm.btnExit.PerformClick()
                 Assert.Equal(validated + 1, CInt(frm.lblRowsValidated.Text))
-                Assert.Equal("0", Exec("LXDB Instance", "SELECT DEVIndicator FROM DEVRow WHERE colID = 12 AND ParticipantID = " & id).ToString)
+                Assert.Equal("0", Db.Execute("LXDB Instance", "SELECT DEVIndicator FROM DEVRow WHERE colID = @p0 AND ParticipantID = @p1", 12, id).ToString)
             End Using
         Finally
             RemoveSampled("LXDB Instance", id)
@@ -269,7 +264,7 @@ Public Class DevTests
         Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
         Dim id As Integer = AddSampled("WIADB Instance", 1, "DW")
         Try
-            Exec("WIADB Instance", "UPDATE DEVRow SET DEVIndicator = IF(colID = 11, 1, 0) WHERE colID IN (11, 12) AND ParticipantID = " & id)
+            Db.Execute("WIADB Instance", "UPDATE DEVRow SET DEVIndicator = IF(colID = @p0, @p2, @p3) WHERE colID IN (@p0, @p1) AND ParticipantID = @p4", 11, 12, 1, 0, id)
             Dim dir As String = New clsUserConfig().DestinationDir & "DEVWorksheetExport/"
             Dim before As Integer = If(Directory.Exists(dir), Directory.GetFiles(dir, "DW*.txt").Length, 0)
             Using New Dialogs()
@@ -334,8 +329,8 @@ Public Class DevTests
                 frm.btnImport.Enabled = True
                 frm.btnImport.PerformClick()
                 Assert.Equal("Sub-Sample XML.: Import Completed.", d.Seen.Last)
-                Assert.Equal("from & back|1", Exec("WIADB Instance", "SELECT CONCAT(Comment, '|', WrongSSN) FROM DEVSample WHERE ParticipantID = " & id))
-                Assert.Equal("1970-01-02|1", Exec("WIADB Instance", "SELECT CONCAT(ReportedValue, '|', DEVIndicator) FROM DEVRow WHERE colID = 11 AND ParticipantID = " & id))
+                Assert.Equal("from & back|1", Db.Execute("WIADB Instance", "SELECT CONCAT(Comment, '|', WrongSSN) FROM DEVSample WHERE ParticipantID = @p0", id))
+                Assert.Equal("1970-01-02|1", Db.Execute("WIADB Instance", "SELECT CONCAT(ReportedValue, '|', DEVIndicator) FROM DEVRow WHERE colID = @p0 AND ParticipantID = @p1", 11, id))
 
                 IO.File.WriteAllText(file, "<SubSample UserID=""1""><Participant ParticipantID=""" & id + 1 & """>")
                 frm.btnImport.PerformClick()

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports Microsoft.Practices.EnterpriseLibrary.Data
 Imports MileVex
 Imports ZalleTia
 
@@ -54,14 +53,9 @@ Public Class ImportTests
         Return p
     End Function
 
-    Private Shared Function Scalar(ByVal instance As String, ByVal sql As String) As Integer
-        Return CInt(DatabaseFactory.CreateDatabase(instance).ExecuteScalar(CommandType.Text, sql))
-    End Function
-
     ''' <summary>The calculations read the user's saved reporting options (issue 7); none saved means no cohort limits or filters.</summary>
     Private Shared Sub ClearOptions(ByVal instance As String, ByVal userID As Integer)
-        Scalar(instance, "DELETE FROM ReportingOptions WHERE UserID = " & userID)
-        Scalar(instance, "DELETE FROM ReportingOptionRanges WHERE UserID = " & userID)
+        Db.Execute(instance, "DELETE FROM ReportingOptions WHERE UserID = @p0; DELETE FROM ReportingOptionRanges WHERE UserID = @p0", userID)
     End Sub
 
     <Fact>
@@ -72,10 +66,10 @@ Public Class ImportTests
         Dim seen As List(Of String) = Load(frm, False, Path.Combine(Samples, "wia_extract.csv"))
         Assert.Equal({"Confirm: Have the Reporting Options been set?"}, seen)
         Assert.StartsWith("DONE. File( wia_extract.csv) processed.", CStr(frm.lbMessages.Items(1)))
-        Assert.Equal(18, Scalar("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = 1"))
+        Assert.Equal(18, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = @p0", 1)))
         ' Every performance outcome group of the sample has participants, and the metrics follow.
-        Assert.Equal(0, Scalar("WIADB Instance", "SELECT COUNT(*) FROM WIAPerfGroupDef d WHERE NOT EXISTS (SELECT 1 FROM WIAPerfGroup g WHERE g.GroupID = d.GroupID AND g.UserID = 1)"))
-        Assert.Equal(50, Scalar("WIADB Instance", "SELECT Result FROM WIAMetric WHERE UserID = 1 AND FundingStreamAbbrv = 'DW' AND MeasureAbbrv = 'EER'"))
+        Assert.Equal(0, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM WIAPerfGroupDef d WHERE NOT EXISTS (SELECT 1 FROM WIAPerfGroup g WHERE g.GroupID = d.GroupID AND g.UserID = @p0)", 1)))
+        Assert.Equal(50, CInt(Db.Execute("WIADB Instance", "SELECT Result FROM WIAMetric WHERE UserID = @p0 AND FundingStreamAbbrv = @p1 AND MeasureAbbrv = @p2", 1, "DW", "EER")))
     End Sub
 
     <Fact>
@@ -86,8 +80,8 @@ Public Class ImportTests
         Load(frm, False, Path.Combine(Samples, "wia_tableo_extract.csv"))
         Assert.StartsWith("DONE.", CStr(frm.lbMessages.Items(1)))
         ' One row per WIB, with the participants served (O1-O4: Adult, DW, OY, YY) and actual levels (e.g. O14, adult EER).
-        Assert.Equal(14, Scalar("WIADB Instance", "SELECT SUM(O1 + O2 + O3 + O4) FROM TableO WHERE UserID = 1 AND LocalAreaName IN ('North WIB', 'South WIB')"))
-        Assert.Equal(2, Scalar("WIADB Instance", "SELECT COUNT(*) FROM TableO WHERE UserID = 1 AND O14 IS NOT NULL AND ETAAssignedNumber IS NOT NULL"))
+        Assert.Equal(14, CInt(Db.Execute("WIADB Instance", "SELECT SUM(O1 + O2 + O3 + O4) FROM TableO WHERE UserID = @p0 AND LocalAreaName IN (@p1, @p2)", 1, "North WIB", "South WIB")))
+        Assert.Equal(2, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM TableO WHERE UserID = @p0 AND O14 IS NOT NULL AND ETAAssignedNumber IS NOT NULL", 1)))
     End Sub
 
     <Fact>
@@ -97,9 +91,9 @@ Public Class ImportTests
         Assert.Equal("LX Extract File", frm.rbImportExtract.Text)
         Load(frm, False, Path.Combine(Samples, "lx_extract.csv"))
         Assert.StartsWith("DONE. File( lx_extract.csv) processed.", CStr(frm.lbMessages.Items(1)))
-        Assert.Equal(6, Scalar("LXDB Instance", "SELECT COUNT(*) FROM LXParticipant WHERE UserID = 2"))
-        Assert.Equal(5, Scalar("LXDB Instance", "SELECT COUNT(DISTINCT GroupID) FROM LXPerfGroup WHERE UserID = 2"))
-        Assert.Equal(1, Scalar("LXDB Instance", "SELECT COUNT(*) FROM LXMetric WHERE UserID = 2 AND CategoryAbbrv = 'Vet' AND MeasureAbbrv = 'EER' AND Result = 50"))
+        Assert.Equal(6, CInt(Db.Execute("LXDB Instance", "SELECT COUNT(*) FROM LXParticipant WHERE UserID = @p0", 2)))
+        Assert.Equal(5, CInt(Db.Execute("LXDB Instance", "SELECT COUNT(DISTINCT GroupID) FROM LXPerfGroup WHERE UserID = @p0", 2)))
+        Assert.Equal(1, CInt(Db.Execute("LXDB Instance", "SELECT COUNT(*) FROM LXMetric WHERE UserID = @p0 AND CategoryAbbrv = @p1 AND MeasureAbbrv = @p2 AND Result = @p3", 2, "Vet", "EER", 50)))
     End Sub
 
     <Fact>
@@ -109,7 +103,7 @@ Public Class ImportTests
         Assert.Equal("LX 9002E Extract File", frm.rbImportExtract.Text)
         Load(frm, False, Path.Combine(Samples, "LX_9002E_extract.csv"))
         Assert.StartsWith("DONE.", CStr(frm.lbMessages.Items(1)))
-        Assert.Equal(3, Scalar("LXDB Instance", "SELECT Numerator FROM LXMetric WHERE UserID = 2 AND MeasureAbbrv = 'EMPSRV'"))
+        Assert.Equal(3, CInt(Db.Execute("LXDB Instance", "SELECT Numerator FROM LXMetric WHERE UserID = @p0 AND MeasureAbbrv = @p1", 2, "EMPSRV")))
 
         Dim main As frmMain = CType(frm.MdiParent, frmMain)
         Using d As New Dialogs()
@@ -126,8 +120,8 @@ Public Class ImportTests
     Public Sub CountsFilesAreMatchedByNameLoadedAndAdded()
         Dim frm As frmImport = OpenImport("wiauser", "wia2026")
         Load(frm, True, MakeFile("WIA_9091_t.csv", "ItemCode,ReportedValue", "A-EER,12", "A-ERR,7"), MakeFile("WIA_9090_t.csv", "Q-EER,3"))
-        Assert.Equal(19, Scalar("WIADB Instance", "SELECT SUM(ReportedValue) FROM WIARVCounts WHERE UserID = 1 AND FileRecordLayoutTypeID = 602"))
-        Assert.Equal(3, Scalar("WIADB Instance", "SELECT SUM(ReportedValue) FROM WIARVCounts WHERE UserID = 1 AND FileRecordLayoutTypeID = 603"))
+        Assert.Equal(19, CInt(Db.Execute("WIADB Instance", "SELECT SUM(ReportedValue) FROM WIARVCounts WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1", 1, 602)))
+        Assert.Equal(3, CInt(Db.Execute("WIADB Instance", "SELECT SUM(ReportedValue) FROM WIARVCounts WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1", 1, 603)))
     End Sub
 
     <Fact>
@@ -136,19 +130,19 @@ Public Class ImportTests
         Dim unknown As String = MakeFile("lx_unknown_t.csv", "X,1")
         Dim seen As List(Of String) = Load(frm, True, unknown, MakeFile("LX_9002B_t.csv", "B-Vets,4"))
         Assert.Equal("Either file is named wrong or wrong type of file. Please check the file. Skipping the upload for the file (" & unknown & ")", seen(1).Substring(seen(1).IndexOf(": ") + 2))
-        Assert.Equal(4, Scalar("LXDB Instance", "SELECT SUM(ReportedValue) FROM LXRVCounts WHERE UserID = 2 AND FileRecordLayoutTypeID = 614"))
+        Assert.Equal(4, CInt(Db.Execute("LXDB Instance", "SELECT SUM(ReportedValue) FROM LXRVCounts WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1", 2, 614)))
     End Sub
 
     <Fact>
     Public Sub FileWithErrorsStopsWithItsReasonsRecordedAndNothingAdded()
-        Dim before As Integer = Scalar("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = 1")
+        Dim before As Integer = CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = @p0", 1))
         Dim frm As frmImport = OpenImport("wiauser", "wia2026")
         Load(frm, False, MakeFile("wia_bad_t.csv",
             "123456789,Adult,1970-01-01,North WIB,Office,Smith,,,2005-09-01,2006-03-01,0,1,0,0,0,0,100,0,0,0,0",
             "12AB,XX,1970-01-01,North WIB,Office,Smith,,,2005-09-01,2004-03-01,0,1,0,0,0,0,100,0,0,0,0"))
         Assert.Equal("Error Check complete. The number of errors exceeded the threshold. Processing Stopped.", frm.lbMessages.Items(1))
-        Assert.Equal(before, Scalar("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = 1"))
-        Assert.Equal(3, Scalar("WIADB Instance", "SELECT COUNT(*) FROM ImportErrors WHERE UserID = 1 AND FileRecordLayoutTypeID = 601 AND ObsNumber = 2 AND ErrorType = 'Error' AND ColumnName IN ('IndividualIdentifier', 'FundingStreamAbbrv', 'ExitDate')"))
+        Assert.Equal(before, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = @p0", 1)))
+        Assert.Equal(3, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM ImportErrors WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1 AND ObsNumber = @p2 AND ErrorType = @p3 AND ColumnName IN (@p4, @p5, @p6)", 1, 601, 2, "Error", "IndividualIdentifier", "FundingStreamAbbrv", "ExitDate")))
     End Sub
 
 End Class
