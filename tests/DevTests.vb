@@ -10,9 +10,9 @@ Imports ZalleTia
 ''' </summary>
 Public Class DevTests
 
-    ''' <summary>A sampled participant of the user's whole elements reported as "&lt;ColumnName&gt;-&lt;id&gt;".</summary>
     Private Shared seq As Integer = CInt(DateTime.Now.Ticks Mod 100000000)
 
+    ''' <summary>A sampled participant of the user's whole elements reported as "&lt;ColumnName&gt;-&lt;id&gt;".</summary>
     Private Shared Function AddSampled(ByVal instance As String, ByVal userID As Integer, ByVal fs As String) As Integer
         Dim id As Integer = 2000000000 + Threading.Interlocked.Increment(seq)
         Db.Execute(instance, "INSERT INTO DEVSample (ParticipantID, UserID, FundingStreamAbbrv) VALUES (@p0, @p1, @p2);" &
@@ -23,30 +23,6 @@ Public Class DevTests
     Private Shared Sub RemoveSampled(ByVal instance As String, ByVal id As Integer)
         Db.Execute(instance, "DELETE FROM DEVRow WHERE ParticipantID = @p0; DELETE FROM DEVSample WHERE ParticipantID = @p0", id)
     End Sub
-
-    Private Shared Function Open(ByVal main As frmMain, ByVal node As String, Optional ByVal menuPath() As String = Nothing) As Form
-        Using New Dialogs()
-            main.tvMain.SelectedNode = AllNodes(main.tvMain.Nodes).First(Function(n) n.Text = node)
-            Application.DoEvents()
-            If menuPath IsNot Nothing Then FindMenu(main, menuPath).PerformClick()
-            Application.DoEvents()
-        End Using
-        Return main.ActiveMdiChild
-    End Function
-
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
-
-    Private Shared Function FindMenu(ByVal main As frmMain, ByVal path() As String) As MenuItem
-        Dim items As Menu.MenuItemCollection = main.mnuMain.MenuItems
-        Dim item As MenuItem = Nothing
-        For Each text As String In path
-            item = items.Cast(Of MenuItem).First(Function(m) m.Text = text)
-            items = item.MenuItems
-        Next
-        Return item
-    End Function
 
     ''' <summary>Clicks the participant's row in a worksheet's sample list (brought into view first).</summary>
     Private Shared Sub ClickRow(ByVal grid As DataGrid, ByVal id As Integer)
@@ -67,7 +43,7 @@ Public Class DevTests
         Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
         Dim id As Integer = CInt(Db.Execute("LXDB Instance", "INSERT INTO LXParticipant (UserID, ObsNumber, IndividualIdentifier, ParticipationDate) VALUES (@p0, @p1, @p2, @p3); SELECT LAST_INSERT_ID()", 2, 1, "999000001", "2006-01-01"))
         Try
-            Open(main, "DEV Worksheet")
+            Session.Open(main, "DEV Worksheet")
             Dim reply As DialogResult = DialogResult.OK
             Using d As New Dialogs(Function(f)
                                        f.DialogResult = reply
@@ -98,7 +74,7 @@ Public Class DevTests
         Dim id As Integer = CInt(Db.Execute("WIADB Instance", "INSERT INTO WIAParticipant (UserID, ObsNumber, IndividualIdentifier, FundingStreamAbbrv, OfficeName, ParticipationDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5); SELECT LAST_INSERT_ID()", 1, 1, "999000002", "YY", "DevTest Office", "2006-01-01"))
         Try
             Using d As New Dialogs()
-                Open(main, "DEV", {"DEV &Sample", "Office PSU"})
+                Session.Open(main, "DEV", {"DEV &Sample", "Office PSU"})
                 Assert.StartsWith("Confirm: WIA DEV Basic (OFFICE PSU) Sampling", d.Seen(0))
                 Dim total As Integer = CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM DEVSample WHERE UserID = @p0", 1))
                 Assert.Contains("WIA DEV basic sample drawn by Office: ", d.Seen(1))
@@ -120,7 +96,7 @@ Public Class DevTests
         Dim id As Integer = AddSampled("LXDB Instance", 2, "")
         Try
             Using New Dialogs()
-                Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+                Dim frm As frmDEVWorkSheet = CType(Session.Open(main, "DEV Worksheet"), frmDEVWorkSheet)
                 Dim validated As Integer = CInt(frm.lblRowsValidated.Text)
                 Assert.Equal({True, False}, {frm.Panel1.Visible, frm.pnlDetail.Visible})
                 ClickRow(frm.dgDEVParticipants, id)
@@ -163,7 +139,7 @@ Public Class DevTests
         Dim other As Integer = AddSampled("LXDB Instance", 2, "")
         Try
             Using New Dialogs()
-                Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+                Dim frm As frmDEVWorkSheet = CType(Session.Open(main, "DEV Worksheet"), frmDEVWorkSheet)
                 Dim total As String = frm.lblTotRecords.Text
                 ClickRow(frm.dgDEVParticipants, id)
                 frm.btnFirst.PerformClick()
@@ -188,7 +164,7 @@ Public Class DevTests
         Dim id As Integer = AddSampled("LXDB Instance", 2, "")
         Dim shown As DataTable = Nothing
         Try
-            Dim frm As frmDEVWorkSheet = CType(Open(main, "DEV Worksheet"), frmDEVWorkSheet)
+            Dim frm As frmDEVWorkSheet = CType(Session.Open(main, "DEV Worksheet"), frmDEVWorkSheet)
             Using New Dialogs(Function(f)
                                   Dim print As frmPrintDEV = TryCast(f, frmPrintDEV)
                                   If print IsNot Nothing Then shown = CType(print.crvDEV.Controls.OfType(Of DataGridView).First.DataSource, DataTable)
@@ -211,7 +187,7 @@ Public Class DevTests
         Dim id As Integer = AddSampled("WIADB Instance", 1, "NEG")
         Try
             Using New Dialogs()
-                Dim frm As frmWIADEVWorkSheet = CType(Open(main, "DEV", {"DEV &Worksheets", "&NEG Worksheet"}), frmWIADEVWorkSheet)
+                Dim frm As frmWIADEVWorkSheet = CType(Session.Open(main, "DEV", {"DEV &Worksheets", "&NEG Worksheet"}), frmWIADEVWorkSheet)
                 Assert.Equal("NEG DEV Worksheet", frm.lblHeading.Text)
                 ClickRow(frm.dgDEVParticipants, id)
                 Assert.Equal("IndividualIdentifier-" & id, frm.txtSSN.Text)
@@ -245,7 +221,7 @@ Public Class DevTests
         Try
             IO.File.Delete(file)
             Using d As New Dialogs()
-                Dim frm As frmWIADEVWorkSheet = CType(Open(main, "DEV", {"DEV &Worksheets", "&Older Youth Worksheet"}), frmWIADEVWorkSheet)
+                Dim frm As frmWIADEVWorkSheet = CType(Session.Open(main, "DEV", {"DEV &Worksheets", "&Older Youth Worksheet"}), frmWIADEVWorkSheet)
                 ClickRow(frm.dgDEVParticipants, id)
                 frm.btnWriteXML.PerformClick()
                 Assert.Contains(file, d.Seen.Last)
@@ -268,7 +244,7 @@ Public Class DevTests
             Dim dir As String = New clsUserConfig().DestinationDir & "DEVWorksheetExport/"
             Dim before As Integer = If(Directory.Exists(dir), Directory.GetFiles(dir, "DW*.txt").Length, 0)
             Using New Dialogs()
-                Dim frm As frmExportWorksheet = CType(Open(main, "Export Worksheet"), frmExportWorksheet)
+                Dim frm As frmExportWorksheet = CType(Session.Open(main, "Export Worksheet"), frmExportWorksheet)
                 frm.rbDW.Checked = True
                 frm.btnExport.PerformClick()
                 Assert.Equal("Data exported", frm.lblMessage.Text)
@@ -291,7 +267,7 @@ Public Class DevTests
         Dim file As String = Path.GetTempFileName
         Try
             Using d As New Dialogs()
-                Dim frm As frmExportSubSample = CType(Open(main, "Export Sub-Sample"), frmExportSubSample)
+                Dim frm As frmExportSubSample = CType(Session.Open(main, "Export Sub-Sample"), frmExportSubSample)
                 frm.cbFundingStream.SelectedItem = frm.cbFundingStream.Items.Cast(Of clsMessage).First(Function(m) m.Message = "National Emergency Grant")
                 frm.cbWIB.SelectedItem = frm.cbWIB.Items.Cast(Of clsMessage).First(Function(m) m.Message = "WIBName-" & id)
                 frm.txtFileName.Text = file
@@ -324,7 +300,7 @@ Public Class DevTests
             IO.File.WriteAllText(file, "<SubSample UserID=""1""><Participant ParticipantID=""" & id & """ FundingStreamAbbrv=""Adult"" PSUType=""WIB"" PSUName=""North"" IsValidated=""0"" WrongSSN=""1"" UnableToLocate=""0"" InvalidRecord=""0"" MissingRecord=""0"" Comment=""from &amp; back"">" &
                                    "<Element colID=""3"" ColumnName=""WIBName"" ReportedValue=""North"" DEVIndicator=""-1""/><Element colID=""11"" ColumnName=""DateOfBirth"" ReportedValue=""1970-01-02"" DEVIndicator=""1""/></Participant></SubSample>")
             Using d As New Dialogs()
-                Dim frm As frmImportSubSample = CType(Open(main, "Import Sub-Sample"), frmImportSubSample)
+                Dim frm As frmImportSubSample = CType(Session.Open(main, "Import Sub-Sample"), frmImportSubSample)
                 frm.txtFileName.Text = file
                 frm.btnImport.Enabled = True
                 frm.btnImport.PerformClick()

@@ -8,12 +8,7 @@ Imports ZalleTia
 Public Class NegValTests
 
     Private Shared Function OpenNegVal(ByVal main As frmMain) As frmNegVal
-        Using New Dialogs()
-            main.tvMain.SelectedNode = main.tvMain.Nodes(0)
-            main.tvMain.SelectedNode = main.tvMain.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Negotiated Values")
-            Application.DoEvents()
-        End Using
-        Dim f As frmNegVal = DirectCast(main.ActiveMdiChild, frmNegVal)
+        Dim f As frmNegVal = DirectCast(Session.Open(main, "Negotiated Values"), frmNegVal)
         f.tcTableAtoO.SelectedTab = f.tpTableO
         Return f
     End Function

@@ -88,6 +88,37 @@ Public Module Session
         Return True
     End Function
 
+    ''' <summary>
+    ''' Selects a tree node by its text (anywhere in the tree) as a user would, then clicks the
+    ''' menu items of menuPath, and gives the form that opened. A node that is already selected
+    ''' is left first, so that selecting it again opens its form again.
+    ''' </summary>
+    Public Function Open(ByVal main As frmMain, ByVal node As String, Optional ByVal menuPath() As String = Nothing) As Form
+        Using New Dialogs()
+            Dim target As TreeNode = AllNodes(main.tvMain.Nodes).First(Function(n) n.Text = node)
+            If main.tvMain.SelectedNode Is target Then main.tvMain.SelectedNode = main.tvMain.Nodes(0)
+            main.tvMain.SelectedNode = target
+            Application.DoEvents()
+            If menuPath IsNot Nothing Then FindMenu(main, menuPath).PerformClick()
+            Application.DoEvents()
+        End Using
+        Return main.ActiveMdiChild
+    End Function
+
+    Private Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    Public Function FindMenu(ByVal main As frmMain, ByVal path() As String) As MenuItem
+        Dim items As Menu.MenuItemCollection = main.mnuMain.MenuItems
+        Dim item As MenuItem = Nothing
+        For Each text As String In path
+            item = items.Cast(Of MenuItem).First(Function(m) m.Text = text)
+            items = item.MenuItems
+        Next
+        Return item
+    End Function
+
     ''' <summary>The settings file that the program's code reads after logon.</summary>
     Public Function Settings() As UserVariables
         Return clsSerialize.deSerializeUserVariables(Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir") & Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName"))

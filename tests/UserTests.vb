@@ -8,15 +8,6 @@ Imports ZalleTia
 ''' </summary>
 Public Class UserTests
 
-    Private Shared Function OpenTool(ByVal main As frmMain, ByVal name As String) As Form
-        Dim tools As TreeNode = main.tvMain.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Tools")
-        Using New Dialogs()
-            main.tvMain.SelectedNode = tools.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
-            Application.DoEvents()
-        End Using
-        Return main.ActiveMdiChild
-    End Function
-
     ''' <summary>A throwaway WIA user (role User, WIAData active): its login id.</summary>
     Friend Shared Function AddUser(ByVal password As String) As String
         Dim name As String = "t" & Guid.NewGuid.ToString("N").Substring(0, 12)
@@ -50,7 +41,7 @@ Public Class UserTests
         Dim name As String = "t" & Guid.NewGuid.ToString("N").Substring(0, 12)
         Try
             Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
-            Dim f As frmAddUser = DirectCast(OpenTool(main, "Add User"), frmAddUser)
+            Dim f As frmAddUser = DirectCast(Session.Open(main, "Add User"), frmAddUser)
             FillAddUser(f, name)
             Assert.Equal("User '" & name & "' added successfully.", f.lbErrMsg.Items(0))
 
@@ -71,7 +62,7 @@ Public Class UserTests
     <Fact>
     Public Sub AddUserRefusesATakenLoginIdAndAnInvalidField()
         Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
-        Dim f As frmAddUser = DirectCast(OpenTool(main, "Add User"), frmAddUser)
+        Dim f As frmAddUser = DirectCast(Session.Open(main, "Add User"), frmAddUser)
         FillAddUser(f, "lxuser")
         Assert.Equal("User cannot be added. The Login ID 'lxuser' is already taken.", f.lbErrMsg.Items(0))
         Assert.Equal("lxuser", f.txtLoginID.Text)
@@ -87,7 +78,7 @@ Public Class UserTests
         Dim name As String = AddUser("oldpass12")
         Try
             Dim main As frmMain = Session.LogOn(name, "oldpass12")
-            Dim f As frmChangePassword = DirectCast(OpenTool(main, "Change Password"), frmChangePassword)
+            Dim f As frmChangePassword = DirectCast(Session.Open(main, "Change Password"), frmChangePassword)
             f.txtNewPassword.Text = "newpass34"
             f.txtCNewpassword.Text = "newpass34"
             f.txtOldPassword.Text = "wrongpass"
@@ -112,7 +103,7 @@ Public Class UserTests
         Dim name As String = AddUser("oldpass12")
         Try
             Dim main As frmMain = Session.LogOn("wiauser", "wia2026")
-            Dim f As frmChangeUserDet = DirectCast(OpenTool(main, "Change User Details"), frmChangeUserDet)
+            Dim f As frmChangeUserDet = DirectCast(Session.Open(main, "Change User Details"), frmChangeUserDet)
             f.cbUserName.SelectedIndex = f.cbUserName.FindStringExact(name)
             Assert.Equal("Temp User", f.txtName.Text)
             Assert.Equal("User", f.cbAccessLevel.Text)
@@ -138,7 +129,7 @@ Public Class UserTests
     <InlineData("lxuser", "lx2026", "9002 B")>
     Public Sub SavedCommentShowsWhenItsTypeIsPickedAgain(ByVal user As String, ByVal password As String, ByVal type As String)
         Dim main As frmMain = Session.LogOn(user, password)
-        Dim f As frmComments = DirectCast(OpenTool(main, "Comments"), frmComments)
+        Dim f As frmComments = DirectCast(Session.Open(main, "Comments"), frmComments)
         Dim text As String = "comment " & Guid.NewGuid.ToString("N")
         f.cbCommentType.SelectedIndex = f.cbCommentType.FindStringExact(type)
         f.txtComments.Text = text
@@ -156,7 +147,7 @@ Public Class UserTests
     <Fact>
     Public Sub AboutShowsItsText()
         Dim main As frmMain = Session.LogOn("lxuser", "lx2026")
-        Dim f As frmAbout = DirectCast(OpenTool(main, "About"), frmAbout)
+        Dim f As frmAbout = DirectCast(Session.Open(main, "About"), frmAbout)
         Assert.True(f.Visible)
         Assert.Equal("Data Reporting and Validation System (DRVS) 7.0", f.lblAppName.Text)
         main.Dispose()
