@@ -90,6 +90,31 @@ Public Class DevTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Users of their own, with nothing drawn: each worksheet opens from its node or menu with an
+    ''' empty list, no record and a sample of 0, and the program raises no error.
+    ''' </summary>
+    <Fact>
+    Public Sub WorksheetsOpenOnAnEmptySample()
+        Dim errors As New List(Of Exception)
+        Dim handler As New Threading.ThreadExceptionEventHandler(Sub(s, e) errors.Add(e.Exception))
+        AddHandler Application.ThreadException, handler
+        Try
+            Session.AddUser(1150, "emptydevLX", "LX")
+            Session.AddUser(1151, "emptydevWIA", "WIA")
+            For Each user As String In {"emptydevLX", "emptydevWIA"}
+                Dim main As frmMain = Session.LogOn(user, "x")
+                Dim frm As Form = If(user = "emptydevLX", Session.Open(main, "DEV Worksheet"), Session.Open(main, "DEV", {"DEV &Worksheets", "&NEG Worksheet"}))
+                Assert.True(frm.Visible)
+                Assert.Equal({"", "0"}, {frm.Controls.Find("txtRowNum", True)(0).Text, frm.Controls.Find("lblTotRecords", True)(0).Text})
+                Assert.Empty(errors)
+                main.Dispose()
+            Next
+        Finally
+            RemoveHandler Application.ThreadException, handler
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LXWorksheetSavesAnswersAndShowsThemOnRevisit()
         Dim main As frmMain = Session.LogOn("lxuser", "lx2026")

@@ -124,7 +124,8 @@ Partial Public Class frmDEVWorkSheet
 
             intTotalRows = objDS.Tables(0).Rows.Count
             intCurrRow = 0
-            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            ' An empty grid is not bound, so that it cannot be selected with no row.
+            If intTotalRows > 0 Then dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
             populateValidationCounts()
             showRecord(Me, Nothing)
         Catch exp As Exception

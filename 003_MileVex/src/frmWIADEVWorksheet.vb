@@ -276,7 +276,8 @@ Partial Public Class frmWIADEVWorkSheet
             Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVParticipants", "@psFundingStreamAbbrv", strFSAbbrv, "@pnUserID", objUV.UserID)
             intTotalRows = objDS.Tables(0).Rows.Count
             intCurrRow = 0
-            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            ' An empty grid is not bound, so that it cannot be selected with no row.
+            If intTotalRows > 0 Then dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
             populateValidationCounts()
             clsDEVWorksheet.showRecord(Me, Nothing)
         Catch exp As Exception
