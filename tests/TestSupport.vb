@@ -119,6 +119,12 @@ Public Module Session
         Return item
     End Function
 
+    ''' <summary>Seeds a user of the application (password "x") on its default database.</summary>
+    Public Sub AddUser(ByVal user As Integer, ByVal name As String, ByVal abbrv As String)
+        Db.Execute("Metadata Instance", "INSERT INTO Users (UserID, UserName, Password, ApplicationID, RoleID) SELECT @p0, @p1, @p2, ApplicationID, @p3 FROM Applications WHERE ApplicationAbbrv = @p4 ON DUPLICATE KEY UPDATE RoleID = @p3", user, name, Security.Encrypt("x"), 1, abbrv)
+        Db.Execute("SystemData Instance", "INSERT IGNORE INTO UserDBs SELECT @p0, DBNamesID, @p1 FROM DBNames WHERE DBName = @p2", user, 1, abbrv & "Data")
+    End Sub
+
     ''' <summary>The settings file that the program's code reads after logon.</summary>
     Public Function Settings() As UserVariables
         Return clsSerialize.deSerializeUserVariables(Configuration.ConfigurationSettings.AppSettings("UserSettingsFileDir") & Configuration.ConfigurationSettings.AppSettings("UserSettingsFileName"))

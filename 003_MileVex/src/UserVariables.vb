@@ -8,7 +8,7 @@
     Private strApplicationAbbrv As String
     Private strApplicationName As String
     Private strRoleName As String
-    Private strImportFileType As String
+    Private strImportFileType As String = ""
     Private strDBName As String
     Private strMIName As String = ""
 #End Region
