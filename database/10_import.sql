@@ -5,7 +5,7 @@
 -- and the row check that the error/warning checks of WIA and LX share, and the metadata rows
 -- that reach frmImport's Table O item and frmLX9002SourceTable.
 -- The WIA and LX tables and procedures are in 10_import_wia.sql and 10_import_lx.sql;
--- /tmp/schema.md (copied to data/SCHEMA.md) describes every table.
+-- data/SCHEMA.md describes every table.
 
 USE WIALXSystem;
 
@@ -93,6 +93,8 @@ END //
 CREATE FUNCTION fnImportDate(pcValue VARCHAR(100)) RETURNS DATE DETERMINISTIC
 BEGIN
     DECLARE v VARCHAR(100) DEFAULT TRIM(IFNULL(pcValue, ''));
+    -- A day that does not exist (month 13, 02/30) fails in strict mode; it is not a date either.
+    DECLARE EXIT HANDLER FOR 1292, 1411 RETURN NULL;
     IF v REGEXP '^[0-9]{4}-[0-9]{1,2}-[0-9]{1,2}$' THEN
         RETURN STR_TO_DATE(v, '%Y-%m-%d');
     ELSEIF v REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' THEN

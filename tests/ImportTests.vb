@@ -139,10 +139,13 @@ Public Class ImportTests
         Dim frm As frmImport = OpenImport("wiauser", "wia2026")
         Load(frm, False, MakeFile("wia_bad_t.csv",
             "123456789,Adult,1970-01-01,North WIB,Office,Smith,,,2005-09-01,2006-03-01,0,1,0,0,0,0,100,0,0,0,0",
-            "12AB,XX,1970-01-01,North WIB,Office,Smith,,,2005-09-01,2004-03-01,0,1,0,0,0,0,100,0,0,0,0"))
+            "12AB,XX,1970-01-01,North WIB,Office,Smith,,,2005-09-01,2004-03-01,0,1,0,0,0,0,100,0,0,0,0",
+            "123456788,Adult,1970-01-01,North WIB,Office,Smith,,,2005-13-02,,0,1,0,0,0,0,100,0,0,0,0"))
         Assert.Equal("Error Check complete. The number of errors exceeded the threshold. Processing Stopped.", frm.lbMessages.Items(1))
         Assert.Equal(before, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM WIAParticipant WHERE UserID = @p0", 1)))
         Assert.Equal(3, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM ImportErrors WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1 AND ObsNumber = @p2 AND ErrorType = @p3 AND ColumnName IN (@p4, @p5, @p6)", 1, 601, 2, "Error", "IndividualIdentifier", "FundingStreamAbbrv", "ExitDate")))
+        ' A day that does not exist is a bad date like any other.
+        Assert.Equal("2005-13-02: Date missing or not a date (yyyy-mm-dd or mm/dd/yyyy)", Db.Execute("WIADB Instance", "SELECT CONCAT(ColumnValue, ': ', ErrorMessage) FROM ImportErrors WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1 AND ObsNumber = @p2 AND ColumnName = @p3", 1, 601, 3, "ParticipationDate"))
     End Sub
 
 End Class
