@@ -325,7 +325,7 @@ BEGIN
         GROUP BY e.UserID, e.EmployerID;
 END //
 
--- One report's lines for one user (the layout /tmp/report-procs.md describes): RepState,
+-- One report's lines for one user: RepState,
 -- RepPrdEnd, the value and flag (1: no value) of the Total, Veterans, Disabled Veterans and
 -- Non-Veterans columns, then RowNum, RowLabel, ReportType, ReportTitle, RepPrdBegin, ProgramYear,
 -- ReportQuarter, StateName, UserID and Measure. Each report counts its own population (9002 B

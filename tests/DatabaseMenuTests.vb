@@ -140,21 +140,22 @@ Public Class DatabaseMenuTests
                                    Dim dlg As frmOpenDlg = TryCast(f, frmOpenDlg)
                                    If dlg Is Nothing OrElse dlg.cbOpenDB.Items.Count = 0 Then Return False
                                    listed = String.Join(",", dlg.cbOpenDB.Items.Cast(Of Object))
-                                   dlg.cbOpenDB.SelectedIndex = 0
+                                   dlg.cbOpenDB.SelectedIndex = dlg.cbOpenDB.FindStringExact("WIAData")
+                                   If dlg.cbOpenDB.SelectedIndex < 0 Then Return False
                                    ' Clicked from the dialog's own loop, so the message box it shows gets answered.
                                    dlg.BeginInvoke(New Action(AddressOf dlg.btnOpenDB.PerformClick))
                                    Return True
                                End Function)
             opened = New MenuItemProcs().doOpenDB("&OPEN DB")
-            Assert.Contains("The database " & tag & "A is now open.", String.Join(" | ", d.Seen))
+            Assert.Contains("The database WIAData is now open.", String.Join(" | ", d.Seen))
         End Using
 
-        ' WIAData has no folder under "User Data", so only the first one is offered.
-        Assert.Equal(tag & "A", listed)
+        ' B has no folder under "User Data"; the default database, where the user started, has one.
+        Assert.Equal(tag & "A,WIAData", listed)
         Assert.True(opened)
-        Assert.Equal(tag & "A", Session.Settings().DBName)
+        Assert.Equal("WIAData", Session.Settings().DBName)
         Assert.Equal(userID, Session.Settings().UserID)
-        Assert.Equal("WIA_" & tag & "A", DataSetting("WIADB Sql Connection String", "Database"))
+        Assert.Equal("WIAData", DataSetting("WIADB Sql Connection String", "Database"))
         main.Dispose()
     End Sub
 
