@@ -104,6 +104,8 @@ Public Class DevTests
             Session.AddUser(1151, "emptydevWIA", "WIA")
             For Each user As String In {"emptydevLX", "emptydevWIA"}
                 Dim main As frmMain = Session.LogOn(user, "x")
+                ' The main window is active, as when the user clicks the node or menu.
+                main.Activate()
                 Dim frm As Form = If(user = "emptydevLX", Session.Open(main, "DEV Worksheet"), Session.Open(main, "DEV", {"DEV &Worksheets", "&NEG Worksheet"}))
                 Assert.True(frm.Visible)
                 Assert.Equal({"", "0"}, {frm.Controls.Find("txtRowNum", True)(0).Text, frm.Controls.Find("lblTotRecords", True)(0).Text})

@@ -156,7 +156,10 @@ Public Class clsDEVWorksheet
         setText(frm, "lblTotRecords", getValue(objRow, "SampleCount"))
         setText(frm, "lblRowsValidated", getValue(objRow, "ValidatedCount"))
         setText(frm, "lbl25Rows", "of " & getValue(objRow, "SampleCount") & " Records Validated")
-        CType(findControl(frm, "dgFailCounts"), DataGrid).SetDataBinding(objDS, objDS.Tables(1).TableName)
+        Dim dgFailCounts As DataGrid = CType(findControl(frm, "dgFailCounts"), DataGrid)
+        dgFailCounts.SetDataBinding(objDS, objDS.Tables(1).TableName)
+        ' As the sample list: an empty grid cannot be selected.
+        dgFailCounts.Enabled = objDS.Tables(1).Rows.Count > 0
     End Sub
 
     Private Shared Function findControl(ByVal frm As Form, ByVal strName As String) As Control

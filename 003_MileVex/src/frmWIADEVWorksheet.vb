@@ -276,8 +276,9 @@ Partial Public Class frmWIADEVWorkSheet
             Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVParticipants", "@psFundingStreamAbbrv", strFSAbbrv, "@pnUserID", objUV.UserID)
             intTotalRows = objDS.Tables(0).Rows.Count
             intCurrRow = 0
-            ' An empty grid is not bound, so that it cannot be selected with no row.
-            If intTotalRows > 0 Then dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
+            ' An empty grid has no row to select, so it cannot be selected until the sample has rows.
+            dgDEVParticipants.Enabled = intTotalRows > 0
             populateValidationCounts()
             clsDEVWorksheet.showRecord(Me, Nothing)
         Catch exp As Exception
