@@ -156,10 +156,16 @@ Public Class clsDEVWorksheet
         setText(frm, "lblTotRecords", getValue(objRow, "SampleCount"))
         setText(frm, "lblRowsValidated", getValue(objRow, "ValidatedCount"))
         setText(frm, "lbl25Rows", "of " & getValue(objRow, "SampleCount") & " Records Validated")
-        Dim dgFailCounts As DataGrid = CType(findControl(frm, "dgFailCounts"), DataGrid)
-        dgFailCounts.SetDataBinding(objDS, objDS.Tables(1).TableName)
-        ' As the sample list: an empty grid cannot be selected.
-        dgFailCounts.Enabled = objDS.Tables(1).Rows.Count > 0
+        bindGrid(CType(findControl(frm, "dgFailCounts"), DataGrid), objDS, 1)
+    End Sub
+
+    ''' <summary>
+    ''' Binds a worksheet grid to table intTable of objDS. An empty grid has no row to select, so it
+    ''' cannot be selected until its table has rows.
+    ''' </summary>
+    Public Shared Sub bindGrid(ByVal grid As DataGrid, ByVal objDS As DataSet, ByVal intTable As Integer)
+        grid.SetDataBinding(objDS, objDS.Tables(intTable).TableName)
+        grid.Enabled = objDS.Tables(intTable).Rows.Count > 0
     End Sub
 
     Private Shared Function findControl(ByVal frm As Form, ByVal strName As String) As Control

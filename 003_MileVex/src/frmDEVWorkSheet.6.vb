@@ -124,9 +124,7 @@ Partial Public Class frmDEVWorkSheet
 
             intTotalRows = objDS.Tables(0).Rows.Count
             intCurrRow = 0
-            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
-            ' An empty grid has no row to select, so it cannot be selected until the sample has rows.
-            dgDEVParticipants.Enabled = intTotalRows > 0
+            bindGrid(dgDEVParticipants, objDS, 0)
             populateValidationCounts()
             showRecord(Me, Nothing)
         Catch exp As Exception

@@ -276,9 +276,7 @@ Partial Public Class frmWIADEVWorkSheet
             Dim objDS As DataSet = clsDEVWorksheet.getDEVDataSet("spWIAGetDEVParticipants", "@psFundingStreamAbbrv", strFSAbbrv, "@pnUserID", objUV.UserID)
             intTotalRows = objDS.Tables(0).Rows.Count
             intCurrRow = 0
-            dgDEVParticipants.SetDataBinding(objDS, objDS.Tables(0).TableName)
-            ' An empty grid has no row to select, so it cannot be selected until the sample has rows.
-            dgDEVParticipants.Enabled = intTotalRows > 0
+            clsDEVWorksheet.bindGrid(dgDEVParticipants, objDS, 0)
             populateValidationCounts()
             clsDEVWorksheet.showRecord(Me, Nothing)
         Catch exp As Exception
