@@ -346,10 +346,12 @@ Public Class MenuItemProcs
             Catch exh As Exception
                 Dim sb As New StringBuilder
                 sb.Append("Error getting the types in the loaded Assembly. " & vbCrLf)
-                sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
-                sb.Append("Assembly Location = " & asm.Location & vbCrLf)
-                sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
-                sb.Append(asm.ToString & vbCrLf)
+                If Not asm Is Nothing Then
+                    sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
+                    sb.Append("Assembly Location = " & asm.Location & vbCrLf)
+                    sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
+                    sb.Append(asm.ToString & vbCrLf)
+                End If
                 clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, sb.ToString)
             End Try
 
@@ -406,10 +408,12 @@ Public Class MenuItemProcs
             sb.Append(" Target Site Current Method = " & MethodBase.GetCurrentMethod.Name & vbCrLf)
             sb.Append("Target Site = " & exh.TargetSite.Name & vbCrLf)
             sb.Append(vbCrLf)
-            sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
-            sb.Append("Assembly Location = " & asm.Location & vbCrLf)
-            sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
-            sb.Append(asm.ToString & vbCrLf)
+            If Not asm Is Nothing Then
+                sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
+                sb.Append("Assembly Location = " & asm.Location & vbCrLf)
+                sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
+                sb.Append(asm.ToString & vbCrLf)
+            End If
             clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, "Error opening the form/report." & vbCrLf & sb.ToString)
             Exit Function
         End Try
@@ -748,10 +752,11 @@ Public Class MenuItemProcs
                                 SRFile = New System.IO.StreamWriter(outputDir & "\" & newName & ".txt")
                             Else
                                 MsgBox("File State Error: Invalid file state, aborting export.", MsgBoxStyle.Exclamation, "File State Error")
+                                dr.Close()
                                 GoTo ExportProcedureReturn
                             End If
                             ' Process all rows part of same PG.
-                            While PGName = dr.GetString(PGNameIndex)
+                            While PGName = dr.GetString(PGNameIndex).Trim
                                 ' Rows belong to one performance group only while they are
                                 ' consecutive. The procedure must return rows ordered by the
                                 ' group name in the last column. A name that reappears later
@@ -913,7 +918,7 @@ ExportProcedureReturn:
                         ' day. It is also written into every output line, and "INVALID_DATE"
                         ' takes its place when the value is not a date.
                         If IsDate(dr.Item("RepPrdEnd")) Then
-                            rptName = Format(System.DateTime.Parse("#" & dr.Item("RepPrdEnd") & "#"), "yyyyMMdd")
+                            rptName = Format(CDate(dr.Item("RepPrdEnd")), "yyyyMMdd")
                         Else
                             rptName = "INVALID_DATE"
                         End If
@@ -1044,6 +1049,7 @@ ExportProcedureReturn:
                         ' A report with no rows only produces a message. The loop then
                         ' continues with the next report.
                         MsgBox("No data for report: " & reports(ctr + 1), MsgBoxStyle.Exclamation, "No Data")
+                        dr.Close()
                     End If
 
                 Next
@@ -1168,11 +1174,11 @@ HelpProcReturn:
                 Try
                     db.ExecuteNonQuery(dbCommandWrapper)
                     dbCommandWrapper.Dispose()
+                    MsgBox("DEV Sample has been drawn.")
                 Catch exh As Exception
                     clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.DBErrors, "Error executing the stored procedure or the stored procedure returned an error. Stored Procedure Name: " & strCmd)
+                    MsgBox("Sampling failed.")
                 End Try
-
-                MsgBox("DEV Sample has been drawn.")
 
                 doDEVSample = False
 
@@ -1447,7 +1453,7 @@ HelpProcReturn:
 
                 ' A non-empty message from the procedure is shown as is. Otherwise a generic
                 ' confirmation appears.
-                If objMsg <> "" OrElse objMsg Is DBNull.Value Then
+                If Not IsDBNull(objMsg) AndAlso CStr(objMsg) <> "" Then
                     MsgBox(objMsg, MsgBoxStyle.Information, "Sample Drawn")
                 Else
                     MsgBox("Sample Drawn.", MsgBoxStyle.Information, "Basic Sample.")
