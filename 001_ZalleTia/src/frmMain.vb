@@ -167,6 +167,7 @@ Public Class frmMain
                     cmdObj.Dispose()
                 Catch ex As Exception
                     clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.DataAccess, "Error executing the stored procedure. Stored Procedure Name = " & sp)
+                    Exit Sub
                 End Try
 
                 'loop thru the datareader
@@ -175,9 +176,12 @@ Public Class frmMain
                     ' form opens.
                     Do While sqlDR.Read
                         frmName = CStr(IIf(sqlDR.IsDBNull(0) = True, "", sqlDR("FormName")))
-                        frmType = CStr(IIf(sqlDR.IsDBNull(0) = True, "", sqlDR("FormType")))
+                        frmType = CStr(IIf(sqlDR("FormType") Is DBNull.Value, "", sqlDR("FormType")))
                     Loop
                 Else
+                    If Not cmdObj.Command.Connection Is Nothing Then
+                        cmdObj.Command.Connection.Close()
+                    End If
                     Exit Sub
                 End If
                 'close the database connection
@@ -399,6 +403,7 @@ Public Class frmMain
             If MIName = "E&XIT" Then
                 ' Close raises Closing, which asks for confirmation. If the user answers No, the
                 ' form stays open.
+                Me.Cursor = Cursors.Default
                 Me.Close()
                 Exit Sub
             End If
@@ -440,7 +445,7 @@ Public Class frmMain
 
                 ' Only a value whose immediate base class is Form is taken as a form to show. A
                 ' form class that derives from another form class does not match this test.
-                If val.GetType.BaseType.ToString = "System.Windows.Forms.Form" Then
+                If Not val Is Nothing AndAlso val.GetType.BaseType.ToString = "System.Windows.Forms.Form" Then
                     Try
                         newForm = CType(val, Form)
                     Catch ex As Exception
@@ -451,7 +456,7 @@ Public Class frmMain
 
 
                 'check for object type
-                If val.GetType.ToString = "System.Boolean" Then
+                If Not val Is Nothing AndAlso val.GetType.ToString = "System.Boolean" Then
                     Dim refreshRequired As Boolean
                     Try
                         refreshRequired = CBool(val)
@@ -486,6 +491,7 @@ Public Class frmMain
             End If
 
         Catch ex As Exception
+            If Not sqlDR Is Nothing Then sqlDR.Close()
             ' The full exception detail is appended to the logged message because this handler
             ' runs arbitrary procs by reflection.
             Dim strError As New System.Text.StringBuilder
