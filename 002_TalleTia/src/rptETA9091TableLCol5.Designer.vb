@@ -13,7 +13,7 @@ Public Class rptETA9091TableN
 
     Public Overrides Property ResourceName() As String
         Get
-            Return "rptETA9091TableO.rpt"
+            Return "rptETA9091TableN.rpt"
         End Get
         Set
         End Set
