@@ -58,12 +58,14 @@ Public Class UpgradeDatabases
             strDataDBVersion = GetDatabaseVersion("ZalleTiaData")
             strUserDBVersion = GetDatabaseVersion(strDBName)
 
-            If strSystemDBVersion < strAppVersion Then
+            If strSystemDBVersion Is Nothing Then
+                'The database version could not be read; continue loading the application
+            ElseIf CompareVersionText(strSystemDBVersion, strAppVersion) < 0 Then
                 'Execute upgrade scripts to get all databases to current version
                 Call ExecuteSystemUpgrades("WIALXSystem")
                 Call ExecuteSystemUpgrades("ZalleTiaData")
                 Call ExecuteUserDBUpgrades()
-            ElseIf strSystemDBVersion > strAppVersion Then
+            ElseIf CompareVersionText(strSystemDBVersion, strAppVersion) > 0 Then
                 MessageBox.Show("The system has detected that you have not installed the latest version of the application. " & _
                             "You will not be able to run the application until you have updated your system. " & _
                             "Please update your system now, or contact your System Administrator for more information.", _
@@ -110,6 +112,7 @@ Public Class UpgradeDatabases
             Dim s As Integer
 
             strSQL = objTextReader.ReadToEnd
+            objTextReader.Close()
 
             Dim objRegex As Regex = New Regex("^GO", RegexOptions.Multiline)
             Dim strArray() As String = objRegex.Split(strSQL)
@@ -166,6 +169,7 @@ Public Class UpgradeDatabases
             Dim objTextReader As StreamReader = New StreamReader(objStream)
 
             strSQL = objTextReader.ReadToEnd
+            objTextReader.Close()
 
             Dim objRegex As Regex = New Regex("^GO", RegexOptions.Multiline)
             Dim strArray() As String = objRegex.Split(strSQL)
@@ -228,6 +232,14 @@ Public Class UpgradeDatabases
     Public Function GetAppVersion() As String
         Return Application.ProductVersion()
 
+    End Function
+
+    Private Function CompareVersionText(ByVal strLeft As String, ByVal strRight As String) As Integer
+        Try
+            Return New Version(strLeft).CompareTo(New Version(strRight))
+        Catch ex As Exception
+            Return String.Compare(strLeft, strRight)
+        End Try
     End Function
 #End Region
 
