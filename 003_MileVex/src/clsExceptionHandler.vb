@@ -58,13 +58,19 @@ Public Class clsExceptionHandler
                 ' Inform the user.
                 ShowErrorMessage(String.Format("Error in application. Please refer to the logfile at {0} for further details.", strLogFileName), Importance, EID)
             Catch ex As Exception
+                If Not objFS Is Nothing Then
+                    Try
+                        objFS.Close()
+                    Catch
+                    End Try
+                End If
                 ShowErrorMessage("Error writing the log file. Please contact your system administrator." & Chr(13) & ex.ToString, clsEvent.EventImportance.Warning, clsEvent.EventID.LOG_ERROR_UNKNOWN)
             End Try
         End If
     End Sub
 
     Public Shared Sub HandleError(ByRef e As Exception, ByVal Importance As clsEvent.EventImportance, ByVal ID As clsEvent.EventID, ByVal ExtraInfo As String)
-        Dim strErrorText As String
+        Dim strErrorText As String = e.ToString()
 
         While Not e.InnerException Is Nothing
             e = e.InnerException
