@@ -151,7 +151,9 @@ Public Class clsReports
             cmdPaymentDetail.CommandTimeout = intCommandTimeout
             Try
                 tempDS = rptDB.ExecuteDataSet(cmdPaymentDetail)
-                intUserType = 1
+                If Not tempDS Is Nothing AndAlso tempDS.Tables.Count > 0 AndAlso tempDS.Tables(0).Rows.Count > 0 Then
+                    intUserType = CInt(tempDS.Tables(0).Rows(0)(0))
+                End If
                 cmdPaymentDetail.Dispose()
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
@@ -166,6 +168,7 @@ Public Class clsReports
                                             clsEvent.EventID.GENERAL_ERROR, _
                                            "Error in retrieving UserType")
         End Try
+        Return intUserType
     End Function
     Private Function getDataType(ByVal strParamType As String) As DbType
         Try
