@@ -6,9 +6,9 @@ Public Class clsSerialize
     Public Shared Sub serializeUserVariables(ByVal objUserVar As UserVariables, ByVal strFile As String)
         Try
             Dim formatter As IFormatter = New BinaryFormatter()
-            Dim objStream As Stream = New FileStream(strFile, FileMode.Create, FileAccess.Write, FileShare.None)
-            formatter.Serialize(objStream, objUserVar)
-            objStream.Close()
+            Using objStream As Stream = New FileStream(strFile, FileMode.Create, FileAccess.Write, FileShare.None)
+                formatter.Serialize(objStream, objUserVar)
+            End Using
 
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.SERIALIZE_OPERATION_FAILURE, "Error while serializing the user variables.")
@@ -21,9 +21,9 @@ Public Class clsSerialize
             Dim formatter As IFormatter = New BinaryFormatter()
 
 
-            Dim objStream As Stream = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
-            objRetUserVar = CType(formatter.Deserialize(objStream), UserVariables)
-            objStream.Close()
+            Using objStream As Stream = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+                objRetUserVar = CType(formatter.Deserialize(objStream), UserVariables)
+            End Using
             Return objRetUserVar
 
         Catch ex As Exception
@@ -34,9 +34,9 @@ Public Class clsSerialize
     Public Shared Sub serializeReportParams(ByVal objReportParams As clsReportSer, ByVal strFile As String)
         Try
             Dim formatter As IFormatter = New BinaryFormatter()
-            Dim objStream As Stream = New FileStream(strFile, FileMode.Create, FileAccess.Write, FileShare.None)
-            formatter.Serialize(objStream, objReportParams)
-            objStream.Close()
+            Using objStream As Stream = New FileStream(strFile, FileMode.Create, FileAccess.Write, FileShare.None)
+                formatter.Serialize(objStream, objReportParams)
+            End Using
 
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.SERIALIZE_OPERATION_FAILURE, "Error while serializing the report parameters.")
@@ -50,13 +50,13 @@ Public Class clsSerialize
             Dim formatter As IFormatter = New BinaryFormatter()
 
 
-            Dim objStream As Stream = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
-            objRetReportParams = CType(formatter.Deserialize(objStream), clsReportSer)
-            objStream.Close()
+            Using objStream As Stream = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+                objRetReportParams = CType(formatter.Deserialize(objStream), clsReportSer)
+            End Using
             Return objRetReportParams
 
         Catch ex As Exception
-            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.SERIALIZE_OPERATION_FAILURE, "Error de-serializing the report parameters.")
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.DE_SERIALIZE_OPERATION_FAILURE, "Error de-serializing the report parameters.")
         End Try
     End Function
 
