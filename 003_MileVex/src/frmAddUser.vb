@@ -44,10 +44,11 @@ Public Class frmAddUser
     Sub populateAccessLevel()
         Dim db As Database
         Dim drRoles As SqlDataReader
+        Dim dbCmd1 As DBCommandWrapper
         Try
             db = DatabaseFactory.CreateDatabase("MetaData Instance")
             Dim strStoredProcedureName As String = "spGetRoles"
-            Dim dbCmd1 As DBCommandWrapper = db.GetStoredProcCommandWrapper(strStoredProcedureName)
+            dbCmd1 = db.GetStoredProcCommandWrapper(strStoredProcedureName)
             dbCmd1.CommandTimeout = intCommandTimeout
             Try
                 ' If execution fails, the error is reported here and drRoles stays Nothing, so the
@@ -74,6 +75,9 @@ Public Class frmAddUser
             If dbCmd1.Command.Connection Is Nothing = False Then dbCmd1.Command.Connection.Close()
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error populating the roles drop down.")
+        Finally
+            If Not drRoles Is Nothing AndAlso Not drRoles.IsClosed Then drRoles.Close()
+            If Not dbCmd1 Is Nothing AndAlso Not dbCmd1.Command.Connection Is Nothing Then dbCmd1.Command.Connection.Close()
         End Try
     End Sub
 
@@ -142,7 +146,7 @@ Public Class frmAddUser
             ElseIf (Me.txtLoginID.Text.Trim().Length() < 3 OrElse Me.txtLoginID.Text.Trim().Length() > 20) Then
                 blnShowErrMsg = False
                 Me.lbErrMsg.Items.Add("User cannot be added. Login ID must be between 3 and 20 charcters long.")
-            ElseIf (Regex.IsMatch(Me.txtLoginID.Text.Trim(), "([a-zA-Z0-9$][a-zA-Z0-9_$%&]+)") = False) Then
+            ElseIf (Regex.IsMatch(Me.txtLoginID.Text.Trim(), "^([a-zA-Z0-9$][a-zA-Z0-9_$%&]+)$") = False) Then
                 blnShowErrMsg = False
                 Me.lbErrMsg.Items.Add("User cannot be added. Login ID must be a combination of alph-numeric and '$' '%' '&' '_'.")
             Else
@@ -166,7 +170,7 @@ Public Class frmAddUser
             ElseIf (Me.txtPassword.Text.Trim().Length() < 8 OrElse Me.txtPassword.Text.Trim().Length() > 20) Then
                 blnShowErrMsg = False
                 Me.lbErrMsg.Items.Add("User cannot be added. Password must be between 8 and 20 characters long.")
-            ElseIf (Regex.IsMatch(Me.txtPassword.Text.Trim(), "([a-zA-Z0-9$][a-zA-Z0-9_$%&]+)") = False) Then
+            ElseIf (Regex.IsMatch(Me.txtPassword.Text.Trim(), "^([a-zA-Z0-9$][a-zA-Z0-9_$%&]+)$") = False) Then
                 blnShowErrMsg = False
                 Me.lbErrMsg.Items.Add("User cannot be added. Password must be a combination of alph-numeric and '$' '%' '&' '_'.")
             ElseIf (Me.txtPassword.Text.Trim() <> Me.txtPasswordConfirm.Text.Trim()) Then
@@ -246,6 +250,8 @@ Public Class frmAddUser
                 Call db.ExecuteNonQuery(dbCmd1)
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error Executing the stored procedure. Stored Procedure Name = " & strStoredProcedureName)
+                If dbCmd1.Command.Connection Is Nothing = False Then dbCmd1.Command.Connection.Close()
+                Exit Sub
             End Try
 
             Dim strErrorMessage As String = CType(dbCmd1.GetParameterValue("@cErrorMsg"), String)
