@@ -66,20 +66,24 @@ Public Class frmChangeUserDet
                 objCmd.Dispose()
             Catch exp As Exception
                 clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure." & strSP)
+                Exit Sub
             End Try
             ' add a blank object
             Me.cbUserName.Items.Add(New clsMessage(CInt("-1"), ""))
 
             ' A blank item with ID -1 sits at index 0. cbUserName_SelectedIndexChanged treats any
             ' ID <= 0 as "no user" and disables the detail panel.
-            If dtr.HasRows Then
-                While dtr.Read()
-                    objMsg = New clsMessage(CInt(dtr("UserID")), CStr(dtr("UserName")))
-                    Me.cbUserName.Items.Add(objMsg)
-                End While
-            End If
-            dtr.Close()
-            If Not objCmd.Command.Connection Is Nothing Then objCmd.Command.Connection.Close()
+            Try
+                If dtr.HasRows Then
+                    While dtr.Read()
+                        objMsg = New clsMessage(CInt(dtr("UserID")), CStr(dtr("UserName")))
+                        Me.cbUserName.Items.Add(objMsg)
+                    End While
+                End If
+            Finally
+                dtr.Close()
+                If Not objCmd.Command.Connection Is Nothing Then objCmd.Command.Connection.Close()
+            End Try
         Catch exp As Exception
             clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error getting the user names.")
         End Try
@@ -247,7 +251,7 @@ Public Class frmChangeUserDet
         Try
             If (Not dtUser Is Nothing) Then
                 Me.txtName.Text = CStr(dtUser.Rows(0)("Name"))
-                Me.txtEmail.Text = CStr(dtUser.Rows(0)("EmailAddress"))
+                Me.txtEmail.Text = dtUser.Rows(0)("EmailAddress").ToString()
                 If CBool(dtUser.Rows(0)("IsWageUser")) Then
                     Me.rbWageUser.Checked = True
                 Else
