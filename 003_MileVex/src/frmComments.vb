@@ -68,19 +68,20 @@ Public Class frmComments
         'Add blank option as the first option
         cbCommentType.Items.Add(New clsMessage(-1, ""))
         'If read contains rows, add them to the dropdownlist
-        If read.HasRows Then
+        If Not (read Is Nothing) AndAlso read.HasRows Then
             Do While read.Read
                 msg = New clsMessage(CType(read("CodeID"), Integer), CType(read("CodeAbbrv"), String))
                 cbCommentType.Items.Add(msg)
             Loop
         End If
-        read.Close()
+        If Not (read Is Nothing) Then read.Close()
         If Not (comm.Command.Connection Is Nothing) Then
             comm.Command.Connection.Close()
         End If
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cbCommentType.SelectedItem Is Nothing Then Exit Sub
         Dim uv As UserVariables = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
         Dim data As Database = DatabaseFactory.CreateDatabase(uv.ApplicationAbbrv & "DB Instance")
 
@@ -161,7 +162,7 @@ Public Class frmComments
         Catch ex As Exception
             Call clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: " & strSPName)
         End Try
-        If read.HasRows Then
+        If Not (read Is Nothing) AndAlso read.HasRows Then
             Do While read.Read
                 ' With several rows the last one wins; a NULL comment becomes an empty string, and
                 ' no rows leaves the result Nothing.
@@ -169,7 +170,7 @@ Public Class frmComments
             Loop
         End If
 
-        read.Close()
+        If Not (read Is Nothing) Then read.Close()
         If Not (comm.Command.Connection Is Nothing) Then
             comm.Command.Connection.Close()
         End If
