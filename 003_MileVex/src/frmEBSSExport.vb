@@ -68,7 +68,7 @@ Public Class frmEBSSExport
       Dim strFullFileName As String
       Dim sw As StreamWriter
       Dim intReportCount As Integer
-      Dim intRowCount As Short
+      Dim intRowCount As Integer
       Dim intColumnCount As Short
       Dim intRowLoopCount As Integer
       Dim intColLoopCount As Integer
@@ -175,6 +175,9 @@ Public Class frmEBSSExport
       Catch objException As Exception
          createExportFiles = False
          clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error creating the export files.")
+      Finally
+         If Not sw Is Nothing Then sw.Close()
+         If Not objFileStream Is Nothing Then objFileStream.Close()
       End Try
    End Function
 
@@ -188,7 +191,7 @@ Public Class frmEBSSExport
          End If
 
          Dim ds As DataSet = getExportDS()
-         Dim blnResult As Boolean = createExportFiles(ds)
+         Dim blnResult As Boolean = Not ds Is Nothing AndAlso createExportFiles(ds)
          If blnResult Then
             lblMessage.Text = "Exported and the Files created successfully."
          Else
