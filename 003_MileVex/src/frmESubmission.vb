@@ -109,11 +109,12 @@ Partial Public Class frmESubmission
             ' On any failure d stays the empty DataSet created above, so callers never get
             ' Nothing.
             d = db.ExecuteDataSet(cmd)
-            cmd.Dispose()
         Catch ex As SqlException
             clsExceptionHandler.HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: " + strSP)
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, EventImportance.Critical, EventID.GENERAL_ERROR, "Error fetching the dataset for XML extract.")
+        Finally
+            cmd.Dispose()
         End Try
 
         ' Runs after the Try whether or not the call failed, so the connection is closed either
