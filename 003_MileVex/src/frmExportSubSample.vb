@@ -57,6 +57,7 @@ Public Class frmExportSubSample
                 dbCommand.Dispose()
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. " & cmdStr)
+                Exit Sub
             End Try
 
             ' The blank entry with ID -1 always sits at index 0. The selection handler and the
@@ -235,38 +236,45 @@ Public Class frmExportSubSample
                 ' failed.
                 Exit Sub
             End Try
-            If dr.HasRows Then
-                strBldr.Length = 0
-                ' FileMode.Create overwrites any existing file. The file is only opened when the
-                ' procedure returned rows.
-                Dim fs As FileStream = New FileStream(txtFileName.Text, FileMode.Create, FileAccess.Write, FileShare.Write)
-                Dim sw As StreamWriter = New StreamWriter(fs)
-                While dr.Read
-                    ' The first column of every row is appended with no separator, so the file
-                    ' holds those values joined end to end.
-                    strBldr.Append(dr(0))
-                    sw.Write(dr(0))
-                End While
-                ' Fewer than 10 characters in total is taken to mean no sub-sample was drawn. The
-                ' file has already been created by this point and stays on disk either way.
-                If strBldr.Length < 10 Then
-                    MsgBox("No records to export as no Sub-Sample was drawn.")
-                Else
-                    MsgBox("Export Completed.")
+            Dim fs As FileStream
+            Dim sw As StreamWriter
+            Try
+                If dr.HasRows Then
+                    strBldr.Length = 0
+                    ' FileMode.Create overwrites any existing file. The file is only opened when the
+                    ' procedure returned rows.
+                    fs = New FileStream(txtFileName.Text, FileMode.Create, FileAccess.Write, FileShare.Write)
+                    sw = New StreamWriter(fs)
+                    While dr.Read
+                        ' The first column of every row is appended with no separator, so the file
+                        ' holds those values joined end to end.
+                        strBldr.Append(dr(0))
+                        sw.Write(dr(0))
+                    End While
+                    ' Fewer than 10 characters in total is taken to mean no sub-sample was drawn. The
+                    ' file has already been created by this point and stays on disk either way.
+                    If strBldr.Length < 10 Then
+                        MsgBox("No records to export as no Sub-Sample was drawn.")
+                    Else
+                        MsgBox("Export Completed.")
+                    End If
+                    ' Close and dispose StreamWriter
+                    sw.Close()
+                    sw = Nothing
+                    ' Close and dispose FileStream
+                    fs.Close()
+                    fs = Nothing
+
                 End If
-                ' Close and dispose StreamWriter
-                sw.Close()
-                sw = Nothing
-                ' Close and dispose FileStream
-                fs.Close()
-                fs = Nothing
+            Finally
+                If Not sw Is Nothing Then sw.Close()
+                If Not fs Is Nothing Then fs.Close()
+                dr.Close()
 
-            End If
-            dr.Close()
-
-            If Not dbCommand.Command.Connection Is Nothing Then
-                dbCommand.Command.Connection.Close()
-            End If
+                If Not dbCommand.Command.Connection Is Nothing Then
+                    dbCommand.Command.Connection.Close()
+                End If
+            End Try
 
 
         Catch ex As Exception
