@@ -38,7 +38,7 @@ Partial Public Class frmImport
 
     ''' <summary>
     ''' These flags are form fields shared by every file in a batch and by every press of Load File.
-    ''' Each step sets only its own flag, and nothing in this form resets them between files.
+    ''' Each step sets only its own flag, and uploadFile resets them at the start of each file.
     ''' </summary>
     Private isLoaded As Boolean = False
     Private isValidated As Boolean
@@ -191,6 +191,13 @@ Partial Public Class frmImport
     Private Sub uploadFile(ByVal fwp As String)
 
         Try
+            isLoaded = False
+            isValidated = False
+            hasErrors = False
+            hasWarnings = False
+            isAdded = False
+            isPerfCalcd = False
+            isMtrcCalcd = False
             ' Settings are read again from the file here and in each step rather than passed
             ' along.
             Dim appVariables As UserVariables = deSerializeUserVariables(strFileDir & strFileName)
@@ -220,13 +227,13 @@ Partial Public Class frmImport
             adoRSsp = getStdFileNames()
             ' Extract files take their type from the Tag set in loadImportTypes. Counts files take
             ' the FileRecordLayoutTypeID of the first row whose FileName occurs in the local file
-            ' name. This match is case-sensitive, and with no match the type stays 0.
+            ' name. This match ignores case, and with no match the type stays 0.
             If rbImportExtract.Checked Then
                 lngFileType = rbImportExtract.Tag
             Else
                 If adoRSsp.HasRows Then
                     While adoRSsp.Read
-                        If fileName.IndexOf(adoRSsp("FileName")) <> -1 Then
+                        If fileName.ToUpper.IndexOf(CStr(adoRSsp("FileName")).ToUpper) <> -1 Then
                             lngFileType = CInt(adoRSsp("FileRecordLayoutTypeID"))
                             Exit While
                         End If
