@@ -131,6 +131,7 @@ Public Class frmImportSubSample
         Catch ex As Exception
             'Handle the error in the business layer.
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading sub sample to Database ")
+            Return "Import Failed. Error loading sub sample to Database."
         End Try
     End Function
 
