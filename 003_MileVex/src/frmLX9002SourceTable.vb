@@ -76,11 +76,11 @@ Public Class frmLX9002SourceTable
             Catch ex As Exception
                 'handle exception
                 Dim objException As Exception = ex
-                ' After this is logged, objDataSet is Nothing, so the binding below throws and the
-                ' outer Catch logs a second error.
+                ' After this is logged there is no dataset, so the binding below is skipped.
                 clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, _
                     clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
                     "Error executing the stored procedure: " & strStoredProcedure)
+                Exit Sub
             End Try
 
             'bind the results to the datagrid
