@@ -114,12 +114,13 @@ Public Class frmLXAdultValidation
                 ' If this fails, the error is logged and objDataSet stays Nothing. The binding
                 ' below then fails too, so a second error is logged by the outer Catch.
                 objDataSet = objDatabase.ExecuteDataSet(objDBCommandWrapper)
-                objDBCommandWrapper.Dispose()
 
             Catch ex As Exception
                 'handle exception
                 Dim objException As Exception = ex
                 clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
+            Finally
+                objDBCommandWrapper.Dispose()
             End Try
 
             'bind the results to the datagrid
@@ -179,12 +180,13 @@ Public Class frmLXAdultValidation
             'execute the stored procedure
             Try
                 objDataSet = objDatabase.ExecuteDataSet(objDBCommandWrapper)
-                objDBCommandWrapper.Dispose()
 
             Catch ex As Exception
                 'handle exception
                 Dim objException As Exception = ex
                 clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
+            Finally
+                objDBCommandWrapper.Dispose()
             End Try
 
             'bind the results to the datagrid
