@@ -661,6 +661,8 @@ Public Class frmLXRepOptions
 
                 Catch exp As Exception
                     Call clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStoredProcName)
+                    lblErrMsg.Text = ""
+                    Exit Sub
                 End Try
                 lblErrMsg.Text = "Reporting Options saved successfully."
                 'Refresh all the forms and contained controls.
