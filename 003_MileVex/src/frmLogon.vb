@@ -102,6 +102,10 @@ Partial Public Class frmLogon
                     If Not getUserDBSettings(intUserID, strApplicationAbbrv) Then
                         lblErrMsg.Text = "Login Failed! No active databases found for the user. Please contact your system administrator."
                         Me.DialogResult = Windows.Forms.DialogResult.None
+                        dataReader.Close()
+                        If Not cmd.Command.Connection Is Nothing Then
+                            cmd.Command.Connection.Close()
+                        End If
                         Exit Sub
                     End If
                 End While
@@ -130,7 +134,7 @@ Partial Public Class frmLogon
     End Sub
 
     Private Function getUserDBSettings(ByVal intUserID, ByVal strApplicationAbbrv) As Boolean
-        ' Any exception ends in the empty Catch, so the function returns the Boolean default,
+        ' Any exception is logged in the Catch, and the function returns the Boolean default,
         ' False.
         Try
             Dim db As Database
@@ -153,6 +157,7 @@ Partial Public Class frmLogon
                 cmd.Dispose()
             Catch oExp As Exception
                 clsExceptionHandler.HandleError(oExp, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & PROC_NAME)
+                Return False
             End Try
 
             If dataReader.HasRows Then
@@ -187,7 +192,7 @@ Partial Public Class frmLogon
             End If
             Return blnResult
         Catch oExp As Exception
-
+            clsExceptionHandler.HandleError(oExp, clsEvent.EventImportance.Critical, clsEvent.EventID.LOGIN_FAILURE, "Error reading the user's database settings.")
         End Try
     End Function
 End Class
