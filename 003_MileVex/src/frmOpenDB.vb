@@ -41,24 +41,27 @@ Public Class frmOpenDB
             dbCommand.AddInParameter("@cApplicationAbbrv", DbType.String, objTempUserVariables.ApplicationAbbrv)
             dbCommand.CommandTimeout = intCommandTimeout
             Try : dr = DirectCast(db.ExecuteReader(dbCommand), SqlClient.SqlDataReader) : dbCommand.Dispose()
-            Catch ex As Exception : clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSPName) : End Try
+            Catch ex As Exception : clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSPName) : Exit Sub : End Try
 
-            If dr.HasRows Then
-                Dim objMessage As clsMessage
-                While dr.Read
-                    ' Each entry keeps DBNamesID as its ID; btnOpenDB_Click sends that ID back as
-                    ' @nDBNamesID.
-                    objMessage = New clsMessage(CInt(dr.Item("DBNamesID")), CStr(dr.Item("DBUserName")))
-                    cbOpenDB.Items.Add(objMessage)
-                End While
-            End If
+            Try
+                If dr.HasRows Then
+                    Dim objMessage As clsMessage
+                    While dr.Read
+                        ' Each entry keeps DBNamesID as its ID; btnOpenDB_Click sends that ID back as
+                        ' @nDBNamesID.
+                        objMessage = New clsMessage(CInt(dr.Item("DBNamesID")), CStr(dr.Item("DBUserName")))
+                        cbOpenDB.Items.Add(objMessage)
+                    End While
+                End If
 
-            ' The reader is read after the command wrapper is disposed, so the connection is
-            ' closed explicitly here.
-            dr.Close()
-            If dbCommand.Command.Connection IsNot Nothing Then
-                dbCommand.Command.Connection.Close()
-            End If
+            Finally
+                ' The reader is read after the command wrapper is disposed, so the connection is
+                ' closed explicitly here.
+                dr.Close()
+                If dbCommand.Command.Connection IsNot Nothing Then
+                    dbCommand.Command.Connection.Close()
+                End If
+            End Try
         Catch exc As Exception
             clsExceptionHandler.HandleError(exc, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error populating the Databases drop down")
         End Try
@@ -98,7 +101,7 @@ Public Class frmOpenDB
             dbCommand.CommandTimeout = intCommandTimeout
             ' ExecuteScalar only runs the procedure; its return value is not used.
             Try : db.ExecuteScalar(dbCommand)
-            Catch ex As Exception : clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSPName) : End Try
+            Catch ex As Exception : clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSPName) : Exit Sub : End Try
 
             blnSuccess = CBool(dbCommand.GetParameterValue("@blnSuccess"))
             Dim strErrorMsg As String = CStr(dbCommand.GetParameterValue("@cErrorMsg"))
