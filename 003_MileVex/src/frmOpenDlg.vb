@@ -53,48 +53,53 @@ Public Class frmOpenDlg
                 cmdSystemDb.Dispose()
             Catch ex As Exception
                 Call clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " + strSqlProcName)
+                Exit Sub
             End Try
 
-            Dim regKeyUserDataDir As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
-            Dim strDBFileName As String
-            Dim strProgramDir As String = CStr(regKeyUserDataDir.GetValue("Program Directory", 0))
-            Dim strUserDBsDir As String
-            regKeyUserDataDir.Close()
+            Try
+                Dim regKeyUserDataDir As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
+                Dim strDBFileName As String
+                Dim strProgramDir As String = CStr(regKeyUserDataDir.GetValue("Program Directory", 0))
+                Dim strUserDBsDir As String
+                regKeyUserDataDir.Close()
 
-            If dr.HasRows Then
-                Do While dr.Read()
-                    ' The combo box holds clsMessage objects so btnOpenDB_Click can cast
-                    ' SelectedItem back and read its ID.
-                    Dim objClsMsg As New clsMessage(CInt(dr.Item("DBNamesID")), CStr(dr.Item("DBUserName")))
-                    strDBFileName = objClsMsg.Message
+                If dr.HasRows Then
+                    Do While dr.Read()
+                        ' The combo box holds clsMessage objects so btnOpenDB_Click can cast
+                        ' SelectedItem back and read its ID.
+                        Dim objClsMsg As New clsMessage(CInt(dr.Item("DBNamesID")), CStr(dr.Item("DBUserName")))
+                        strDBFileName = objClsMsg.Message
 
-                    If strDBFileName.IndexOf(".") > -1 Then
-                        Dim intFileExtension As Integer = strDBFileName.IndexOf(".")
-                        ' Removes the dot and the three characters after it, so "Sales.mdf"
-                        ' becomes "Sales" and names the user's data folder.
-                        strDBFileName = strDBFileName.Remove(intFileExtension, 4)
-                        ' strProgramDir is joined without a separator, so the registry value must
-                        ' end in a backslash, e.g. "C:\App\" gives "C:\App\User Data\Sales".
-                        strUserDBsDir = strProgramDir + "User Data\" + strDBFileName
-                    Else
-                        strUserDBsDir = strProgramDir + "User Data\" + strDBFileName
-                    End If
+                        If strDBFileName.IndexOf(".") > -1 Then
+                            Dim intFileExtension As Integer = strDBFileName.LastIndexOf(".")
+                            ' Removes the last dot and everything after it, so "Sales.mdf"
+                            ' becomes "Sales" and names the user's data folder.
+                            strDBFileName = strDBFileName.Substring(0, intFileExtension)
+                            ' strProgramDir is joined without a separator, so the registry value must
+                            ' end in a backslash, e.g. "C:\App\" gives "C:\App\User Data\Sales".
+                            strUserDBsDir = strProgramDir + "User Data\" + strDBFileName
+                        Else
+                            strUserDBsDir = strProgramDir + "User Data\" + strDBFileName
+                        End If
 
-                    ' Only databases whose data folder still exists can be chosen; the rest are
-                    ' reported as deleted.
-                    If IO.Directory.Exists(strUserDBsDir) Then
-                        cbOpenDB.Items.Add(objClsMsg)
-                    Else
-                        gbDeletedDatabase.Visible = True
-                        lblDeletedDbs.Text = "Databases deleted from " + strProgramDir + "User Data\:"
-                        txtDeletedDbs.Text = strDBFileName
-                    End If
-                Loop
-            Else
-                lblOpenDbs.Text = "There are no additional databases to open. Only the default database exists."
-            End If
+                        ' Only databases whose data folder still exists can be chosen; the rest are
+                        ' reported as deleted.
+                        If IO.Directory.Exists(strUserDBsDir) Then
+                            cbOpenDB.Items.Add(objClsMsg)
+                        Else
+                            gbDeletedDatabase.Visible = True
+                            lblDeletedDbs.Text = "Databases deleted from " + strProgramDir + "User Data\:"
+                            If txtDeletedDbs.Text.Length > 0 Then txtDeletedDbs.Text += ", "
+                            txtDeletedDbs.Text += strDBFileName
+                        End If
+                    Loop
+                Else
+                    lblOpenDbs.Text = "There are no additional databases to open. Only the default database exists."
+                End If
 
-            dr.Close()
+            Finally
+                dr.Close()
+            End Try
 
             If Not cmdSystemDb.Command.Connection Is Nothing Then cmdSystemDb.Command.Connection.Close()
         Catch ex As Exception
@@ -134,6 +139,7 @@ Public Class frmOpenDlg
                 SystemDb.ExecuteScalar(cmdSystemDb)
             Catch ex As Exception
                 Call clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " + strSqlProcName)
+                Exit Sub
             End Try
 
             ' Output parameters hold values only after the procedure has run.
