@@ -51,11 +51,12 @@ Partial Public Class frmSetParams
             cmdWrapper.CommandTimeout = intCommandTimeout
             Try
                 ds = dbSystem.ExecuteDataSet(cmdWrapper)
-                ' The command is disposed only on success.
-                cmdWrapper.Dispose()
             Catch tEX As Exception
                 clsExceptionHandler.HandleError(tEX, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
                   "Error executing the stored procedure. Stored Procedure Name = " + strSproc)
+            Finally
+                ' The command is disposed whether or not execution succeeds.
+                cmdWrapper.Dispose()
             End Try
 
             ' ds stays Nothing when the stored procedure fails, because the inner handler logs the
@@ -566,6 +567,7 @@ Partial Public Class frmSetParams
             If cbState.SelectedItem Is Nothing OrElse CType(cbState.SelectedItem, clsMessage).ID = -1 Then
                 ' The state is checked for a placeholder ID of -1.
                 lblErrMsg.Text = "State Code is required. Please select a state from the drop down."
+                cmdWrapper.Dispose()
                 Return
             Else
                 lblErrMsg.Text = ""
