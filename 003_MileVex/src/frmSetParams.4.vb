@@ -150,14 +150,15 @@ Partial Public Class frmSetParams
             Try
                 ' The scalar result is discarded. Only completion of the call matters here.
                 db.ExecuteScalar(dbCommandWrapper)
+                Me.lblErrMsg.Text = "Reporting Options saved successfully."
                 'Dispose the DBCommandWrapper object
                 dbCommandWrapper.Dispose()
             Catch ex As Exception
                 ' Errors from the procedure are handled here and do not reach the outer Catch, so
                 ' execution continues to the next lines.
+                Me.lblErrMsg.Text = ""
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strSPName)
             End Try
-            Me.lblErrMsg.Text = "Reporting Options saved successfully."
             ' Closes the connection only if the command still holds one.
             If Not dbCommandWrapper.Command.Connection Is Nothing Then
                 dbCommandWrapper.Command.Connection.Close()
