@@ -265,8 +265,8 @@ Partial Public Class frmYngrYthValidation
     End Sub
 
     Public Sub getFiltersUsed()
+        Dim DR As SqlClient.SqlDataReader
         Try
-            Dim DR As SqlClient.SqlDataReader
             Dim objFilter As New clsFilter()
             objFilter.path = strFileDir + strFileName
             objFilter.getFilters()
@@ -287,6 +287,10 @@ Partial Public Class frmYngrYthValidation
 
         Catch exp As Exception
             clsExceptionHandler.HandleError(exp, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error fetching the details about the filters used.")
+        Finally
+            If Not DR Is Nothing Then
+                DR.Close()
+            End If
         End Try
     End Sub
 
