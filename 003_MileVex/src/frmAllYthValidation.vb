@@ -251,11 +251,10 @@ Public Class frmAllYthValidation
     ''' Lists each filter from the settings file as "colName: colValue".
     ''' </summary>
     Sub getFiltersUsed()
-
+        Dim sdr As SqlDataReader
         Try
             'Code to get the filters used
             Dim filter As New clsFilter
-            Dim sdr As SqlDataReader
             'Set the path for the settings file
             filter.path = strFileDir & strFileName
             'Get the values from the settings file
@@ -276,6 +275,8 @@ Public Class frmAllYthValidation
             End If
         Catch exp As Exception
             clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error fetching the details about the filters used.")
+        Finally
+            If Not sdr Is Nothing Then sdr.Close()
         End Try
     End Sub
 

@@ -307,9 +307,8 @@ Public Class frmDWValidation
     End Sub
 
     Public Sub getFiltersUsed()
-
+        Dim fltrData As SqlDataReader
         Try
-            Dim fltrData As SqlDataReader
             Dim fltr As New clsFilter
             fltr.path = strFileDir & strFileName
             fltr.getFilters()
@@ -331,6 +330,8 @@ Public Class frmDWValidation
 
         Catch exp As Exception
             clsExceptionHandler.HandleError(exp, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error fetching the details about the filters used.")
+        Finally
+            If Not fltrData Is Nothing Then fltrData.Close()
         End Try
 
     End Sub

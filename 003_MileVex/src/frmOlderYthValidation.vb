@@ -213,8 +213,8 @@ Public Class frmOlderYthValidation
     End Sub
 
     Public Sub getFiltersUsed()
+        Dim drFilters As SqlDataReader
         Try
-            Dim drFilters As SqlDataReader
             Dim fltr As New clsFilter
             fltr.path = Me.strFileDir & Me.strFileName
             fltr.getFilters()
@@ -234,6 +234,8 @@ Public Class frmOlderYthValidation
             End If
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error fetching the details about the filters used.")
+        Finally
+            If Not drFilters Is Nothing Then drFilters.Close()
         End Try
     End Sub
 End Class
