@@ -128,9 +128,11 @@ Public Class ImportTests
     Public Sub UnmatchedCountsFileIsSkipped()
         Dim frm As frmImport = OpenImport("lxuser", "lx2026", fileType:="9002 A-D")
         Dim unknown As String = MakeFile("lx_unknown_t.csv", "X,1")
-        Dim seen As List(Of String) = Load(frm, True, unknown, MakeFile("LX_9002B_t.csv", "B-Vets,4"))
+        Dim seen As List(Of String) = Load(frm, True, unknown, MakeFile("LX_9002B_t.csv", "B-Vets,4"), MakeFile("lx_9002c_t.csv", "C-Vets,5"))
         Assert.Equal("Either file is named wrong or wrong type of file. Please check the file. Skipping the upload for the file (" & unknown & ")", seen(1).Substring(seen(1).IndexOf(": ") + 2))
         Assert.Equal(4, CInt(Db.Execute("LXDB Instance", "SELECT SUM(ReportedValue) FROM LXRVCounts WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1", 2, 614)))
+        ' A name in lower case is matched too.
+        Assert.Equal(5, CInt(Db.Execute("LXDB Instance", "SELECT SUM(ReportedValue) FROM LXRVCounts WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1", 2, 615)))
     End Sub
 
     <Fact>
@@ -146,6 +148,13 @@ Public Class ImportTests
         Assert.Equal(3, CInt(Db.Execute("WIADB Instance", "SELECT COUNT(*) FROM ImportErrors WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1 AND ObsNumber = @p2 AND ErrorType = @p3 AND ColumnName IN (@p4, @p5, @p6)", 1, 601, 2, "Error", "IndividualIdentifier", "FundingStreamAbbrv", "ExitDate")))
         ' A day that does not exist is a bad date like any other.
         Assert.Equal("2005-13-02: Date missing or not a date (yyyy-mm-dd or mm/dd/yyyy)", Db.Execute("WIADB Instance", "SELECT CONCAT(ColumnValue, ': ', ErrorMessage) FROM ImportErrors WHERE UserID = @p0 AND FileRecordLayoutTypeID = @p1 AND ObsNumber = @p2 AND ColumnName = @p3", 1, 601, 3, "ParticipationDate"))
+
+        ' The file put right and loaded again in the same form is added.
+        ClearOptions("WIADB Instance", 1)
+        frm.lbFiles.SelectedIndex = 0
+        frm.btnRemove.PerformClick()
+        Load(frm, False, Path.Combine(Samples, "wia_extract.csv"))
+        Assert.StartsWith("DONE. File( wia_extract.csv) processed.", CStr(frm.lbMessages.Items(1)))
     End Sub
 
 End Class

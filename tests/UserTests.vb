@@ -70,6 +70,9 @@ Public Class UserTests
         FillAddUser(f, "ab")
         Assert.True(f.lbErrMsg.Visible)
         Assert.Equal("User cannot be added. Login ID must be between 3 and 20 charcters long.", f.lbErrMsg.Items(0))
+
+        FillAddUser(f, "new user")
+        Assert.Equal("User cannot be added. Login ID must be a combination of alph-numeric and '$' '%' '&' '_'.", f.lbErrMsg.Items(0))
         main.Dispose()
     End Sub
 
@@ -130,6 +133,11 @@ Public Class UserTests
     Public Sub SavedCommentShowsWhenItsTypeIsPickedAgain(ByVal user As String, ByVal password As String, ByVal type As String)
         Dim main As frmMain = Session.LogOn(user, password)
         Dim f As frmComments = DirectCast(Session.Open(main, "Comments"), frmComments)
+        ' Save with no type chosen does nothing.
+        Using d As New Dialogs()
+            f.btnSave.PerformClick()
+            Assert.Empty(d.Seen)
+        End Using
         Dim text As String = "comment " & Guid.NewGuid.ToString("N")
         f.cbCommentType.SelectedIndex = f.cbCommentType.FindStringExact(type)
         f.txtComments.Text = text
