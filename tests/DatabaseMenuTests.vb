@@ -132,14 +132,18 @@ Public Class DatabaseMenuTests
     Public Sub OpenDBListsTheUsersOtherDatabasesWithFoldersAndOpensTheChosenOne()
         MakeDB(tag & "A")
         MakeDB(tag & "B")
+        MakeDB(tag & "C")
+        MakeDB(tag & "D")
         IO.Directory.CreateDirectory(userData & tag & "A")
         Dim main As frmMain = Session.LogOn(User, Password)
         Dim listed As String = Nothing
+        Dim deleted As String = Nothing
         Dim opened As Boolean
         Using d As New Dialogs(Function(f)
                                    Dim dlg As frmOpenDlg = TryCast(f, frmOpenDlg)
                                    If dlg Is Nothing OrElse dlg.cbOpenDB.Items.Count = 0 Then Return False
                                    listed = String.Join(",", dlg.cbOpenDB.Items.Cast(Of Object))
+                                   deleted = dlg.txtDeletedDbs.Text
                                    dlg.cbOpenDB.SelectedIndex = dlg.cbOpenDB.FindStringExact("WIAData")
                                    If dlg.cbOpenDB.SelectedIndex < 0 Then Return False
                                    ' Clicked from the dialog's own loop, so the message box it shows gets answered.
@@ -150,8 +154,9 @@ Public Class DatabaseMenuTests
             Assert.Contains("The database WIAData is now open.", String.Join(" | ", d.Seen))
         End Using
 
-        ' B has no folder under "User Data"; the default database, where the user started, has one.
+        ' B and C have no folder under "User Data"; the default database, where the user started, has one.
         Assert.Equal(tag & "A,WIAData", listed)
+        Assert.Equal(tag & "B, " & tag & "C", deleted)
         Assert.True(opened)
         Assert.Equal("WIAData", Session.Settings().DBName)
         Assert.Equal(userID, Session.Settings().UserID)
