@@ -1,4 +1,4 @@
--- Import (issue 6), shared part: the file record layout types and standard counts file names
+-- Import, shared part: the file record layout types and standard counts file names
 -- in WIALXSystem (spGetFileRecordLayoutTypes, spGetFileNames), the server-side file loader that
 -- each temp database's spBCPFile calls (spBCPLoad: reads the bcp format file and the data file
 -- with LOAD_FILE, since MariaDB allows no LOAD DATA inside procedures), the date/number helpers

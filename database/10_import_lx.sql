@@ -1,4 +1,4 @@
--- Import (issue 6), LX part: the LX temp tables (LXTempData) that spBCPFile fills, the LX
+-- Import, LX part: the LX temp tables (LXTempData) that spBCPFile fills, the LX
 -- participant, 9002E employer, counts, import error, reporting option, performance outcome
 -- group and metric tables (LXData), and the import procedures frmImport calls: spBCPFile,
 -- spRecreateLXTmpTableView, spLXRunErrorCheck, spLXRunWarningCheck, spLXAddData,
@@ -137,7 +137,7 @@ CREATE TABLE IF NOT EXISTS LXRVCounts (
     PRIMARY KEY (UserID, FileRecordLayoutTypeID, ItemCode)
 );
 
--- The calculations read each user's saved reporting options from issue 7's ReportingOptions
+-- The calculations read each user's saved reporting options from ReportingOptions
 -- (filters) and ReportingOptionRanges (cohort date ranges), loaded by 14_options.sql.
 
 DROP TABLE IF EXISTS LXPerfGroupDef;

@@ -1,4 +1,4 @@
--- Import (issue 6), WIA part: the WIA temp tables (WIATempData) that spBCPFile fills, the
+-- Import, WIA part: the WIA temp tables (WIATempData) that spBCPFile fills, the
 -- WIA participant, counts, Table O, import error, reporting option, performance outcome group
 -- and metric tables (WIAData), and the import procedures frmImport calls: spBCPFile,
 -- spRecreateWIATmpTableView, spWIARunErrorCheck, spWIARunWarningCheck, spWIAAddData,
@@ -115,7 +115,7 @@ CREATE TABLE IF NOT EXISTS WIARVCounts (
     PRIMARY KEY (UserID, FileRecordLayoutTypeID, ItemCode)
 );
 
--- The calculations read each user's saved reporting options from issue 7's ReportingOptions
+-- The calculations read each user's saved reporting options from ReportingOptions
 -- (filters) and ReportingOptionRanges (cohort date ranges), loaded by 14_options.sql.
 
 -- The performance outcome groups: GroupID is '<stream>-<measure>-<n>'; group 1 of a measure

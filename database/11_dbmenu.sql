@@ -1,4 +1,4 @@
--- Database menu (issue 4): the WIALXSystem procedures behind New DB, Save DB as and Open DB.
+-- Database menu: the WIALXSystem procedures behind New DB, Save DB as and Open DB.
 -- A user database made here carries the comment 'template=<database>' naming the application
 -- database it was made from; the SQL Server stand-in copies that database's procedures and
 -- functions into it the first time a call misses one (MariaDB can't create routines from a

@@ -1,4 +1,4 @@
--- Users, passwords and comments (issue 5): the procedures behind frmAddUser, frmChangeUserDet
+-- Users, passwords and comments: the procedures behind frmAddUser, frmChangeUserDet
 -- and frmChangePassword (ZalleTiaData users, WIALXSystem database access), spGetAuthDB
 -- (WIALXSystem), the comment types and users' comments of frmComments (WIAData and LXData), and
 -- the Tools tree nodes that open frmAddUser and frmChangeUserDet (Administrators only).

@@ -1,8 +1,8 @@
--- Negotiated values (issue 10): Table O of frmNegVal ("9091 Program Activity/Negotiated Values
+-- Negotiated values: Table O of frmNegVal ("9091 Program Activity/Negotiated Values
 -- Data Entry"), the local areas with their Table O values, browsed and saved: spGetTableO and
 -- spUpdateTableO (WIAData), and the WIA tree node that opens the form.
 
--- WIAData.TableO is defined by 10_import_wia.sql (issue 6: the Table O import fills a row per
+-- WIAData.TableO is defined by 10_import_wia.sql (the Table O import fills a row per
 -- local area and its calculated values); repeated here, if missing, so that this file stands alone.
 CREATE TABLE IF NOT EXISTS WIAData.TableO (
     LocalAreaID       INT AUTO_INCREMENT PRIMARY KEY,

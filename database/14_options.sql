@@ -1,4 +1,4 @@
--- Reporting options (issue 7): WIA frmSetParams and LX frmLXRepOptions.
+-- Reporting options: WIA frmSetParams and LX frmLXRepOptions.
 -- In each user database (WIAData, LXData): the option lists (report types, program years,
 -- report quarters, cohorts, states, LX file type groups), the default cohort date ranges
 -- (view DefaultCohortRanges), each user's saved options (ReportingOptions) and custom cohort

@@ -1,4 +1,4 @@
--- Validation screens (issue 8): the tree nodes that open frmDWValidation, frmAllYthValidation,
+-- Validation screens: the tree nodes that open frmDWValidation, frmAllYthValidation,
 -- frmOlderYthValidation, frmYngrYthValidation (WIA) and frmLXAdultValidation (LX), and the
 -- procedures those forms call: the performance outcome group counts, each group's participants
 -- (WIAData/LXData) and the reference tables rebuilt in the temp databases.

@@ -1,4 +1,4 @@
--- Exports (issue 11): the tree nodes and menu items of the export jobs (EBSS export, e-submission,
+-- Exports: the tree nodes and menu items of the export jobs (EBSS export, e-submission,
 -- performance groups, LX ETA 9002/VETS 200, WIASRD), and the procedures they run in the WIA and
 -- LX user databases: spEBSSExport, spGetWIAXMLExtract/spGetLXXMLExtract,
 -- spGetWIAParticipantExiter/spGetLXParticipantExiter, spGetWIAPerformanceGroups/
@@ -47,8 +47,8 @@ WHERE m.MenuID IN (1100, 1110);
 
 -- WIAData ----------------------------------------------------------------------------------------
 -- Participants, groups and metrics are the import's (WIAParticipant, WIAPerfGroup, WIAMetric,
--- WIARVCounts, TableO), the options issue 7's (ReportingOptions, ReportingOptionRanges, States),
--- the DEV sample issue 9's (DEVSample, DEVRow, DEVElement).
+-- WIARVCounts, TableO), the options 14_options.sql's (ReportingOptions, ReportingOptionRanges, States),
+-- the DEV sample 16_dev.sql's (DEVSample, DEVRow, DEVElement).
 USE WIAData;
 
 DROP PROCEDURE IF EXISTS spEBSSExport;
@@ -197,7 +197,7 @@ DELIMITER ;
 
 -- LXData -----------------------------------------------------------------------------------------
 -- Participants, employers, groups and metrics are the import's (LXParticipant, LX9002EEmployer,
--- LXPerfGroup, LXMetric, LXRVCounts), the options issue 7's, the DEV sample issue 9's.
+-- LXPerfGroup, LXMetric, LXRVCounts), the options 14_options.sql's, the DEV sample 16_dev.sql's.
 USE LXData;
 
 -- The lines of the ETA 9002 A-E and VETS 200 A-C reports: which measure each line counts.

@@ -1,8 +1,8 @@
--- Reports (issue 12): the report metadata in ZalleTiaData (which procedure and parameters each
+-- Reports: the report metadata in ZalleTiaData (which procedure and parameters each
 -- report of TalleTia runs: spGetSPnParams; the user's type: spGetUserType), the "Reports" tree
 -- nodes and report menu items that open frmReportViewer, the users' guide menu items, and the
 -- WIA report procedures (RV and DEV summaries, ETA 9091 tables L-O, import errors) with the LX
--- import errors report. The LX 9002/VETS report procedures belong to the exports (issue 11) and
+-- import errors report. The LX 9002/VETS report procedures belong to the exports (17_exports.sql) and
 -- are only named here. Re-runnable; explicit metadata IDs 1200-1249.
 
 USE ZalleTiaData;
@@ -74,8 +74,8 @@ FROM (SELECT 1200 AS ReportID, 'WIA' AS Abbrv, 'rptWIA_RVSummary_Adult' AS Repor
 JOIN Applications a ON a.ApplicationAbbrv = r.Abbrv;
 
 -- The RV and DEV summaries take the funding stream of the menu item; the DEV summary reuses the
--- worksheet rows of the DEV sample (spWIAGetDEVRows, issue 9; participant 0 = every sampled
--- participant, as frmExportWorksheet calls it). The LX 9002/VETS procedures (issue 11) take the
+-- worksheet rows of the DEV sample (spWIAGetDEVRows, 16_dev.sql; participant 0 = every sampled
+-- participant, as frmExportWorksheet calls it). The LX 9002/VETS procedures (17_exports.sql) take the
 -- parameters doLXExport gives them (ReportName, UserID, UserType).
 INSERT INTO ReportParams (ReportID, SortOrder, ParameterName, ParamDataType)
 SELECT r.ReportID, 1, '@psFundingStreamAbbrv', 'String' FROM Reports r WHERE r.ReportID BETWEEN 1200 AND 1203

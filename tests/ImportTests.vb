@@ -53,7 +53,7 @@ Public Class ImportTests
         Return p
     End Function
 
-    ''' <summary>The calculations read the user's saved reporting options (issue 7); none saved means no cohort limits or filters.</summary>
+    ''' <summary>The calculations read the user's saved reporting options; none saved means no cohort limits or filters.</summary>
     Private Shared Sub ClearOptions(ByVal instance As String, ByVal userID As Integer)
         Db.Execute(instance, "DELETE FROM ReportingOptions WHERE UserID = @p0; DELETE FROM ReportingOptionRanges WHERE UserID = @p0", userID)
     End Sub

@@ -225,7 +225,6 @@ Public Class frmOlderYthValidation
                 ' i counts only the items kept, so inserting at i keeps the reader's order and
                 ' skipped blank values leave no gap.
                 While drFilters.Read()
-                    'TAR_6208 fix applied to take care of empty row insert issue in the filters fetched
                     If drFilters("colValue") <> "" Then
                         Me.lstBxFilters.Items.Insert(i, drFilters("colName") + ": " + drFilters("colValue"))
                         i += 1
