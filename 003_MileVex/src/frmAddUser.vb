@@ -64,7 +64,7 @@ Public Class frmAddUser
                 ' The blank entry with ID -1 is what validateAccess rejects and what index 0
                 ' should point to. cbAccessLevel is Sorted, so this holds only while the blank
                 ' text sorts ahead of every role name.
-                Me.cbAccessLevel.Items.Add(New clsMessage(CInt("-1"), ""))
+                Me.cbAccessLevel.Items.Add(New clsMessage(-1, ""))
                 While drRoles.Read
                     Me.cbAccessLevel.Items.Add(New clsMessage(drRoles("RoleID"), drRoles("RoleName")))
                 End While
@@ -349,7 +349,7 @@ Public Class frmAddUser
         Try
             ' cbActiveDB is not sorted, so this ID -1 entry stays at index 0. clearAllFields
             ' selects it, and validateCB rejects any ID of zero or less.
-            Me.cbActiveDB.Items.Add(New clsMessage(CInt("-1"), ""))
+            Me.cbActiveDB.Items.Add(New clsMessage(-1, ""))
             Dim msgDB As clsMessage
             Dim row As DataRow
             For Each row In dt.Rows

@@ -69,7 +69,7 @@ Public Class frmChangeUserDet
                 Exit Sub
             End Try
             ' add a blank object
-            Me.cbUserName.Items.Add(New clsMessage(CInt("-1"), ""))
+            Me.cbUserName.Items.Add(New clsMessage(-1, ""))
 
             ' A blank item with ID -1 sits at index 0. cbUserName_SelectedIndexChanged treats any
             ' ID <= 0 as "no user" and disables the detail panel.
@@ -231,7 +231,7 @@ Public Class frmChangeUserDet
             ' clears the combobox
             Me.cbAccessLevel.Items.Clear()
             ' insert a blank item
-            Me.cbAccessLevel.Items.Add(New clsMessage(CInt("-1"), ""))
+            Me.cbAccessLevel.Items.Add(New clsMessage(-1, ""))
             For Each drRoles In dt.Rows
                 objMsg = New clsMessage(CInt(drRoles("RoleID")), drRoles("RoleName"))
                 Me.cbAccessLevel.Items.Add(objMsg)
@@ -546,7 +546,7 @@ Public Class frmChangeUserDet
             End If
             Me.cbActiveDB.BeginUpdate()
             ' insert a blank item
-            Me.cbActiveDB.Items.Add(New clsMessage(CInt("-1"), ""))
+            Me.cbActiveDB.Items.Add(New clsMessage(-1, ""))
             For Each drActiveDBs In dt.Rows
                 objMsg = New clsMessage(CInt(drActiveDBs("DBNamesID")), drActiveDBs("DBUserName"))
                 Me.cbActiveDB.Items.Add(objMsg)

@@ -75,9 +75,8 @@ Public Class frmLX9002SourceTable
 
             Catch ex As Exception
                 'handle exception
-                Dim objException As Exception = ex
                 ' After this is logged there is no dataset, so the binding below is skipped.
-                clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, _
+                clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
                     clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
                     "Error executing the stored procedure: " & strStoredProcedure)
                 Exit Sub
@@ -94,8 +93,7 @@ Public Class frmLX9002SourceTable
 
         Catch ex As Exception
             'handle exception
-            Dim objException As Exception = ex
-            clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, _
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
                 clsEvent.EventID.GENERAL_ERROR, _
                 "Error fetching the source table data for LX 9002E ")
         End Try

@@ -73,8 +73,7 @@ Public Class frmLXAdultValidation
 
         Catch ex As Exception
             'handle exception
-            Dim objException As Exception = ex
-            clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
         End Try
     End Sub
 
@@ -117,8 +116,7 @@ Public Class frmLXAdultValidation
 
             Catch ex As Exception
                 'handle exception
-                Dim objException As Exception = ex
-                clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
+                clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
             Finally
                 objDBCommandWrapper.Dispose()
             End Try
@@ -144,8 +142,7 @@ Public Class frmLXAdultValidation
 
         Catch ex As Exception
             'handle exception
-            Dim objException As Exception = ex
-            clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation screen.")
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation screen.")
         End Try
     End Sub
 
@@ -183,8 +180,7 @@ Public Class frmLXAdultValidation
 
             Catch ex As Exception
                 'handle exception
-                Dim objException As Exception = ex
-                clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
+                clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
             Finally
                 objDBCommandWrapper.Dispose()
             End Try
@@ -201,8 +197,7 @@ Public Class frmLXAdultValidation
 
         Catch ex As Exception
             'handle exception
-            Dim objException As Exception = ex
-            clsExceptionHandler.HandleError(objException, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation screen.")
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation screen.")
         End Try
     End Sub
 

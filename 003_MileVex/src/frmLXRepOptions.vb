@@ -132,7 +132,7 @@ Public Class frmLXRepOptions
             End If
             ' The blank -1 item is always index 0. Clear All selects index 0, and
             ' validateDropDowns rejects its ID.
-            cbProgramYear.Items.Add(New clsMessage(CInt("-1"), ""))
+            cbProgramYear.Items.Add(New clsMessage(-1, ""))
             For Each drCurrRow In dtProgramYear.Rows
                 objClsMessage = New clsMessage(CInt(drCurrRow("CodeID")), CStr(drCurrRow("CodeName")))
                 cbProgramYear.Items.Add(objClsMessage)
@@ -156,7 +156,7 @@ Public Class frmLXRepOptions
             Else
                 intCurrQtrDueID = -1
             End If
-            cbQuarter.Items.Add(New clsMessage(CInt("-1"), ""))
+            cbQuarter.Items.Add(New clsMessage(-1, ""))
             For Each drCurrRow In dtQtrDue.Rows
                 ' The quarter is shown by its due date text but selected and saved by
                 ' ReportQuarterID.
@@ -185,7 +185,7 @@ Public Class frmLXRepOptions
                 Else
                     currCaseMngr = ""
                 End If
-                cbCaseManager.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbCaseManager.Items.Add(New clsMessage(-1, ""))
                 For Each dr In dt.Rows
                     objClsMessage = New clsMessage(CInt(dr("RecordID")), CStr(dr("CaseManager")))
                     cbCaseManager.Items.Add(objClsMessage)
@@ -218,7 +218,7 @@ Public Class frmLXRepOptions
                 Else
                     currWIBName = ""
                 End If
-                cbWIBName.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbWIBName.Items.Add(New clsMessage(-1, ""))
                 For Each dr In dt.Rows
                     objClsMessage = New clsMessage(CInt(dr("RecordID")), CStr(dr("WIBName")))
                     cbWIBName.Items.Add(objClsMessage)
@@ -247,7 +247,7 @@ Public Class frmLXRepOptions
                 Else
                     currOfficeName = ""
                 End If
-                cbOfficeName.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbOfficeName.Items.Add(New clsMessage(-1, ""))
                 For Each dr In dt.Rows
                     objClsMessage = New clsMessage(CInt(dr("RecordID")), CStr(dr("OfficeName")))
                     cbOfficeName.Items.Add(objClsMessage)
@@ -276,7 +276,7 @@ Public Class frmLXRepOptions
                 Else
                     currUserField1 = ""
                 End If
-                cbUserField1.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbUserField1.Items.Add(New clsMessage(-1, ""))
                 For Each dr In dt.Rows
                     objClsMessage = New clsMessage(CInt(dr("RecordID")), CStr(dr("UserField1")))
                     cbUserField1.Items.Add(objClsMessage)
@@ -339,7 +339,7 @@ Public Class frmLXRepOptions
             Else
                 intCurrGroupID = -1
             End If
-            cbGroup.Items.Add(New clsMessage(CInt("-1"), ""))
+            cbGroup.Items.Add(New clsMessage(-1, ""))
             For Each dr In dt.Rows
                 objClsMessage = New clsMessage(CInt(dr("CodeID")), CStr(dr("CodeName")))
                 cbGroup.Items.Add(objClsMessage)
@@ -918,7 +918,7 @@ Public Class frmLXRepOptions
                 Else
                     currState = ""
                 End If
-                cbState.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbState.Items.Add(New clsMessage(-1, ""))
                 For Each dr In dt.Rows
                     objClsMessage = New clsMessage(CInt(dr("StateID")), CStr(dr("StateName")))
                     cbState.Items.Add(objClsMessage)

@@ -173,7 +173,7 @@ Partial Public Class frmSetParams
 
             ' The blank entry with ID -1 is always at index 0. Other code relies on this when it
             ' selects Items(0) or tests SelectedIndex > 0.
-            cbProgramYear.Items.Add(New clsMessage(CInt("-1"), ""))
+            cbProgramYear.Items.Add(New clsMessage(-1, ""))
 
             For Each drPY In dtProgramYear.Rows
                 cmPYE = New clsMessage(CType(drPY("CodeID"), Integer), CType(drPY("CodeName"), String))
@@ -209,7 +209,7 @@ Partial Public Class frmSetParams
                 intSelectedRptQtrDueID = -1
             End If
 
-            cbRptQtr.Items.Add(New clsMessage(CInt("-1"), ""))
+            cbRptQtr.Items.Add(New clsMessage(-1, ""))
 
             For Each drQtrDue In dtQtrDue.Rows
                 ' Quarters are shown by their due date text but identified by ReportQuarterID.

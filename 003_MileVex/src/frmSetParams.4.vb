@@ -307,7 +307,7 @@ Partial Public Class frmSetParams
                     strSel = ""
                 End If
                 ' Must stay at index 0, because saveReportOptions treats index 0 as no filter.
-                cbCaseManager.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbCaseManager.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("RecordID")), CStr(dr("CaseManager")))
@@ -337,7 +337,7 @@ Partial Public Class frmSetParams
                 Else
                     strSel = ""
                 End If
-                cbWIBName.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbWIBName.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("RecordID")), CStr(dr("WIBName")))
@@ -367,7 +367,7 @@ Partial Public Class frmSetParams
                 Else
                     strSel = ""
                 End If
-                cbOfficeName.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbOfficeName.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("RecordID")), CStr(dr("OfficeName")))
@@ -397,7 +397,7 @@ Partial Public Class frmSetParams
                 Else
                     strSel = ""
                 End If
-                cbUserField1.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbUserField1.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("RecordID")), CStr(dr("UserField1")))
@@ -427,7 +427,7 @@ Partial Public Class frmSetParams
                 Else
                     strSel = ""
                 End If
-                cbUserField2.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbUserField2.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("RecordID")), CStr(dr("UserField2")))
@@ -597,7 +597,7 @@ Partial Public Class frmSetParams
                 Else
                     strSel = ""
                 End If
-                cbState.Items.Add(New clsMessage(CInt("-1"), ""))
+                cbState.Items.Add(New clsMessage(-1, ""))
                 Dim dr As DataRow
                 For Each dr In dt.Rows()
                     Dim objMessage As New clsMessage(CInt(dr("StateID")), CStr(dr("StateName")))
