@@ -34,15 +34,15 @@ Public Class MenuItemProcs
     ''' Returns True only when the open dialog closes with OK. On cancel or an exception it
     ''' returns False, the Boolean default.
     ''' </summary>
-    Public Function doOpenDB(ByVal fname As Object) As Boolean
-        Dim frmLogin As New frmOpenDlg
+    Public Function doOpenDB(ByVal menuItemText As Object) As Boolean
+        Dim dlgOpenDB As New frmOpenDlg
         Try
             Dim objVar As UserVariables
 
-            'Show the login form
-            If frmLogin.ShowDialog = DialogResult.OK Then
+            'Show the open database dialog
+            If dlgOpenDB.ShowDialog = DialogResult.OK Then
                 'Read in form variables
-                Dim strDB As String = CStr(frmLogin.strDBName)
+                Dim strDB As String = CStr(dlgOpenDB.strDBName)
 
                 'Store the value in the user's settings
                 objVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
@@ -64,7 +64,7 @@ Public Class MenuItemProcs
     ''' <summary>
     ''' Returns True only when the link dialog closes with OK.
     ''' </summary>
-    Public Function doLinkToServer(ByVal fname As Object) As Boolean
+    Public Function doLinkToServer(ByVal menuItemText As Object) As Boolean
         Dim frmLink As New frmLinkToServer
         Try
             'Show the link form
@@ -84,29 +84,29 @@ Public Class MenuItemProcs
     ''' Asks for a target name, creates its folders and copies the current database through
     ''' addNewDB. Returns False on cancel or when the name is rejected.
     ''' </summary>
-    Public Function doSaveDB(ByVal fname As Object) As Boolean
+    Public Function doSaveDB(ByVal menuItemText As Object) As Boolean
 
         Try
 
-            Dim MessageBox As System.Windows.Forms.SaveFileDialog = New SaveFileDialog
-            MessageBox.OverwritePrompt = True
+            Dim dlgSaveDB As System.Windows.Forms.SaveFileDialog = New SaveFileDialog
+            dlgSaveDB.OverwritePrompt = True
 
-            MessageBox.OverwritePrompt = True
-            MessageBox.ValidateNames = True
-            MessageBox.InitialDirectory = strFileDir
-            MessageBox.CheckFileExists = False
-            MessageBox.CheckPathExists = True
+            dlgSaveDB.OverwritePrompt = True
+            dlgSaveDB.ValidateNames = True
+            dlgSaveDB.InitialDirectory = strFileDir
+            dlgSaveDB.CheckFileExists = False
+            dlgSaveDB.CheckPathExists = True
             ' The filter "*." lists only files without an extension.
-            MessageBox.Filter = "DRVS | *."
-            MessageBox.InitialDirectory = strFileDir & "User Data"
+            dlgSaveDB.Filter = "DRVS | *."
+            dlgSaveDB.InitialDirectory = strFileDir & "User Data"
 
-            MessageBox.Title = "Enter a Database name to save as."
+            dlgSaveDB.Title = "Enter a Database name to save as."
 
-            If MessageBox.ShowDialog() = DialogResult.Cancel Then
+            If dlgSaveDB.ShowDialog() = DialogResult.Cancel Then
                 Exit Function
             End If
 
-            Dim newDBName As String = MessageBox.FileName
+            Dim newDBName As String = dlgSaveDB.FileName
             Dim fi As New FileInfo(newDBName)
             Dim strDBName As String = fi.Name
 
@@ -159,28 +159,28 @@ Public Class MenuItemProcs
     ''' <summary>
     ''' Like doSaveDB, but sends "NEW" to create an empty database.
     ''' </summary>
-    Public Function doNewDB(ByVal fname As Object) As Boolean
+    Public Function doNewDB(ByVal menuItemText As Object) As Boolean
         Dim ans As Boolean = False
         Try
 
-            Dim MessageBox As System.Windows.Forms.OpenFileDialog = New OpenFileDialog
+            Dim dlgNewDB As System.Windows.Forms.OpenFileDialog = New OpenFileDialog
 
-            MessageBox.ValidateNames = True
-            MessageBox.CheckFileExists = False
+            dlgNewDB.ValidateNames = True
+            dlgNewDB.CheckFileExists = False
             ' The typed name is a new database, so neither the file nor its path has to exist
             ' yet.
-            MessageBox.CheckPathExists = False
-            MessageBox.Filter = "DRVS | *."
-            MessageBox.InitialDirectory = strFileDir & "User Data"
+            dlgNewDB.CheckPathExists = False
+            dlgNewDB.Filter = "DRVS | *."
+            dlgNewDB.InitialDirectory = strFileDir & "User Data"
 
 
-            MessageBox.Title = "Enter a new Database name."
+            dlgNewDB.Title = "Enter a new Database name."
 
 
-            If MessageBox.ShowDialog() = DialogResult.Cancel Then
+            If dlgNewDB.ShowDialog() = DialogResult.Cancel Then
                 Exit Function
             End If
-            Dim newDBName As String = MessageBox.FileName
+            Dim newDBName As String = dlgNewDB.FileName
             Dim fi As New FileInfo(newDBName)
             Dim strDBName As String = fi.Name
 
@@ -304,7 +304,6 @@ Public Class MenuItemProcs
             ' If no exported type matches frmName, this empty Form is returned with the
             ' styling below applied.
             Dim newForm As New Form
-            Dim append As FormBorderStyle = Nothing
 
             ' Position and size come from the PointX, PointY, mainWindowResizeWidth and
             ' mainWindowResizeHeight settings.
@@ -452,8 +451,8 @@ Public Class MenuItemProcs
             ' configured timeout used elsewhere.
             dbCommandWrapper.CommandTimeout = 0
 
-            Dim rptName As String
-            Dim objName As String
+            Dim viewerName As String
+            Dim reportName As String
             Try
                 dr = CType(db.ExecuteReader(dbCommandWrapper), SqlDataReader)
                 dbCommandWrapper.Dispose()
@@ -464,14 +463,14 @@ Public Class MenuItemProcs
             If dr.HasRows Then
                 Do While dr.Read
                     ' The ReportName column is the value serialized. The ViewerName column is
-                    ' read into rptName.
-                    objName = CStr(IIf(dr.IsDBNull(0), "", dr.Item("ReportName")))
-                    rptName = CStr(IIf(dr.IsDBNull(0), "", dr.Item("ViewerName")))
+                    ' read into viewerName.
+                    reportName = CStr(IIf(dr.IsDBNull(0), "", dr.Item("ReportName")))
+                    viewerName = CStr(IIf(dr.IsDBNull(0), "", dr.Item("ViewerName")))
                 Loop
             End If
 
             Dim rptObj As New clsReportSer
-            rptObj.ReportName = objName
+            rptObj.ReportName = reportName
             rptObj.MenuItem = menuitem
             ' A serialization failure is logged, and the connection is still closed below.
             Dim FileName As String = System.AppDomain.CurrentDomain.BaseDirectory.ToString & System.Configuration.ConfigurationSettings.AppSettings("serReportParam")
@@ -577,11 +576,11 @@ Public Class MenuItemProcs
     End Function
 
     ' Exporting performance group definitions and participants
-    Public Function doExportPerformanceGroups(ByVal fname As Object) As Boolean
+    Public Function doExportPerformanceGroups(ByVal menuItemText As Object) As Boolean
         ' Exports the participant/exiter counts and one file per performance group. All paths
         ' return False.
         Dim SRFile As System.IO.StreamWriter
-        Dim getString As String
+        Dim strLine As String
         Dim ctr As Integer
         Dim countQuery As String
         Dim PGQuery As String
@@ -598,14 +597,14 @@ Public Class MenuItemProcs
             objVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
 
             Dim TableNames() As String
-            Dim dict As RegistryKey
+            Dim regKey As RegistryKey
             Dim db As Database
 
-            dict = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
+            regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
 
-            If Not dict Is Nothing Then
-                outputDir = CStr(dict.GetValue("Program Directory", 0))
-                dict.Close()
+            If Not regKey Is Nothing Then
+                outputDir = CStr(regKey.GetValue("Program Directory", 0))
+                regKey.Close()
             Else
                 MsgBox("Could not locate DRVS registry key, defaulting to Application User Data Path", MsgBoxStyle.Information, "DRVS Registry Key Not Found")
                 Application.DoEvents()
@@ -687,17 +686,17 @@ Public Class MenuItemProcs
                             MsgBox("File State Error: Invalid file state, aborting export.", MsgBoxStyle.Exclamation, "File State Error")
                             GoTo ExportProcedureReturn
                         End If
-                        Dim areSelect As DataRow
-                        For Each areSelect In tabl.Rows
+                        Dim countRow As DataRow
+                        For Each countRow In tabl.Rows
                             ' Column by column, begin export.
                             For Each colm In tabl.Columns
                                 ' The last three columns of every count result set are never
                                 ' written. With 10 columns, ordinals 0-6 are exported.
                                 If colm.Ordinal < tabl.Columns.Count - 3 Then
-                                    getString &= ","
+                                    strLine &= ","
 
-                                    If Not areSelect.IsNull(colm) Then
-                                        getString = getString & areSelect.Item(colm)
+                                    If Not countRow.IsNull(colm) Then
+                                        strLine = strLine & countRow.Item(colm)
                                     End If
                                 Else
                                     Exit For
@@ -707,9 +706,9 @@ Public Class MenuItemProcs
                             ' Every value is written with a leading comma, and removing only
                             ' the first comma turns ",a,,c" into "a,,c". Null values become
                             ' empty fields.
-                            SRFile.Write(Replace(getString, ",", "", , 1) & vbCrLf)
+                            SRFile.Write(Replace(strLine, ",", "", , 1) & vbCrLf)
 
-                            getString = ""
+                            strLine = ""
                         Next
 
                         SRFile.Close()
@@ -763,15 +762,15 @@ Public Class MenuItemProcs
                                 ' maps to an existing file and aborts the export. All columns,
                                 ' including the name column, are written.
                                 For columnCounter = 0 To PGNameIndex
-                                    getString &= ","
+                                    strLine &= ","
 
                                     If Not dr.IsDBNull(columnCounter) Then
-                                        getString = getString & dr.GetValue(columnCounter)
+                                        strLine = strLine & dr.GetValue(columnCounter)
                                     End If
                                 Next
-                                SRFile.Write(Replace(getString, ",", "", , 1) & vbCrLf)
+                                SRFile.Write(Replace(strLine, ",", "", , 1) & vbCrLf)
 
-                                getString = ""
+                                strLine = ""
 
                                 doRead = dr.Read
                                 If Not doRead Then
@@ -812,10 +811,10 @@ ExportProcedureReturn:
     ''' Writes one file per labor exchange or veterans report into a new timestamped folder
     ''' under Labor Exchange Export. All paths return False.
     ''' </summary>
-    Public Function doLXExport(ByVal fname As Object) As Boolean
+    Public Function doLXExport(ByVal menuItemText As Object) As Boolean
         Dim ETA9002File As System.IO.StreamWriter = Nothing
         Dim dbCommandWrapper As DBCommandWrapper
-        Dim getString As String
+        Dim strLine As String
         Dim ctr As Integer
         Dim ctr1 As Integer
         Dim ctr2 As Integer
@@ -824,7 +823,7 @@ ExportProcedureReturn:
         'Retrieve the application ID from the serialized user entries.
         objVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
         Dim reports As String()
-        Dim iterateBy As Integer
+        Dim firstValueCol As Integer
 
         If MsgBox("Do you wish to export ETA 9002 reports ?", CType((MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question), MsgBoxStyle), "Export ETA 9002") = MsgBoxResult.Yes Then
             Application.DoEvents()
@@ -846,21 +845,21 @@ ExportProcedureReturn:
             ' ordinal 2.
             If objVar.ImportFileType.ToUpper.Equals("9002 E") Then
                 reports = lxSubReports
-                iterateBy = 2
+                firstValueCol = 2
             Else
                 reports = lxReports
-                iterateBy = 2
+                firstValueCol = 2
             End If
 
             Dim outputDir As String = System.Windows.Forms.Application.UserAppDataPath
-            Dim dict As RegistryKey
+            Dim regKey As RegistryKey
 
 
-            dict = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
+            regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
 
-            If Not dict Is Nothing Then
-                outputDir = CStr(dict.GetValue("Program Directory", 0))
-                dict.Close()
+            If Not regKey Is Nothing Then
+                outputDir = CStr(regKey.GetValue("Program Directory", 0))
+                regKey.Close()
             Else
                 MsgBox("Could not locate DRVS registry key, defaulting to Application User Data Path.", MsgBoxStyle.Information, "DRVS Registry Key Not Found")
                 Application.DoEvents()
@@ -884,8 +883,8 @@ ExportProcedureReturn:
             Try
                 ' Create Database object for 'LXDB Instance' connection.
                 db = DatabaseFactory.CreateDatabase("LXDB Instance")
-                Dim rptName As String
-                Dim objName As String
+                Dim periodEnd As String
+                Dim exportName As String
                 Dim rptType As String
                 Dim repState As String
                 ' Iterate through all LX reports.
@@ -918,9 +917,9 @@ ExportProcedureReturn:
                         ' day. It is also written into every output line, and "INVALID_DATE"
                         ' takes its place when the value is not a date.
                         If IsDate(dr.Item("RepPrdEnd")) Then
-                            rptName = Format(CDate(dr.Item("RepPrdEnd")), "yyyyMMdd")
+                            periodEnd = Format(CDate(dr.Item("RepPrdEnd")), "yyyyMMdd")
                         Else
-                            rptName = "INVALID_DATE"
+                            periodEnd = "INVALID_DATE"
                         End If
 
                         rptType = reports(ctr + 1)
@@ -928,17 +927,17 @@ ExportProcedureReturn:
                         ' <type>_<period end>_<export date MMddyyyy>.txt, for example
                         ' VETS200A_<yyyyMMdd>_<MMddyyyy>.txt.
                         If reports(ctr + 1) = "200A" Or reports(ctr + 1) = "200B" Or reports(ctr + 1) = "200C" Then
-                            objName = "VETS" & reports(ctr + 1).Replace(" ", "_")
+                            exportName = "VETS" & reports(ctr + 1).Replace(" ", "_")
                         Else
-                            objName = reports(ctr + 1).Replace(" ", "_")
+                            exportName = reports(ctr + 1).Replace(" ", "_")
                         End If
-                        objName = objName & "_" & rptName
+                        exportName = exportName & "_" & periodEnd
 
                         ' Add date reports were exported.
-                        objName = objName & "_" & Format(Now, "MMddyyyy")
+                        exportName = exportName & "_" & Format(Now, "MMddyyyy")
 
-                        If Not File.Exists(outputDir & "\" & objName & ".txt") Then
-                            ETA9002File = New System.IO.StreamWriter(outputDir & "\" & objName & ".txt")
+                        If Not File.Exists(outputDir & "\" & exportName & ".txt") Then
+                            ETA9002File = New System.IO.StreamWriter(outputDir & "\" & exportName & ".txt")
                         End If
 
                         ' Define column to stop export. All columns after and including this one
@@ -950,10 +949,10 @@ ExportProcedureReturn:
                         ' The first row was already read for the header values, so a Do...Loop
                         ' While writes that row before advancing to the next one.
                         Do
-                            getString = ""
+                            strLine = ""
 
-                            For ctr2 = iterateBy To breakCol Step 2
-                                getString = getString & ","
+                            For ctr2 = firstValueCol To breakCol Step 2
+                                strLine = strLine & ","
 
                                 If Not dr.IsDBNull(ctr2) Then
                                     If Not (dr.IsDBNull(ctr2 + 1)) Then
@@ -966,16 +965,16 @@ ExportProcedureReturn:
                                                 ' Commas are removed from string values because
                                                 ' fields are written unquoted, and a comma inside a
                                                 ' value would shift every later field on the line.
-                                                getString = getString & dr.GetString(ctr2).Replace(",", "")
+                                                strLine = strLine & dr.GetString(ctr2).Replace(",", "")
                                             Else
-                                                getString = getString & dr.Item(ctr2)
+                                                strLine = strLine & dr.Item(ctr2)
                                             End If
 
                                         Else
-                                            getString = getString & ""
+                                            strLine = strLine & ""
                                         End If
                                     Else
-                                        getString = getString & ""
+                                        strLine = strLine & ""
                                     End If
                                 End If
                             Next
@@ -989,56 +988,56 @@ ExportProcedureReturn:
                                 Case "9002C"
                                     Select Case ctr1
                                         Case 8, 9, 10, 11, 12, 13, 14
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case Else
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                                     End Select
 
                                 Case "9002E"
                                     Select Case ctr1
                                         Case 22, 23, 24
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case Else
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                                     End Select
 
 
                                 Case "200A"
                                     Select Case ctr1
                                         Case 2 To 3
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case 16
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case 29
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case Else
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                                     End Select
 
                                 Case "200B"
                                     Select Case ctr1
                                         Case 2 To 3
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case 16
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case 29
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case Else
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                                     End Select
 
                                 Case "200C"
                                     Select Case ctr1
                                         Case 16
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case 29
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & "," & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & "," & vbCrLf)
                                         Case Else
-                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                            ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                                     End Select
 
                                 Case Else
-                                    ETA9002File.Write(ctr1.ToString & "," & repState & "," & rptName & "," & rptType & "," & Replace(getString, ",", "", , 1) & vbCrLf)
+                                    ETA9002File.Write(ctr1.ToString & "," & repState & "," & periodEnd & "," & rptType & "," & Replace(strLine, ",", "", , 1) & vbCrLf)
                             End Select
 
                             ctr1 += 1
@@ -1078,26 +1077,26 @@ ReportReturn:
     ''' Opens a user guide PDF from &lt;Program Directory&gt;\Help Documents\. Every path
     ''' returns False.
     ''' </summary>
-    Public Function doDRVSDocument(ByVal fname As Object) As Boolean
+    Public Function doDRVSDocument(ByVal menuItemText As Object) As Boolean
         Dim strFileToOpen As String
-        Dim dict As RegistryKey
+        Dim regKey As RegistryKey
         Try
-            dict = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
+            regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DRVS", False)
         Catch exh As Exception
             clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, "Error retrieving DRVS registry key")
             GoTo HelpProcReturn
         End Try
 
         Dim strAppPath As String
-        If Not dict Is Nothing Then
-            strAppPath = CStr(dict.GetValue("Program Directory", 0))
-            dict.Close()
+        If Not regKey Is Nothing Then
+            strAppPath = CStr(regKey.GetValue("Program Directory", 0))
+            regKey.Close()
         Else
             MsgBox("Could not locate DRVS registry key, aborting.", MsgBoxStyle.Information, "DRVS Registry Key Not Found")
             Application.DoEvents()
         End If
 
-        Dim helpItem As String = CStr(fname)
+        Dim helpItem As String = CStr(menuItemText)
         ' Only "WIA USERS GUIDE" and "LX USERS GUIDE" are accepted, compared
         ' case-insensitively. Any other item is logged as an error.
         Select Case helpItem.ToUpper
@@ -1143,7 +1142,7 @@ HelpProcReturn:
     ''' Draws the LX DEV sample after confirmation, replacing any earlier sample. All paths
     ''' return False.
     ''' </summary>
-    Public Function doDEVSample(ByVal fname As Object) As Boolean
+    Public Function doDEVSample(ByVal menuItemText As Object) As Boolean
         Dim frmMessage As New frmMessageDlg
         Dim strCmd As String
         Dim objVar As UserVariables
@@ -1243,7 +1242,7 @@ HelpProcReturn:
     ''' Runs the SRD export procedure after confirmation and writes its rows to a file. All
     ''' paths return False.
     ''' </summary>
-    Public Function doWIASRDExport(ByVal fname As Object) As Boolean
+    Public Function doWIASRDExport(ByVal menuItemText As Object) As Boolean
         Dim frmMessage As New frmMessageDlg
         Dim strCmd As String
         Dim objVar As UserVariables
@@ -1309,12 +1308,12 @@ HelpProcReturn:
         Dim maxFldCtr As Integer
 
 
-        Dim frmUserConfig As New clsUserConfig
+        Dim objUserConfig As New clsUserConfig
 
 
         retVal = True
 
-        Dim exportPath As String = frmUserConfig.SRDFilePath.Trim
+        Dim exportPath As String = objUserConfig.SRDFilePath.Trim
         Dim dtSRDHead As DataTable
         Dim dtSRDRecord As DataTable
         Dim sbData As StringBuilder
@@ -1404,7 +1403,7 @@ HelpProcReturn:
     ''' Draws the WIA DEV basic sample for the PSU type chosen in the menu. The command is set
     ''' only when the abbreviation is "WIA".
     ''' </summary>
-    Public Function doWIADEVBasicSample(ByVal fname As Object) As Boolean
+    Public Function doWIADEVBasicSample(ByVal menuItemText As Object) As Boolean
         Dim frmMessage As New frmMessageDlg
         Dim strCmd As String
         Dim objVar As UserVariables
