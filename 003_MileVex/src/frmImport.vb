@@ -221,26 +221,26 @@ Partial Public Class frmImport
             Dim destPath As String = clsObjUser.DestinationDir.Trim & renamedFileName
             Dim blnVersion As Boolean
             Dim lngFileType As Integer
-            Dim adoRSsp As SqlDataReader
+            Dim drFileNames As SqlDataReader
 
             'getting FileNames to see if file present
-            adoRSsp = getStdFileNames()
+            drFileNames = getStdFileNames()
             ' Extract files take their type from the Tag set in loadImportTypes. Counts files take
             ' the FileRecordLayoutTypeID of the first row whose FileName occurs in the local file
             ' name. This match ignores case, and with no match the type stays 0.
             If rbImportExtract.Checked Then
                 lngFileType = rbImportExtract.Tag
             Else
-                If adoRSsp.HasRows Then
-                    While adoRSsp.Read
-                        If fileName.ToUpper.IndexOf(CStr(adoRSsp("FileName")).ToUpper) <> -1 Then
-                            lngFileType = CInt(adoRSsp("FileRecordLayoutTypeID"))
+                If drFileNames.HasRows Then
+                    While drFileNames.Read
+                        If fileName.ToUpper.IndexOf(CStr(drFileNames("FileName")).ToUpper) <> -1 Then
+                            lngFileType = CInt(drFileNames("FileRecordLayoutTypeID"))
                             Exit While
                         End If
                     End While
                 End If
             End If
-            adoRSsp.Close()
+            drFileNames.Close()
 
             'Set the progress bar default values
             pbImportFile.Minimum = 1
@@ -414,8 +414,8 @@ quit_process:
     ''' </summary>
     Public Sub loadToDB(ByVal FileNamenPath As String, ByVal intFileRecordLayoutTypeID As Integer)
 
-        Dim dbVETS As Database
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim dbImport As Database
+        Dim cmdWrapImport As DBCommandWrapper
         Dim nErrorValue As Integer
         Dim strErrorMessage As String
         Dim strStdProcName As String
@@ -427,22 +427,22 @@ quit_process:
             appVariables = deSerializeUserVariables(strFileDir & strFileName)
 
             ' Loading goes to the temporary database instances; the later steps use the
-            ' application databases. Any other abbreviation leaves dbVETS unset and the outer
+            ' application databases. Any other abbreviation leaves dbImport unset and the outer
             ' Catch logs the failure.
             If appVariables.ApplicationAbbrv = "WIA" Then
-                dbVETS = DatabaseFactory.CreateDatabase("WIATempDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("WIATempDB Instance")
             ElseIf appVariables.ApplicationAbbrv = "LX" Then
-                dbVETS = DatabaseFactory.CreateDatabase("LXTempDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("LXTempDB Instance")
             End If
             strStdProcName = "spBCPFile"
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.AddInParameter("@cFilePath", DbType.String, FileNamenPath)
-            cmdWrapVETS.AddInParameter("@cApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
-            cmdWrapVETS.AddInParameter("@nUserID", DbType.Int32, appVariables.UserID)
-            cmdWrapVETS.AddInParameter("@nFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
-            cmdWrapVETS.AddInParameter("@cFormatFilePath", DbType.String, strFormatFilePath)
-            cmdWrapVETS.AddOutParameter("@cErrorMessage", DbType.String, 1000)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.AddInParameter("@cFilePath", DbType.String, FileNamenPath)
+            cmdWrapImport.AddInParameter("@cApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
+            cmdWrapImport.AddInParameter("@nUserID", DbType.Int32, appVariables.UserID)
+            cmdWrapImport.AddInParameter("@nFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
+            cmdWrapImport.AddInParameter("@cFormatFilePath", DbType.String, strFormatFilePath)
+            cmdWrapImport.AddOutParameter("@cErrorMessage", DbType.String, 1000)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             lbMessages.Items.Insert(0, "Loading the file to the database ....")
             lbMessages.Items.Insert(0, "")
@@ -453,7 +453,7 @@ quit_process:
                 ' none, which CInt turns into 0. A non-zero value is an error. A zero value with
                 ' any text in @cErrorMessage is still thrown as a failure, so isLoaded becomes
                 ' True only when both are clear.
-                nErrorValue = CInt(dbVETS.ExecuteScalar(cmdWrapVETS))
+                nErrorValue = CInt(dbImport.ExecuteScalar(cmdWrapImport))
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Cannot Load. Error in file or error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
@@ -469,8 +469,8 @@ quit_process:
 
             ' The output message arrives as DBNull when the procedure sets none, and that is read
             ' as an empty message.
-            If cmdWrapVETS.GetParameterValue("@cErrorMessage") IsNot DBNull.Value Then
-                strErrorMessage = CType(cmdWrapVETS.GetParameterValue("@cErrorMessage"), String).ToString
+            If cmdWrapImport.GetParameterValue("@cErrorMessage") IsNot DBNull.Value Then
+                strErrorMessage = CType(cmdWrapImport.GetParameterValue("@cErrorMessage"), String).ToString
             Else
                 strErrorMessage = ""
             End If
@@ -485,8 +485,8 @@ quit_process:
             isLoaded = True
             appVariables = Nothing
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -504,55 +504,55 @@ quit_process:
     ''' </summary>
     Public Sub loadImportTypes()
 
-        Dim dbVETS As Database = DatabaseFactory.CreateDatabase("SystemData Instance")
-        Dim cmdWrapVETS As DBCommandWrapper
-        Dim adoRSsp As SqlDataReader
+        Dim dbImport As Database = DatabaseFactory.CreateDatabase("SystemData Instance")
+        Dim cmdWrapImport As DBCommandWrapper
+        Dim drImportTypes As SqlDataReader
         Dim strStdProcName As String
 
         strStdProcName = "spGetFileRecordLayoutTypes"
-        cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
+        cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
 
         Dim appVariables As UserVariables = deSerializeUserVariables(strFileDir & strFileName)
 
-        cmdWrapVETS.AddInParameter("@cApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
+        cmdWrapImport.AddInParameter("@cApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
         ' The import type is compared as "9002 E" with a space, while file names are matched on
         ' "9002E" without one.
-        cmdWrapVETS.AddInParameter("@bln9002E", DbType.Boolean, IIf(appVariables.ImportFileType = "9002 E", True, False))
-        cmdWrapVETS.AddInParameter("@isTableO", DbType.Boolean, isTableO)
-        cmdWrapVETS.CommandTimeout = intCommandTimeout
+        cmdWrapImport.AddInParameter("@bln9002E", DbType.Boolean, IIf(appVariables.ImportFileType = "9002 E", True, False))
+        cmdWrapImport.AddInParameter("@isTableO", DbType.Boolean, isTableO)
+        cmdWrapImport.CommandTimeout = intCommandTimeout
 
         Try
             Try
-                adoRSsp = CType(dbVETS.ExecuteReader(cmdWrapVETS), SqlDataReader)
-                cmdWrapVETS.Dispose()
+                drImportTypes = CType(dbImport.ExecuteReader(cmdWrapImport), SqlDataReader)
+                cmdWrapImport.Dispose()
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
                 Exit Sub
             End Try
 
-            If adoRSsp.HasRows Then
+            If drImportTypes.HasRows Then
                 Dim nIndex As Integer = 0
-                While adoRSsp.Read
+                While drImportTypes.Read
                     ' The designer gives neither option button any text, so the first row fills
                     ' the extract option and checks it. Every later row overwrites the counts
                     ' option, so with more than two rows the last one wins. With a single row the
                     ' counts option keeps empty text.
                     If rbImportExtract.Text = "" Then
-                        rbImportExtract.Tag = adoRSsp("CodeID")
-                        rbImportExtract.Text = adoRSsp("CodeName")
+                        rbImportExtract.Tag = drImportTypes("CodeID")
+                        rbImportExtract.Text = drImportTypes("CodeName")
                         rbImportExtract.Checked = True
                     Else
-                        rbImportCounts.Tag = adoRSsp("CodeID")
-                        rbImportCounts.Text = adoRSsp("CodeName")
+                        rbImportCounts.Tag = drImportTypes("CodeID")
+                        rbImportCounts.Text = drImportTypes("CodeName")
                     End If
                 End While
             End If
 
-            adoRSsp.Close()
+            drImportTypes.Close()
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -580,8 +580,8 @@ quit_process:
     Public Sub validateFile()
 
         Dim blnContinue As Boolean
-        Dim dbVETS As Database
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim dbImport As Database
+        Dim cmdWrapImport As DBCommandWrapper
         Dim strStdProcName As String
 
         Try
@@ -590,34 +590,34 @@ quit_process:
 
             ' Procedure names use ApplicationAbbrv as stored, e.g. "spWIARunErrorCheck",
             ' "spTableOWIARunErrorCheck" or "spLX9002ERunErrorCheck", while the database choice
-            ' upper-cases it. Any abbreviation other than WIA or LX leaves dbVETS unset, and the
+            ' upper-cases it. Any abbreviation other than WIA or LX leaves dbImport unset, and the
             ' call below fails into the outer Catch.
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "RunErrorCheck"
             If appVariables.ApplicationAbbrv.ToUpper = "WIA" Then
-                dbVETS = DatabaseFactory.CreateDatabase("WIADB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("WIADB Instance")
                 If isTableO Then
                     strStdProcName = "spTableO" & appVariables.ApplicationAbbrv & "RunErrorCheck"
                 End If
             ElseIf appVariables.ApplicationAbbrv.ToUpper = "LX" Then
-                dbVETS = DatabaseFactory.CreateDatabase("LXDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("LXDB Instance")
                 If appVariables.ImportFileType = "9002 E" Then
                     strStdProcName = "sp" & appVariables.ApplicationAbbrv & "9002ERunErrorCheck"
                 End If
             End If
 
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
-            cmdWrapVETS.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
-            cmdWrapVETS.AddOutParameter("@pbContinue", DbType.Boolean, 1)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
+            cmdWrapImport.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
+            cmdWrapImport.AddOutParameter("@pbContinue", DbType.Boolean, 1)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             lbMessages.Items.Insert(0, "Checking the data for errors ....")
             lbMessages.Items.Insert(0, "")
             Me.Refresh()
 
             Try
-                dbVETS.ExecuteScalar(cmdWrapVETS)
-                blnContinue = CBool(cmdWrapVETS.GetParameterValue("@pbContinue"))
+                dbImport.ExecuteScalar(cmdWrapImport)
+                blnContinue = CBool(cmdWrapImport.GetParameterValue("@pbContinue"))
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 isValidated = False
@@ -655,15 +655,15 @@ quit_process:
                     Else
                         strStdProcName = "sp" & appVariables.ApplicationAbbrv & "RunWarningCheck"
                     End If
-                    cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-                    cmdWrapVETS.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
-                    cmdWrapVETS.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
-                    cmdWrapVETS.AddOutParameter("@pbContinue", DbType.Boolean, 1)
-                    cmdWrapVETS.CommandTimeout = intCommandTimeout
+                    cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+                    cmdWrapImport.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
+                    cmdWrapImport.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
+                    cmdWrapImport.AddOutParameter("@pbContinue", DbType.Boolean, 1)
+                    cmdWrapImport.CommandTimeout = intCommandTimeout
 
                     Try
-                        dbVETS.ExecuteScalar(cmdWrapVETS)
-                        blnContinue = CBool(cmdWrapVETS.GetParameterValue("@pbContinue"))
+                        dbImport.ExecuteScalar(cmdWrapImport)
+                        blnContinue = CBool(cmdWrapImport.GetParameterValue("@pbContinue"))
                     Catch ex As Exception
                         lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                         HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
@@ -694,8 +694,8 @@ quit_process:
                 Me.Refresh()
             End If
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -710,8 +710,8 @@ quit_process:
     ''' sets isAdded.
     ''' </summary>
     Private Sub addDataToAppDB()
-        Dim dbVETS As Database
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim dbImport As Database
+        Dim cmdWrapImport As DBCommandWrapper
         Dim strStdProcName As String
         Try
             lbMessages.Items.Insert(0, "Adding data to all the tables ...")
@@ -724,24 +724,24 @@ quit_process:
             'Refresh the temporary tables/views if any
             Try
                 If appVariables.ApplicationAbbrv.ToUpper = "WIA" Then
-                    dbVETS = DatabaseFactory.CreateDatabase("WIADB Instance")
+                    dbImport = DatabaseFactory.CreateDatabase("WIADB Instance")
                     ' A failure to recreate the temporary tables or views is logged but does not
                     ' stop the add step. Unlike the other steps, any abbreviation other than WIA
                     ' goes to the LX database here.
                     strStdProcName = "spRecreateWIATmpTableView"
                 Else
-                    dbVETS = DatabaseFactory.CreateDatabase("LXDB Instance")
+                    dbImport = DatabaseFactory.CreateDatabase("LXDB Instance")
                     strStdProcName = "spRecreateLXTmpTableView"
                 End If
-                cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-                cmdWrapVETS.AddInParameter("@AppAbbrv", DbType.String, appVariables.ApplicationAbbrv)
-                cmdWrapVETS.AddInParameter("@UserID", DbType.String, appVariables.UserID)
+                cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+                cmdWrapImport.AddInParameter("@AppAbbrv", DbType.String, appVariables.ApplicationAbbrv)
+                cmdWrapImport.AddInParameter("@UserID", DbType.String, appVariables.UserID)
                 If appVariables.ApplicationAbbrv.ToUpper = "LX" Then
-                    cmdWrapVETS.AddInParameter("@ImportFileType", DbType.String, appVariables.ImportFileType)
+                    cmdWrapImport.AddInParameter("@ImportFileType", DbType.String, appVariables.ImportFileType)
                 End If
-                cmdWrapVETS.CommandTimeout = intCommandTimeout
+                cmdWrapImport.CommandTimeout = intCommandTimeout
 
-                dbVETS.ExecuteNonQuery(cmdWrapVETS)
+                dbImport.ExecuteNonQuery(cmdWrapImport)
             Catch ex As Exception
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
                 'continue processing
@@ -751,12 +751,12 @@ quit_process:
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "AddData"
 
             If appVariables.ApplicationAbbrv.ToUpper = "WIA" Then
-                dbVETS = DatabaseFactory.CreateDatabase("WIADB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("WIADB Instance")
                 If isTableO Then
                     strStdProcName = "spTableO" & appVariables.ApplicationAbbrv & "AddData"
                 End If
             ElseIf appVariables.ApplicationAbbrv.ToUpper = "LX" Then
-                dbVETS = DatabaseFactory.CreateDatabase("LXDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("LXDB Instance")
                 If appVariables.ImportFileType = "9002 E" Then
                     strStdProcName = "sp" & appVariables.ApplicationAbbrv & "9002EAddData"
                 End If
@@ -764,11 +764,11 @@ quit_process:
 
             ' No parameters are passed to the extract add procedure, unlike the counts version,
             ' which is given the user and layout type.
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             Try
-                dbVETS.ExecuteNonQuery(cmdWrapVETS)
+                dbImport.ExecuteNonQuery(cmdWrapImport)
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
@@ -781,8 +781,8 @@ quit_process:
             lbMessages.Items.Insert(0, "")
             Me.Refresh()
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -796,8 +796,8 @@ quit_process:
     ''' Runs the performance outcome group procedure; isPerfCalcd gates the metric step.
     ''' </summary>
     Private Sub execPerformanceCalcs()
-        Dim dbVETS As Database
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim dbImport As Database
+        Dim cmdWrapImport As DBCommandWrapper
         Dim strStdProcName As String
         Try
             lbMessages.Items.Insert(0, "Calculating Performance Outcome Groups ...")
@@ -810,9 +810,9 @@ quit_process:
             'calling the performance calc script
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "ExecPerformanceOutcomeGroupCalc"
             If appVariables.ApplicationAbbrv.ToUpper = "WIA" Then
-                dbVETS = DatabaseFactory.CreateDatabase("WIADB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("WIADB Instance")
             ElseIf appVariables.ApplicationAbbrv.ToUpper = "LX" Then
-                dbVETS = DatabaseFactory.CreateDatabase("LXDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("LXDB Instance")
             End If
             ' isTableO is only ever set for WIA, so applying it outside the WIA branch gives the
             ' same names as the other steps.
@@ -820,12 +820,12 @@ quit_process:
                 strStdProcName = "spTableO" & appVariables.ApplicationAbbrv & "ExecPerformanceOutcomeGroupCalc"
             End If
 
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             Try
-                dbVETS.ExecuteNonQuery(cmdWrapVETS)
-                cmdWrapVETS.Dispose()
+                dbImport.ExecuteNonQuery(cmdWrapImport)
+                cmdWrapImport.Dispose()
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
@@ -837,8 +837,8 @@ quit_process:
             Me.Refresh()
             isPerfCalcd = True
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -852,8 +852,8 @@ quit_process:
     ''' Runs the metric procedure; isMtrcCalcd controls the final done message.
     ''' </summary>
     Private Sub execMetricCalcs()
-        Dim dbVETS As Database
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim dbImport As Database
+        Dim cmdWrapImport As DBCommandWrapper
         Dim strStdProcName As String
         Try
             lbMessages.Items.Insert(0, "Calculating Metrics ...")
@@ -868,23 +868,23 @@ quit_process:
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "ExecMetricCalc"
 
             If appVariables.ApplicationAbbrv.ToUpper = "WIA" Then
-                dbVETS = DatabaseFactory.CreateDatabase("WIADB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("WIADB Instance")
                 If isTableO Then
                     strStdProcName = "spTableO" & appVariables.ApplicationAbbrv & "ExecMetricCalc"
                 End If
             ElseIf appVariables.ApplicationAbbrv.ToUpper = "LX" Then
-                dbVETS = DatabaseFactory.CreateDatabase("LXDB Instance")
+                dbImport = DatabaseFactory.CreateDatabase("LXDB Instance")
                 If appVariables.ImportFileType = "9002 E" Then
                     strStdProcName = "sp" & appVariables.ApplicationAbbrv & "9002EExecMetricCalc"
                 End If
             End If
 
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             Try
-                dbVETS.ExecuteNonQuery(cmdWrapVETS)
-                cmdWrapVETS.Dispose()
+                dbImport.ExecuteNonQuery(cmdWrapImport)
+                cmdWrapImport.Dispose()
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
@@ -899,8 +899,8 @@ quit_process:
             ' Later files in the same session run with it hidden.
             pbImportFile.Visible = False
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
         Catch ex As Exception
@@ -1012,12 +1012,12 @@ quit_process:
     End Sub
 
     Private Function getStdFileNames() As SqlDataReader
-        Dim dbVETS As Database
+        Dim dbImport As Database
 
-        Dim cmdWrapVETS As DBCommandWrapper
+        Dim cmdWrapImport As DBCommandWrapper
         Dim strStdProcName As String
         Dim strTmpProcArry() As String = Nothing
-        Dim adoRS As SqlDataReader
+        Dim drFileNames As SqlDataReader
 
         Try
 
@@ -1025,15 +1025,15 @@ quit_process:
             'Execute the StoredProc which gets the FR Standards to know the File type
             Dim appVariables As UserVariables = deSerializeUserVariables(strFileDir & strFileName)
 
-            dbVETS = DatabaseFactory.CreateDatabase("SystemData Instance")
+            dbImport = DatabaseFactory.CreateDatabase("SystemData Instance")
             strStdProcName = "spGetFileNames"
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.AddInParameter("@pcApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.AddInParameter("@pcApplAbbrv", DbType.String, appVariables.ApplicationAbbrv)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             Try
-                adoRS = CType(dbVETS.ExecuteReader(cmdWrapVETS), SqlDataReader)
-                cmdWrapVETS.Dispose()
+                drFileNames = CType(dbImport.ExecuteReader(cmdWrapImport), SqlDataReader)
+                cmdWrapImport.Dispose()
             Catch ex As Exception
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: " & strStdProcName)
             End Try
@@ -1042,7 +1042,7 @@ quit_process:
             HandleError(ex, EventImportance.Critical, EventID.GENERAL_ERROR, "Error getting the file naming standards.")
         End Try
 
-        Return adoRS
+        Return drFileNames
 
     End Function
 
@@ -1087,7 +1087,7 @@ quit_process:
     Private Function validateRV(ByVal intFileRecordLayoutTypeID As Integer) As Boolean
 
         Dim blnContinue As Boolean = True
-        Dim dbVETS As Database
+        Dim dbImport As Database
         Dim strStdProcName As String
 
         Try
@@ -1097,30 +1097,30 @@ quit_process:
             ' Counts procedures, e.g. "spWIARVRunErrorCheck", run on abbreviation & "DB Instance",
             ' which gives "WIADB Instance" or "LXDB Instance" as used elsewhere.
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "RVRunErrorCheck"
-            dbVETS = DatabaseFactory.CreateDatabase(appVariables.ApplicationAbbrv & "DB Instance")
-            Dim cmdWrapVETS As DBCommandWrapper
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
-            cmdWrapVETS.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
-            cmdWrapVETS.AddInParameter("@pnFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
-            cmdWrapVETS.AddOutParameter("@pbContinue", DbType.Boolean, 1)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            dbImport = DatabaseFactory.CreateDatabase(appVariables.ApplicationAbbrv & "DB Instance")
+            Dim cmdWrapImport As DBCommandWrapper
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
+            cmdWrapImport.AddInParameter("@pnApplicationID", DbType.Int32, appVariables.ApplicationID)
+            cmdWrapImport.AddInParameter("@pnFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
+            cmdWrapImport.AddOutParameter("@pbContinue", DbType.Boolean, 1)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
 
             lbMessages.Items.Insert(0, "Checking the data for errors ....")
             lbMessages.Items.Insert(0, "")
             Me.Refresh()
 
             Try
-                dbVETS.ExecuteScalar(cmdWrapVETS)
-                blnContinue = CBool(cmdWrapVETS.GetParameterValue("@pbContinue"))
+                dbImport.ExecuteScalar(cmdWrapImport)
+                blnContinue = CBool(cmdWrapImport.GetParameterValue("@pbContinue"))
             Catch ex As Exception
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
                 HandleError(ex, EventImportance.Critical, EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure. Stored Procedure Name = " & strStdProcName)
                 Exit Function
             End Try
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
             validateRV = blnContinue
@@ -1137,7 +1137,7 @@ quit_process:
     ''' </summary>
     Private Function addRVData(ByVal intFileRecordLayoutTypeID As Object) As Boolean
         Dim blnContinue As Boolean = True
-        Dim dbVETS As Database
+        Dim dbImport As Database
         Dim strStdProcName As String
         Try
             lbMessages.Items.Insert(0, "Adding data to the tables ...")
@@ -1149,15 +1149,15 @@ quit_process:
 
             'calling the insert script
             strStdProcName = "sp" & appVariables.ApplicationAbbrv & "RVAddData"
-            dbVETS = DatabaseFactory.CreateDatabase(appVariables.ApplicationAbbrv & "DB Instance")
-            Dim cmdWrapVETS As DBCommandWrapper
-            cmdWrapVETS = dbVETS.GetStoredProcCommandWrapper(strStdProcName)
-            cmdWrapVETS.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
-            cmdWrapVETS.AddInParameter("@pnFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
-            cmdWrapVETS.CommandTimeout = intCommandTimeout
+            dbImport = DatabaseFactory.CreateDatabase(appVariables.ApplicationAbbrv & "DB Instance")
+            Dim cmdWrapImport As DBCommandWrapper
+            cmdWrapImport = dbImport.GetStoredProcCommandWrapper(strStdProcName)
+            cmdWrapImport.AddInParameter("@pnUserID", DbType.Int32, appVariables.UserID)
+            cmdWrapImport.AddInParameter("@pnFileRecordLayoutTypeID", DbType.Int32, intFileRecordLayoutTypeID)
+            cmdWrapImport.CommandTimeout = intCommandTimeout
             Try
-                dbVETS.ExecuteNonQuery(cmdWrapVETS)
-                cmdWrapVETS.Dispose()
+                dbImport.ExecuteNonQuery(cmdWrapImport)
+                cmdWrapImport.Dispose()
             Catch ex As Exception
                 blnContinue = False
                 lbMessages.Items.Insert(0, "Critical Error: Processing stopped. Check log for detailed message.")
@@ -1169,8 +1169,8 @@ quit_process:
             lbMessages.Items.Insert(0, "")
             Me.Refresh()
 
-            If cmdWrapVETS.Command.Connection IsNot Nothing Then
-                cmdWrapVETS.Command.Connection.Close()
+            If cmdWrapImport.Command.Connection IsNot Nothing Then
+                cmdWrapImport.Command.Connection.Close()
             End If
 
             addRVData = blnContinue
