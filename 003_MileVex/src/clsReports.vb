@@ -37,14 +37,14 @@ Public Class clsReports
             userVar = clsSerialize.deSerializeUserVariables(UserSettingsFileDir & UserSettingsFileName)
             Dim rptDB As Database = DatabaseFactory.CreateDatabase("MetaData Instance")
             Dim strSQL As String = "spGetSPnParams"
-            Dim cmdPaymentDetail As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
-            cmdPaymentDetail.AddInParameter("@pnApplicationID", DbType.String, userVar.ApplicationID)
-            cmdPaymentDetail.AddInParameter("@pcRptName", DbType.String, pvtRptName)
-            cmdPaymentDetail.CommandTimeout = intCommandTimeout
+            Dim cmdReportParams As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
+            cmdReportParams.AddInParameter("@pnApplicationID", DbType.String, userVar.ApplicationID)
+            cmdReportParams.AddInParameter("@pcRptName", DbType.String, pvtRptName)
+            cmdReportParams.CommandTimeout = intCommandTimeout
             Dim reportData As DataSet
             Try
-                reportData = rptDB.ExecuteDataSet(cmdPaymentDetail)
-                cmdPaymentDetail.Dispose()
+                reportData = rptDB.ExecuteDataSet(cmdReportParams)
+                cmdReportParams.Dispose()
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
                                     clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
@@ -71,8 +71,8 @@ Public Class clsReports
             End If
             ' The connection is closed whether or not the procedure succeeded, provided the
             ' wrapper created one.
-            If Not cmdPaymentDetail.Command.Connection Is Nothing Then
-                cmdPaymentDetail.Command.Connection.Close()
+            If Not cmdReportParams.Command.Connection Is Nothing Then
+                cmdReportParams.Command.Connection.Close()
             End If
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
@@ -98,26 +98,26 @@ Public Class clsReports
                 rptDB = DatabaseFactory.CreateDatabase("LXDB Instance")
             End If
             Dim strSQL As String = pvtStoredProcName
-            Dim cmdPaymentDetail As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
+            Dim cmdReport As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
             For i As Integer = 0 To (pvtArgs.Length - 1)
                 ' Each value is looked up by parameter name. getParamValue reads the settings file
                 ' again for every parameter, and "@UserType" also runs a second stored procedure.
-                cmdPaymentDetail.AddInParameter(pvtArgs(i).strParamName, getDataType(pvtArgs(i).strParamDataType), getParamValue(pvtArgs(i).strParamName))
-                cmdPaymentDetail.CommandTimeout = CInt(System.Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
+                cmdReport.AddInParameter(pvtArgs(i).strParamName, getDataType(pvtArgs(i).strParamDataType), getParamValue(pvtArgs(i).strParamName))
+                cmdReport.CommandTimeout = CInt(System.Configuration.ConfigurationSettings.AppSettings("CommandTimeout"))
             Next
             ' This also sets the timeout when the parameter list is empty and the loop body never
             ' runs.
-            cmdPaymentDetail.CommandTimeout = intCommandTimeout
+            cmdReport.CommandTimeout = intCommandTimeout
             Try
-                tempDS = rptDB.ExecuteDataSet(cmdPaymentDetail)
-                cmdPaymentDetail.Dispose()
+                tempDS = rptDB.ExecuteDataSet(cmdReport)
+                cmdReport.Dispose()
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
                                     clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
                                     "Error executing the stored procedure. Stored Procedure Name = " & strSQL)
             End Try
-            If Not cmdPaymentDetail.Command.Connection Is Nothing Then
-                cmdPaymentDetail.Command.Connection.Close()
+            If Not cmdReport.Command.Connection Is Nothing Then
+                cmdReport.Command.Connection.Close()
             End If
             ' Callers get Nothing when the procedure failed. The error is logged, not raised.
             If Not tempDS Is Nothing Then
@@ -146,22 +146,22 @@ Public Class clsReports
             userVar = clsSerialize.deSerializeUserVariables(UserSettingsFileDir & UserSettingsFileName)
             rptDB = DatabaseFactory.CreateDatabase("MetaData Instance")
             Dim strSQL As String = "spGetUserType"
-            Dim cmdPaymentDetail As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
-            cmdPaymentDetail.AddInParameter("@UserID", DbType.String, userVar.UserID)
-            cmdPaymentDetail.CommandTimeout = intCommandTimeout
+            Dim cmdUserType As DBCommandWrapper = rptDB.GetStoredProcCommandWrapper(strSQL)
+            cmdUserType.AddInParameter("@UserID", DbType.String, userVar.UserID)
+            cmdUserType.CommandTimeout = intCommandTimeout
             Try
-                tempDS = rptDB.ExecuteDataSet(cmdPaymentDetail)
+                tempDS = rptDB.ExecuteDataSet(cmdUserType)
                 If Not tempDS Is Nothing AndAlso tempDS.Tables.Count > 0 AndAlso tempDS.Tables(0).Rows.Count > 0 Then
                     intUserType = CInt(tempDS.Tables(0).Rows(0)(0))
                 End If
-                cmdPaymentDetail.Dispose()
+                cmdUserType.Dispose()
             Catch ex As Exception
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _
                                     clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, _
                                     "Error executing the stored procedure. Stored Procedure Name = " & strSQL)
             End Try
-            If Not cmdPaymentDetail.Command.Connection Is Nothing Then
-                cmdPaymentDetail.Command.Connection.Close()
+            If Not cmdUserType.Command.Connection Is Nothing Then
+                cmdUserType.Command.Connection.Close()
             End If
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, _

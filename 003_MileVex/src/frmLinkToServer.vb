@@ -38,21 +38,21 @@ Public Class frmLinkToServer
             End If
             Dim UserVar As UserVariables
             UserVar = clsSerialize.deSerializeUserVariables(strFileDir & strFileName)
-            Dim sampDataConfg As DatabaseSettings
-            sampDataConfg = New DatabaseSettings
+            Dim dataConfig As DatabaseSettings
+            dataConfig = New DatabaseSettings
             ' Every connection string named below must exist in this section. Any exception here
             ' leaves DialogResult unchanged, so the dialog stays open with no message.
-            sampDataConfg = ConfigurationManager.GetConfiguration("dataConfiguration")
+            dataConfig = ConfigurationManager.GetConfiguration("dataConfiguration")
 
-            sampDataConfg.ConnectionStrings("WIADB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
-            sampDataConfg.ConnectionStrings("WIATempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
-            sampDataConfg.ConnectionStrings("LXDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
-            sampDataConfg.ConnectionStrings("LXTempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
-            sampDataConfg.ConnectionStrings("WIALXSystem SQL Connection String").Parameters("server").Value = txtServer.Text.Trim
-            sampDataConfg.ConnectionStrings("ZalleTiaData Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("WIADB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("WIATempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("LXDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("LXTempDB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("WIALXSystem SQL Connection String").Parameters("server").Value = txtServer.Text.Trim
+            dataConfig.ConnectionStrings("ZalleTiaData Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
             ' The whole section is written back in one call, so the six changes are saved together
             ' or not at all.
-            ConfigurationManager.WriteConfiguration("dataConfiguration", sampDataConfg)
+            ConfigurationManager.WriteConfiguration("dataConfiguration", dataConfig)
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
