@@ -345,12 +345,7 @@ Public Class MenuItemProcs
             Catch exh As Exception
                 Dim sb As New StringBuilder
                 sb.Append("Error getting the types in the loaded Assembly. " & vbCrLf)
-                If Not asm Is Nothing Then
-                    sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
-                    sb.Append("Assembly Location = " & asm.Location & vbCrLf)
-                    sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
-                    sb.Append(asm.ToString & vbCrLf)
-                End If
+                appendAssemblyDetails(sb, asm)
                 clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, sb.ToString)
             End Try
 
@@ -407,17 +402,21 @@ Public Class MenuItemProcs
             sb.Append(" Target Site Current Method = " & MethodBase.GetCurrentMethod.Name & vbCrLf)
             sb.Append("Target Site = " & exh.TargetSite.Name & vbCrLf)
             sb.Append(vbCrLf)
-            If Not asm Is Nothing Then
-                sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
-                sb.Append("Assembly Location = " & asm.Location & vbCrLf)
-                sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
-                sb.Append(asm.ToString & vbCrLf)
-            End If
+            appendAssemblyDetails(sb, asm)
             clsExceptionHandler.HandleError(exh, clsEvent.EventImportance.Critical, clsEvent.EventID.SysAdminAppInit, "Error opening the form/report." & vbCrLf & sb.ToString)
             Exit Function
         End Try
 
     End Function
+
+    ''' <summary>Appends the loaded assembly's name, location and code base to an error text; nothing when no assembly was loaded.</summary>
+    Private Shared Sub appendAssemblyDetails(ByVal sb As StringBuilder, ByVal asm As Assembly)
+        If asm Is Nothing Then Exit Sub
+        sb.Append("Assembly loaded = " & asm.FullName & vbCrLf)
+        sb.Append("Assembly Location = " & asm.Location & vbCrLf)
+        sb.Append("Assembly Codebase = " & asm.CodeBase & vbCrLf)
+        sb.Append(asm.ToString & vbCrLf)
+    End Sub
 
     ''' <summary>
     ''' Writes the report name for a menu item to the serReportParam file in the application
