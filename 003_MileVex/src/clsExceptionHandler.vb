@@ -77,9 +77,6 @@ Public Class clsExceptionHandler
             strErrorText = strErrorText & Chr(13) & e.Message & " [" & e.GetType.ToString & "]"
         End While
 
-        If strErrorText = "" Then
-            strErrorText = e.ToString()
-        End If
         ' This checks if the user has implemented his own message.
         If ExtraInfo <> "" Then
             strErrorText = strErrorText & Chr(13) & ExtraInfo
