@@ -53,8 +53,9 @@ Public Class frmEBSSExport
    End Function
 
    Private Function createExportFiles(ByVal ds As DataSet) As Boolean
-      ' Stays True unless an exception is raised while writing.
-      createExportFiles = True
+      ' With no data set (the procedure failed) nothing is written and the export fails; otherwise
+      ' it stays True unless an exception is raised while writing.
+      createExportFiles = Not ds Is Nothing
       Dim intColValueCount As Integer
       Dim intColNumeratorCount As Integer
       Dim intColDenominatorCount As Integer
@@ -191,7 +192,7 @@ Public Class frmEBSSExport
          End If
 
          Dim ds As DataSet = getExportDS()
-         Dim blnResult As Boolean = Not ds Is Nothing AndAlso createExportFiles(ds)
+         Dim blnResult As Boolean = createExportFiles(ds)
          If blnResult Then
             lblMessage.Text = "Exported and the Files created successfully."
          Else
