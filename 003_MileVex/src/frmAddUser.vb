@@ -70,13 +70,11 @@ Public Class frmAddUser
                 End While
                 Me.cbAccessLevel.SelectedIndex = 0
             End If
-            drRoles.Close()
-            ' The reader is closed first, then the connection it used.
-            If dbCmd1.Command.Connection Is Nothing = False Then dbCmd1.Command.Connection.Close()
         Catch ex As Exception
             clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error populating the roles drop down.")
         Finally
-            If Not drRoles Is Nothing AndAlso Not drRoles.IsClosed Then drRoles.Close()
+            ' The reader is closed first, then the connection it used, on every path.
+            If Not drRoles Is Nothing Then drRoles.Close()
             If Not dbCmd1 Is Nothing AndAlso Not dbCmd1.Command.Connection Is Nothing Then dbCmd1.Command.Connection.Close()
         End Try
     End Sub
