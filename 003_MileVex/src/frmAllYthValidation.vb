@@ -145,7 +145,7 @@ Public Class frmAllYthValidation
 
     ''' <summary>
     ''' Loads the participants of one performance group into the detail grid. If the query fails or
-    ''' returns no rows, the grid keeps the rows of the previously bound group.
+    ''' returns no rows, the grid is cleared.
     ''' </summary>
     Public Sub getGroupParticipantsData(ByVal strPerfGroup As String)
         Try
@@ -174,6 +174,8 @@ Public Class frmAllYthValidation
                 'Bind the table to the datagrid
                 dgPartData.SetDataBinding(dsPartData, dsPartData.Tables(0).TableName)
                 dgPartData.Show()
+            Else
+                dgPartData.SetDataBinding(Nothing, "")
             End If
 
             If Not cmdInsert.Command.Connection Is Nothing Then

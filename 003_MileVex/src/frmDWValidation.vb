@@ -243,13 +243,15 @@ Public Class frmDWValidation
 
             End Try
 
-            ' An empty result leaves the participant grid bound to the previously shown group.
+            ' An empty result clears the participant grid.
             If Not (dstResults Is Nothing) Then
                 If Not (dstResults.Tables(0)) Is Nothing Then
                     If dstResults.Tables(0).Rows.Count > 0 Then
                         dgPartData.SetDataBinding(dstResults, dstResults.Tables(0).TableName)
                         dgPartData.Show()
 
+                    Else
+                        dgPartData.SetDataBinding(Nothing, "")
                     End If
                 End If
             End If

@@ -159,13 +159,15 @@ Public Class frmOlderYthValidation
                 clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.GENERAL_ERROR, "Error loading validation data set.")
             End Try
 
-            ' The participant grid is rebound only when rows come back; an empty or failed result
-            ' leaves its current binding in place.
+            ' The participant grid is rebound when rows come back and cleared when none do; a
+            ' failed result leaves its current binding in place.
             If rsPartData IsNot Nothing Then
                 If rsPartData.Tables(0) IsNot Nothing AndAlso rsPartData.Tables(0).Rows.Count > 0 Then
 
                     Me.dgPartData.SetDataBinding(rsPartData, rsPartData.Tables(0).TableName)
                     Me.dgPartData.Show()
+                Else
+                    Me.dgPartData.SetDataBinding(Nothing, "")
                 End If
             End If
 

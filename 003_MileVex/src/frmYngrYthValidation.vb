@@ -195,13 +195,14 @@ Partial Public Class frmYngrYthValidation
 
             End Try
 
-            ' An empty participant result leaves dgPartData showing the previously selected
-            ' group's participants.
+            ' An empty participant result clears dgPartData.
             If Not ds Is Nothing Then
                 If Not ds.Tables(0) Is Nothing Then
                     If ds.Tables(0).Rows.Count > 0 Then
                         dgPartData.SetDataBinding(ds, ds.Tables(0).TableName)
                         dgPartData.Show()
+                    Else
+                        dgPartData.SetDataBinding(Nothing, "")
                     End If
                 End If
             End If
