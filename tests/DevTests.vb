@@ -268,6 +268,7 @@ Public Class DevTests
         Dim id As Integer = AddSampled("WIADB Instance", 1, "DW")
         Try
             Db.Execute("WIADB Instance", "UPDATE DEVRow SET DEVIndicator = IF(colID = @p0, @p2, @p3) WHERE colID IN (@p0, @p1) AND ParticipantID = @p4", 11, 12, 1, 0, id)
+            Db.Execute("WIADB Instance", "UPDATE DEVRow r JOIN DEVElement e ON e.colID = r.colID SET r.ReportedValue = @p1 WHERE e.ColumnName = 'WIBName' AND r.ParticipantID = @p0", id, "North, ""East""")
             Dim dir As String = New clsUserConfig().DestinationDir & "DEVWorksheetExport/"
             Dim before As Integer = If(Directory.Exists(dir), Directory.GetFiles(dir, "DW*.txt").Length, 0)
             Using New Dialogs()
@@ -276,9 +277,17 @@ Public Class DevTests
                 frm.btnExport.PerformClick()
                 Assert.Equal("Data exported", frm.lblMessage.Text)
             End Using
-            Dim lines() As String = IO.File.ReadAllLines(Directory.GetFiles(dir, "DW*.txt").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last)
-            Dim header As List(Of String) = lines(0).Split(","c).ToList
-            Dim row() As String = lines.First(Function(l) l.StartsWith(id & ",")).Split(","c)
+            Dim lines As New List(Of String())
+            Using csv As New FileIO.TextFieldParser(Directory.GetFiles(dir, "DW*.txt").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last) With {.HasFieldsEnclosedInQuotes = True}
+                csv.SetDelimiters(",")
+                While Not csv.EndOfData
+                    lines.Add(csv.ReadFields())
+                End While
+            End Using
+            Dim header As List(Of String) = lines(0).ToList
+            Dim row() As String = lines.First(Function(l) l(0) = id.ToString)
+            Assert.Equal(header.Count, row.Length)
+            Assert.Equal("North, ""East""", row(header.IndexOf("WIBName_Value")))
             Assert.Equal({"P", "F", ""}, {row(header.IndexOf("DateOfBirth_DEVIndicator")), row(header.IndexOf("ParticipationDate_DEVIndicator")), row(header.IndexOf("ExitDate_DEVIndicator"))})
             Assert.Equal("WagesQ1-" & id, row(header.IndexOf("WagesQ1_Value")))
         Finally

@@ -764,7 +764,7 @@ Public Class MenuItemProcs
                                     strLine &= ","
 
                                     If Not dr.IsDBNull(columnCounter) Then
-                                        strLine = strLine & dr.GetValue(columnCounter)
+                                        strLine = strLine & frmExportWorksheet.csvField(CStr(dr.GetValue(columnCounter)))
                                     End If
                                 Next
                                 SRFile.Write(Replace(strLine, ",", "", , 1) & vbCrLf)
@@ -1368,7 +1368,7 @@ HelpProcReturn:
                     sbData.Length = 0
                     maxFldCtr = drSRD.ItemArray.Length
                     For fieldCtr = 0 To maxFldCtr - 1
-                        sbData.Append(drSRD.Item(fieldCtr))
+                        sbData.Append(frmExportWorksheet.csvField(drSRD.Item(fieldCtr).ToString))
                         ' fieldCtr never reaches maxFldCtr inside the loop, so every field is
                         ' followed by a comma, the last one included. Three fields give
                         ' "a,b,c,". Null fields append as empty text.

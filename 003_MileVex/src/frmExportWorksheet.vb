@@ -216,7 +216,7 @@ Public Class frmExportWorksheet
                     ' Null cells stay empty between commas, so the column count still matches the
                     ' header.
                     If Not aDataRow.IsNull(aColumn) Then
-                        sbString.Append(CType(aDataRow.Item(aColumn), String).Trim)
+                        sbString.Append(csvField(CType(aDataRow.Item(aColumn), String).Trim))
                     End If
                     sbString.ToString.Trim()
                 Next
@@ -231,5 +231,15 @@ Public Class frmExportWorksheet
                                            clsEvent.EventID.GENERAL_ERROR, _
                                            "Error creating the export file.")
         End Try
+    End Function
+
+    ''' <summary>
+    ''' Returns the value as one comma-separated field: a value holding a comma, quote or line
+    ''' break is put in quotes, with its own quotes doubled. For example, Smith, "Jo" becomes
+    ''' "Smith, ""Jo""".
+    ''' </summary>
+    Public Shared Function csvField(ByVal strValue As String) As String
+        If strValue.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) = -1 Then Return strValue
+        Return """" & strValue.Replace("""", """""") & """"
     End Function
 End Class
