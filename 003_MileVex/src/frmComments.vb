@@ -106,11 +106,10 @@ Public Class frmComments
         ' Windows event log if there is an error.)
         Try
             data.ExecuteNonQuery(comm)
+            intRetValue = CInt(comm.GetParameterValue("@pnRetValue"))
         Catch ex As Exception
             Call clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.STOREDPROCEDURE_EXECUTION_ERROR, "Error executing the stored procedure: " & strSPName)
         End Try
-
-        intRetValue = CInt(comm.GetParameterValue("@pnRetValue"))
 
         ' Only a return value of 1 counts as saved; any other value shows the failure message.
         If (intRetValue = 1) Then
