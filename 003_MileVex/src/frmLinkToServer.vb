@@ -41,7 +41,7 @@ Public Class frmLinkToServer
             Dim dataConfig As DatabaseSettings
             dataConfig = New DatabaseSettings
             ' Every connection string named below must exist in this section. Any exception here
-            ' leaves DialogResult unchanged, so the dialog stays open with no message.
+            ' leaves DialogResult unchanged, so the dialog stays open and the error is shown.
             dataConfig = ConfigurationManager.GetConfiguration("dataConfiguration")
 
             dataConfig.ConnectionStrings("WIADB Sql Connection String").Parameters("server").Value = txtServer.Text.Trim
@@ -56,6 +56,7 @@ Public Class frmLinkToServer
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
+            clsExceptionHandler.HandleError(ex, clsEvent.EventImportance.Critical, clsEvent.EventID.CONFIGURATION_PARAMETER_ERROR, "Error linking to the server.")
         End Try
     End Sub
 
