@@ -5,7 +5,8 @@ Imports ZalleTia
 ''' <summary>
 ''' Answers the modal dialogs (message boxes, frmLogon, frmMessageDlg ...) that the program's code
 ''' opens while a test runs. A WinForms timer ticks inside the dialog's own modal loop; each open
-''' modal form is handed once to the test's answer, and its text is kept in Seen. A form the
+''' modal form is handed once to the test's answer, and its text is kept once in Seen, of every
+''' Dialogs in use (an outer one also keeps the boxes that an inner one answered). A form the
 ''' answer leaves open is closed with the given default result.
 ''' </summary>
 Public Class Dialogs
@@ -14,12 +15,15 @@ Public Class Dialogs
     Public ReadOnly Seen As New List(Of String)
     Private ReadOnly answer As Func(Of Form, Boolean)
     Private ReadOnly handled As New List(Of Form)
+    Private ReadOnly kept As New List(Of Form)
     Private WithEvents tmr As New System.Windows.Forms.Timer
+    Private Shared ReadOnly inUse As New List(Of Dialogs)
 
     Public Sub New(Optional ByVal answer As Func(Of Form, Boolean) = Nothing)
         Me.answer = answer
         tmr.Interval = 150
         tmr.Start()
+        inUse.Add(Me)
     End Sub
 
     ''' <summary>The caption and message of a box, or the caption and labels of a form.</summary>
@@ -37,7 +41,10 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
                 handled.Add(f)
-                Seen.Add(TextOf(f))
+                For Each d As Dialogs In inUse.Where(Function(x) Not x.kept.Contains(f))
+                    d.kept.Add(f)
+                    d.Seen.Add(TextOf(f))
+                Next
                 If answer Is Nothing OrElse Not answer(f) Then
                     f.DialogResult = DialogResult.OK
                 End If
@@ -48,6 +55,7 @@ Public Class Dialogs
     Public Sub Dispose() Implements IDisposable.Dispose
         tmr.Stop()
         tmr.Dispose()
+        inUse.Remove(Me)
     End Sub
 
 End Class
